@@ -1,0 +1,65 @@
+Partial Class IrsForm1096UC
+    Inherits System.Windows.Forms.UserControl
+
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents IrsFormDataW2G As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel41 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099G As System.Windows.Forms.CheckBox
+    Public WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Panel42 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099Int As System.Windows.Forms.CheckBox
+    Public WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Panel43 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099K As System.Windows.Forms.CheckBox
+    Public WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Panel44 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1098Q As System.Windows.Forms.CheckBox
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Panel45 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1098E As System.Windows.Forms.CheckBox
+    Public WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Panel40 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099Div As System.Windows.Forms.CheckBox
+    Public WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Panel34 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1098C As System.Windows.Forms.CheckBox
+    Public WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Panel33 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1098 As System.Windows.Forms.CheckBox
+    Public WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Panel32 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1097BTC As System.Windows.Forms.CheckBox
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Panel51 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1098T As System.Windows.Forms.CheckBox
+    Public WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Panel49 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099C As System.Windows.Forms.CheckBox
+    Public WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Panel50 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099CAP As System.Windows.Forms.CheckBox
+    Public WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Panel48 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099B As System.Windows.Forms.CheckBox
+    Public WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Panel36 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099S As System.Windows.Forms.CheckBox
+    Public WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Panel37 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099SA As System.Windows.Forms.CheckBox
+    Public WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Panel38 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData5498 As System.Windows.Forms.CheckBox
+    Public WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Panel39 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData1099R As System.Windows.Forms.CheckBox
+    Public WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Panel46 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData3921 As System.Windows.Forms.CheckBox
+    Public WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Panel47 As System.Windows.Forms.Panel
+    Friend WithEvents IrsFormData3922 As System.Windows.Forms.CheckBox
+    Public WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Panel52 As System.Windows.Forms.Panel
+
+End Class

@@ -1,0 +1,59 @@
+Partial Friend Class TaxPrint
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents opt2Up As System.Windows.Forms.RadioButton
+    Public WithEvents Picture3 As System.Windows.Forms.Panel
+    Public WithEvents fraFormat As System.Windows.Forms.GroupBox
+    Public WithEvents opt99A As System.Windows.Forms.RadioButton
+    Public WithEvents opt99B As System.Windows.Forms.RadioButton
+    Public WithEvents opt99DIV As System.Windows.Forms.RadioButton
+    Public WithEvents opt99INT As System.Windows.Forms.RadioButton
+    Public WithEvents opt99MISC As System.Windows.Forms.RadioButton
+    Public WithEvents opt99PATR As System.Windows.Forms.RadioButton
+    Public WithEvents opt99R As System.Windows.Forms.RadioButton
+    Public WithEvents opt99S As System.Windows.Forms.RadioButton
+    Public WithEvents opt99C As System.Windows.Forms.RadioButton
+    Public WithEvents opt99LTC As System.Windows.Forms.RadioButton
+    Public WithEvents opt99MSA As System.Windows.Forms.RadioButton
+    Public WithEvents opt99OID As System.Windows.Forms.RadioButton
+    Public WithEvents opt99G As System.Windows.Forms.RadioButton
+    Public WithEvents opt99Q As System.Windows.Forms.RadioButton
+    Public WithEvents opt99H As System.Windows.Forms.RadioButton
+    Public WithEvents opt99CAP As System.Windows.Forms.RadioButton
+    Public WithEvents Frame10 As System.Windows.Forms.GroupBox
+    Public WithEvents optW2 As System.Windows.Forms.RadioButton
+    Public WithEvents optW2C As System.Windows.Forms.RadioButton
+    Public WithEvents optW3 As System.Windows.Forms.RadioButton
+    Public WithEvents optW3C As System.Windows.Forms.RadioButton
+    Public WithEvents Frame7 As System.Windows.Forms.GroupBox
+    Public WithEvents txtSort As System.Windows.Forms.TextBox
+    Public WithEvents cboMethod As System.Windows.Forms.ComboBox
+    Public WithEvents txtCount As System.Windows.Forms.TextBox
+    Public WithEvents txtAmt As System.Windows.Forms.TextBox
+    Public WithEvents txtFedTax As System.Windows.Forms.TextBox
+    Public WithEvents txtPrinted As System.Windows.Forms.TextBox
+    Public WithEvents cboState As System.Windows.Forms.ComboBox
+    Public WithEvents lblMethod As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents lblState As System.Windows.Forms.Label
+    Public WithEvents fra96Info As System.Windows.Forms.GroupBox
+    Public WithEvents lstTemp As System.Windows.Forms.ListBox
+    Public WithEvents txtTrans As System.Windows.Forms.TextBox
+    Public WithEvents txtThreshold As System.Windows.Forms.TextBox
+    Public WithEvents fraThreshold As System.Windows.Forms.GroupBox
+    Public WithEvents fraPayees As System.Windows.Forms.GroupBox
+    Public WithEvents txtTwipUpDown2 As System.Windows.Forms.TextBox
+    Public WithEvents txtTwip2ndForm As System.Windows.Forms.TextBox
+    Public WithEvents txtTwipLeftRight As System.Windows.Forms.TextBox
+    Public WithEvents txtTwipUpDown1 As System.Windows.Forms.TextBox
+    Public WithEvents txtCompList As System.Windows.Forms.TextBox
+    Public WithEvents txtCompID As System.Windows.Forms.TextBox
+    Public WithEvents lstPrinted As System.Windows.Forms.ListBox
+    Public WithEvents cboForm2Alignment As System.Windows.Forms.ComboBox
+    Public WithEvents cboLeftRight As System.Windows.Forms.ComboBox
+    Public WithEvents cboLineUpDown As System.Windows.Forms.ComboBox
+#End Region
+End Class
