@@ -10,6 +10,7 @@ Public Class IrsFormData1098t
 	''' Nullable flags hold three states, where null means unset rather than false.
 	''' </summary>
 	Public Property IsValidSsn As Boolean?
+	Public Property IsSolicitedTIN As Boolean?
 	Public Property AmtTuition As Decimal?
 	Public Property AmtRelatedExpenses As Decimal?
 	Public Property IsReportMethod As Boolean?

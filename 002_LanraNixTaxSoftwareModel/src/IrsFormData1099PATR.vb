@@ -23,6 +23,7 @@ Public Class IrsFormData1099Patr
 		Public Property AmtWorkCredit As Nullable(Of Decimal)
 		Public Property AmtAdjustment As Nullable(Of Decimal)
 		Public Property AmtOtherCredits As Nullable(Of Decimal)
+		Public Property OtherCredits As String
 		Public Property IsVoid As Boolean
 		Public Property IsCorrected As Boolean
     Public Property TaxYear As Integer

@@ -36,4 +36,8 @@ Public Class Preparer
     Public Property isCorrectMessage As Boolean?
     Public Property IsEfilePromoted As Boolean?
     Public Property IsRegistered As Boolean?
+    Public Property InstallGuid As String
+    Public Property ErrorLink As String
+    Public Property IsUsed As Boolean?
+    Public Property PartnerSite As String
 End Class

@@ -1,0 +1,30 @@
+Imports System
+
+''' <summary>
+''' Entity for one cancellation of debt record.
+''' </summary>
+Public Class IrsFormData1099c
+    Public Property Id As Integer
+    Public Property RecipientId As Integer
+    Public Property RecipientIrsFormDataId As Integer?
+    Public Property IrsForm1096Id As Integer?
+    Public Property AccountNumber As String
+    Public Property EventDate As Date?
+    Public Property AmtDebt As Decimal?
+    Public Property AmtInterest As Decimal?
+    Public Property Description1 As String
+    Public Property Description2 As String
+    Public Property IsLiable As Boolean
+    Public Property EventCode As String
+    Public Property AmtFairMarket As Decimal?
+    Public Property IsVoid As Boolean
+    Public Property IsCorrected As Boolean
+    Public Property TaxYear As Integer
+    Public Property IsPrinted As Boolean
+    Public Property ClientId As String
+    Public Property IsEFile As Boolean
+    Public Property IsFinished As Boolean
+
+    Public Overridable Property Recipient As Recipient
+
+End Class
