@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# Starts what the program needs on this machine: MariaDB with the database named in $1
+# (created from the scripts on first use), CUPS with the PDF printer, the vendor-server
+# stand-in, and Xvfb when there is no display. Sourced by start.sh, test.sh and .ci/run.
+root=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
+db=${1:-TaxSoftware}
+"$root/tools/db-setup.sh" "$db" || { echo "database setup failed"; return 1; }
+[ -x "$root/tools/cups-setup.sh" ] && "$root/tools/cups-setup.sh"
+[ -x "$root/tools/server-setup.sh" ] && "$root/tools/server-setup.sh"
+if [ -z "${DISPLAY:-}" ] || ! xdpyinfo >/dev/null 2>&1; then
+  export DISPLAY=:99
+  pgrep -x Xvfb >/dev/null || (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
+  sleep 1
+fi
+export MONO_IOMAP=all

@@ -1,0 +1,25 @@
+#!/usr/bin/env bash
+# Builds every part and runs the tests under Mono; prints "N passed, N failed" last.
+set -uo pipefail
+root=$(cd "$(dirname "$0")/.." && pwd)
+cd "$root"
+source "$root/tools/services.sh" TaxSoftwareTest || exit 1
+dotnet build LanraNixTaxSoftware.sln -nologo -v q -clp:ErrorsOnly || exit 1
+out="$root/005_LanraNixTaxSoftwareTests/src/bin/Debug"
+runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 | head -n 1)
+rm -f /tmp/lanranix-tests.xml
+mono "$runner/xunit.console.exe" "$out/LanraNix.TaxSoftware.Tests.dll" -noshadow -parallel none -xml /tmp/lanranix-tests.xml "$@"
+rc=$?
+if [ -f /tmp/lanranix-tests.xml ]; then
+  python3 - <<'PY'
+import xml.etree.ElementTree as ET
+r = ET.parse("/tmp/lanranix-tests.xml").getroot()
+p = sum(int(a.get("passed", 0)) for a in r.iter("assembly"))
+f = sum(int(a.get("failed", 0)) + int(a.get("errors", 0)) for a in r.iter("assembly"))
+s = sum(int(a.get("skipped", 0)) for a in r.iter("assembly"))
+print(f"{p} passed, {f} failed, {s} skipped")
+PY
+else
+  echo "0 passed, 1 failed"
+fi
+exit $rc
