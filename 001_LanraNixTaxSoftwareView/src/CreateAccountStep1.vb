@@ -1,0 +1,3 @@
+Public Class CreateAccountStep1
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CreateAccountStep2
+
+End Class
