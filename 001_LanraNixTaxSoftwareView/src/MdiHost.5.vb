@@ -250,8 +250,8 @@ Partial Class MdiHost
 #Region "Timers"
 
     Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
-        ' UpdaterStatus.Nothing means no updater is on disk, so a normal version check runs.
-        If CheckUpdater() = UpdaterStatus.[Nothing] Then
+        ' UpdaterStatus.None means no updater is on disk, so a normal version check runs.
+        If CheckUpdater() = UpdaterStatus.None Then
             Dim version As String = GetCurrentVersion()
             CheckNewVersion(version)
         Else
@@ -375,8 +375,8 @@ Partial Class MdiHost
 
     Private Sub mnuUpdate_Click(sender As Object, e As EventArgs) Handles mnuUpdate.Click
         Dim status As UpdaterStatus = CheckUpdater()
-        ' Any status other than Nothing or Downloaded is treated as a download still in progress.
-        If status = UpdaterStatus.[Nothing] Then
+        ' Any status other than None or Downloaded is treated as a download still in progress.
+        If status = UpdaterStatus.None Then
             MsgBox("This is the latest version.")
         ElseIf status = UpdaterStatus.Downloaded Then
             If MsgBox(GetProductName() & " has new update ready to install. Click " & ChrW(34) & "OK" & ChrW(34) & " to close the application and install the update. ", MsgBoxStyle.OkCancel, "New version found") = MsgBoxResult.Ok Then

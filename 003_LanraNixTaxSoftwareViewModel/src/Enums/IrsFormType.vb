@@ -43,6 +43,7 @@ Namespace Enums
         <Description("1099-INT")> F1099int = 8
         <Description("1099-INT")> Form1099_INT = 8
         <Description("1099-INT")> Form1099INT = 8
+        <Description("1099-INT")> [INT] = 8
         <Description("1099-INT")> Form1099INTUC = 8
         <Description("1099-INT")> Irs1099Int = 8
         <Description("1099-INT")> Irs1099Interest = 8

@@ -8,7 +8,7 @@ Namespace ViewModel
         ''' <summary>
         ''' "#,##0.00" for a number; a blank amount is "0.00" on a corrected form and "" otherwise; other text is returned as typed.
         ''' </summary>
-        Public Shared Function FormatNumber(ByVal text As String, ByVal corrected As Boolean) As String
+        Public Shared Function FormatNumber(ByVal text As String, Optional ByVal corrected As Boolean = False) As String
             Dim value As Decimal
             If String.IsNullOrWhiteSpace(text) Then Return If(corrected, "0.00", String.Empty)
             If Decimal.TryParse(text.Replace(",", ""), value) Then Return value.ToString("#,##0.00")

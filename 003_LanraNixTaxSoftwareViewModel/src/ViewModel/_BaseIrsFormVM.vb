@@ -20,6 +20,7 @@ Namespace ViewModel
         Public Property IsVoid As Boolean
         Public Property IsCorrected As Boolean
         Public Property StrFolder As String = "Instructions"
+        Public Property F1096Instruction As String = "i1096.pdf"
 
         Protected Overridable ReadOnly Property TaxTable As String
             Get
