@@ -4,7 +4,7 @@
 # stand-in, and Xvfb when there is no display. Sourced by start.sh, test.sh and .ci/run.
 root=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 db=${1:-TaxSoftware}
-"$root/tools/db-setup.sh" "$db" || { echo "database setup failed"; return 1; }
+"$root/tools/db-setup.sh" "$db" ${DB_FRESH:+--fresh} || { echo "database setup failed"; return 1; }
 [ -x "$root/tools/cups-setup.sh" ] && "$root/tools/cups-setup.sh"
 [ -x "$root/tools/server-setup.sh" ] && "$root/tools/server-setup.sh"
 if [ -z "${DISPLAY:-}" ] || ! xdpyinfo >/dev/null 2>&1; then

@@ -3,7 +3,7 @@
 set -uo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
-source "$root/tools/services.sh" TaxSoftwareTest || exit 1
+DB_FRESH=1 source "$root/tools/services.sh" TaxSoftwareTest || exit 1
 dotnet build LanraNixTaxSoftware.sln -nologo -v q -clp:ErrorsOnly || exit 1
 out="$root/005_LanraNixTaxSoftwareTests/src/bin/Debug"
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 | head -n 1)
