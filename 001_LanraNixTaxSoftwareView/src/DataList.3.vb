@@ -1,13 +1,7 @@
 Partial Class DataList
     Inherits System.Windows.Forms.Form
 
-    Private Property CurrentMdiHostVm As ViewModel.MdiHostVM
-
 #Region " Fields "
-
-    Public Property SelectedFiler As ViewModel.FilerVm
-
-    Public Property SelectedIrsForm As Enums.IrsFormType
 
 #End Region
 

@@ -6,9 +6,6 @@ Imports LanraNix.Utilities.View.WinForms
 Partial Friend Class DataList
     Inherits System.Windows.Forms.Form
 
-    Public Property SelectedFiler As FilerVm
-    Public Property SelectedIrsForm As IrsFormType
-
     Private Sub cmdNew_Click(ByVal eventSender As System.Object,
                              ByVal eventArgs As System.EventArgs) Handles cmdNew.Click
         Dim isSpecialForm = _listOfSpecialIrsForms.Contains(SelectedIrsForm)

@@ -147,9 +147,10 @@ Partial Class DataList
     End Sub
 
     Private Sub CmdCancel_Click(sender As Object, e As EventArgs) Handles CmdCancel.Click
-        ' Reloads the 1099-MISC view model for the selected filer, which throws if no filer is
-        ' selected, then swaps Cancel back to Delete.
-        ucIrsForm1099misc.SetNewViewModelByBtn(SelectedFiler.Id)
+        ' Reloads the view model of the form shown (the one visible user control) for the selected
+        ' filer, which throws if no filer is selected, then swaps Cancel back to Delete.
+        Dim openForm As Object = tabIrsForm1099misc.Controls.OfType(Of UserControl)().First(Function(uc) uc.Visible)
+        openForm.SetNewViewModelByBtn(SelectedFiler.Id)
         cmdDelete.Enabled = True
         cmdDelete.Visible = True
         CmdCancel.Enabled = False

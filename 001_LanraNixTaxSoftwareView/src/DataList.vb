@@ -27,14 +27,6 @@ Partial Friend Class DataList
 
 #Region "Set Irsforms para"
 
-    ''' <summary>
-    ''' Only the field is read-only. The list itself can still be added to or cleared, and any such
-    ''' change lasts for the life of this form instance.
-    ''' </summary>
-    Private ReadOnly _listOfSpecialIrsForms As New List(Of IrsFormType) _
-       From {IrsFormType.Form1098, IrsFormType.Form1098e, IrsFormType.Form1098t, IrsFormType.Form1099a, IrsFormType.FormW3C,
-        IrsFormType.Form1099b, IrsFormType.Form1099r, IrsFormType.Form1099s, IrsFormType.Form1095b, IrsFormType.Form1095c,
-        IrsFormType.Form3922}
 
 
 #End Region

@@ -506,8 +506,7 @@ Friend Class Filer
     ''' <summary>
     ''' Returns Nothing when warnings were already shown and the save must stop. Otherwise it
     ''' returns the error dictionary from Update or the w2c validator, where empty means success.
-    ''' The SSN check returns the still-empty dictionary before anything is copied to the view
-    ''' model.
+    ''' The SSN check returns its error before anything is copied to the view model.
     ''' </summary>
     Public Function SaveData() As Dictionary(Of String, String)
         Dim lstError As Dictionary(Of String, String) = New Dictionary(Of String, String)
@@ -524,6 +523,7 @@ Friend Class Filer
                       "*123-45-6789,219-09-9999,078-05-1120." & vbCrLf &
                       "*111-11-1111,222-22-2222,333-33-3333,etc",
                       vbExclamation, "Error")
+                lstError.Add("Validation Tax Id invalid|rtin", "Please enter a valid SSN.")
                 Return lstError
             End If
         End If

@@ -335,6 +335,12 @@ Partial Class MdiHost
                 selectedFormType = IrsFormType.Irs5498Sa
             Case EnumUtil.GetEnumDescription(IrsFormType.Irs1099Ltc)
                 selectedFormType = IrsFormType.Irs1099Ltc
+            Case EnumUtil.GetEnumDescription(IrsFormType.Irs1099Cap)
+                selectedFormType = IrsFormType.Irs1099Cap
+            Case EnumUtil.GetEnumDescription(IrsFormType.Irs5498ESA)
+                selectedFormType = IrsFormType.Irs5498ESA
+            Case EnumUtil.GetEnumDescription(IrsFormType.IrsW3c)
+                selectedFormType = IrsFormType.IrsW3c
 
 
             Case Else
