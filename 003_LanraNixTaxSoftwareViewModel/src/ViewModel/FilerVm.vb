@@ -91,7 +91,7 @@ Namespace ViewModel
             For Each table In RecipientVM.FormTables
                 Exec("DELETE t FROM " & table & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @Id", Param("@Id", Id))
             Next
-            For Each table In {"IrsFormData1094B", "IrsFormData1094C", "IrsFormData1096", "IrsFormDataW3", "IrsFormDataW3c", "FilerStateId"}
+            For Each table In {"IrsFormData1094B", "IrsFormData1094C", "IrsFormData1096", "IrsFormDataW3", "IrsFormDataW3c", "StateCode"}
                 Exec("DELETE FROM " & table & " WHERE FilerId = @Id", Param("@Id", Id))
             Next
             Exec("DELETE b FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE r.FilerId = @Id", Param("@Id", Id))

@@ -1,6 +1,6 @@
 Namespace ViewModel
     ''' <summary>
-    ''' The state ids of one payer (table FilerStateId), one per state code.
+    ''' The state ids of one payer (table StateCode), one per state code.
     ''' </summary>
     Public Class StateCodeVM
         ''' <summary>
@@ -22,26 +22,26 @@ Namespace ViewModel
         ''' Columns: Id, StateCode, StateID, FilerId.
         ''' </summary>
         Public Function GetStateCode() As DataTable
-            Return Query("SELECT Id, StateCode, StateID, FilerId FROM FilerStateId WHERE FilerId = @FilerId ORDER BY StateCode", Param("@FilerId", Filerld))
+            Return Query("SELECT Id, StateCode, StateID, FilerId FROM StateCode WHERE FilerId = @FilerId ORDER BY StateCode", Param("@FilerId", Filerld))
         End Function
 
         Public Function GetStateByStateCode(stateCode As String, filerId As Integer) As DataTable
-            Return Query("SELECT Id, StateCode, StateID, FilerId FROM FilerStateId WHERE FilerId = @FilerId AND StateCode = @StateCode",
+            Return Query("SELECT Id, StateCode, StateID, FilerId FROM StateCode WHERE FilerId = @FilerId AND StateCode = @StateCode",
                          Param("@FilerId", filerId), Param("@StateCode", If(stateCode, "").Trim()))
         End Function
 
         Public Sub SaveStateCode()
-            Exec("INSERT INTO FilerStateId (FilerId, StateCode, StateID) VALUES (@FilerId, @StateCode, @StateID)",
+            Exec("INSERT INTO StateCode (FilerId, StateCode, StateID) VALUES (@FilerId, @StateCode, @StateID)",
                  Param("@FilerId", Filerld), Param("@StateCode", StateCode), Param("@StateID", StateID))
         End Sub
 
         Public Sub UpdateStateCode()
-            Exec("UPDATE FilerStateId SET StateID = @StateID WHERE FilerId = @FilerId AND StateCode = @StateCode",
+            Exec("UPDATE StateCode SET StateID = @StateID WHERE FilerId = @FilerId AND StateCode = @StateCode",
                  Param("@FilerId", Filerld), Param("@StateCode", StateCode), Param("@StateID", StateID))
         End Sub
 
         Public Sub Delete()
-            Exec("DELETE FROM FilerStateId WHERE Id = @Id", Param("@Id", SId))
+            Exec("DELETE FROM StateCode WHERE Id = @Id", Param("@Id", SId))
         End Sub
 
         ''' <summary>
