@@ -36,8 +36,8 @@ Partial Public Class IrsForm1099miscUC
             txtRecipientAddressCityStateCountryPostalCode.Text = .EntityAddress.City & ", " & .EntityAddress.StateOrProvince &
                 If(String.IsNullOrEmpty(.EntityAddress.StateOrProvince), " ", ", ") & _VM.GetCountry(.EntityAddress.CountryCode) & ", " & .EntityAddress.PostalCode
             .Phone.Number = row("Phone").ToString()
-            .Id = CInt(row("Id"))
-            _VM.RecipientId = CInt(row("RecipientId"))
+            .Id = CInt(row("RecipientId"))
+            _VM.RecipientId = .Id
         End With
         Dim dt As DataTable = New StateCodeVM().GetStateByStateCode(_VM.CurrRecipientVm.EntityAddress.StateOrProvince.Trim(), _VM.CurrRecipientVm.ParentFilerVm.Id)
         If txtStateCode1.Text.Trim() = "" AndAlso dt.Rows.Count > 0 AndAlso _VM.CurrRecipientVm.EntityAddress.CountryCode.ToUpper().Trim() = "US" Then

@@ -3,6 +3,7 @@ Namespace ViewModel
     ''' What a payer (FilerVm) and a recipient (RecipientVM) share: their BusinessEntity row.
     ''' </summary>
     Public MustInherit Class BaseBusinessEntityVm
+        Inherits _BaseVM
         Protected ReadOnly CurrMdiHostVm As MdiHostVM
 
         ''' <summary>

@@ -6,6 +6,7 @@ Namespace ViewModel
     ''' The payer list and the two recipient grids of the form entry screen (DataList).
     ''' </summary>
     Public Class DataListVm
+        Inherits _BaseVM
         Private Const RecipientColumns As String = "SELECT r.Id, b.TaxId AS RecipientTIN, b.PersNameFirst AS RecipientFirstName, b.PersNameLast AS RecipientLastName, b.EntityName2 AS RecipientCompanyName, "
 
         ''' <summary>
@@ -41,7 +42,7 @@ Namespace ViewModel
         Public Sub PopulateNotFillRecipientsChange(filerId As Integer, dgv As DataGridView, searchText As String)
             Bind(dgv, searchText, RecipientColumns & "r.Id AS RecipId FROM Recipient r JOIN BusinessEntity b ON b.Id = r.RecipientEntityId " &
                  "WHERE r.FilerId = @FilerId AND NOT EXISTS (SELECT 1 FROM " & _formTable & " t WHERE t.RecipientId = r.Id) ORDER BY b.PersNameLast, b.EntityName2",
-                 Param("@FilerId", filerId))
+                 "@FilerId", filerId)
         End Sub
 
         ''' <summary>
@@ -50,7 +51,7 @@ Namespace ViewModel
         Public Sub PopulateFilledRecipients(filerId As Integer, dgv As DataGridView, fillingMethod As Integer)
             Bind(dgv, String.Empty, RecipientColumns & "t.ClientId FROM " & _formTable & " t JOIN Recipient r ON r.Id = t.RecipientId " &
                  "JOIN BusinessEntity b ON b.Id = r.RecipientEntityId WHERE r.FilerId = @FilerId AND (@Method > 1 OR t.IsEFile = (@Method = 0)) ORDER BY b.PersNameLast, b.EntityName2, t.Id",
-                 Param("@FilerId", filerId), Param("@Method", fillingMethod))
+                 "@FilerId", filerId, "@Method", fillingMethod)
         End Sub
 
         Public Sub PopulateFilledRecipientsChange(filerId As Integer, dgv As DataGridView, searchText As String)
@@ -70,14 +71,14 @@ Namespace ViewModel
         ''' Binds the rows of <paramref name="sql"/> (or, when Nothing, the grid's own rows) with
         ''' the tax ids decrypted, keeping those whose tax id or names contain the search text.
         ''' </summary>
-        Private Sub Bind(dgv As DataGridView, searchText As String, sql As String, ParamArray params() As Data.SqlClient.SqlParameter)
+        Private Sub Bind(dgv As DataGridView, searchText As String, sql As String, ParamArray nameValues() As Object)
             Dim dt As DataTable
             If sql Is Nothing Then
                 dt = TryCast(dgv.DataSource, DataTable)
             ElseIf _formTable Is Nothing Then
                 dt = New DataTable()
             Else
-                dt = Query(sql, params)
+                dt = GetTable(sql, nameValues)
                 For Each row As DataRow In dt.Rows
                     row("RecipientTIN") = DataEncryption.Decrypt(row("RecipientTIN").ToString())
                 Next

@@ -43,7 +43,7 @@ Namespace ViewModel
         ''' Every payer, by name.
         ''' </summary>
         Public Shared Function GetFilers(mdiHostVm As MdiHostVM) As List(Of FilerVm)
-            Return (From row In Query(SelectFiler & " ORDER BY b.EntityName1").AsEnumerable()
+            Return (From row In GetTable(SelectFiler & " ORDER BY b.EntityName1").AsEnumerable()
                     Select FromRow(mdiHostVm, row)).ToList()
         End Function
 
@@ -54,7 +54,7 @@ Namespace ViewModel
         End Function
 
         Public Overrides Sub GetData(id As Integer)
-            Dim dt = Query(SelectFiler & " WHERE f.Id = @Id", Param("@Id", id))
+            Dim dt = GetTable(SelectFiler & " WHERE f.Id = @Id", "@Id", id)
             If dt.Rows.Count > 0 Then LoadRow(dt.Rows(0))
         End Sub
 
@@ -89,15 +89,15 @@ Namespace ViewModel
         ''' </summary>
         Public Overrides Sub Delete()
             For Each table In RecipientVM.FormTables
-                Exec("DELETE t FROM " & table & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @Id", Param("@Id", Id))
+                Exec("DELETE t FROM " & table & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @Id", "@Id", Id)
             Next
             For Each table In {"IrsFormData1094B", "IrsFormData1094C", "IrsFormData1096", "IrsFormDataW3", "IrsFormDataW3c", "StateCode"}
-                Exec("DELETE FROM " & table & " WHERE FilerId = @Id", Param("@Id", Id))
+                Exec("DELETE FROM " & table & " WHERE FilerId = @Id", "@Id", Id)
             Next
-            Exec("DELETE b FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE r.FilerId = @Id", Param("@Id", Id))
-            Exec("DELETE FROM Recipient WHERE FilerId = @Id", Param("@Id", Id))
-            Exec("DELETE FROM Filer WHERE Id = @Id", Param("@Id", Id))
-            Exec("DELETE FROM BusinessEntity WHERE Id = @Id", Param("@Id", BusinessEntityId))
+            Exec("DELETE b FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE r.FilerId = @Id", "@Id", Id)
+            Exec("DELETE FROM Recipient WHERE FilerId = @Id", "@Id", Id)
+            Exec("DELETE FROM Filer WHERE Id = @Id", "@Id", Id)
+            Exec("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
         End Sub
 
         ''' <summary>

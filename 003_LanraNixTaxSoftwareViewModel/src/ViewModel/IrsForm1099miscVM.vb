@@ -38,13 +38,19 @@ Namespace ViewModel
         End Property
 
         Public Sub New(currentRecipientVm As RecipientVM)
-            MyBase.New(currentRecipientVm, "IrsFormData1099Misc")
+            MyBase.New(currentRecipientVm)
         End Sub
+
+        Protected Overrides ReadOnly Property TaxTable As String
+            Get
+                Return "IrsFormData1099Misc"
+            End Get
+        End Property
 
         ''' <summary>
         ''' Saves the form (a new one when TransId is empty). Empty result = saved.
         ''' </summary>
-        Public Function UpdateTaxData() As Dictionary(Of String, String)
+        Public Overrides Function UpdateTaxData() As Dictionary(Of String, String)
             Return SaveTaxData(New Dictionary(Of String, Object) From {
                 {"IsFATCA", IsFatcaFilingRequirement}, {"IsSecondTaxIdNoted", IsSecondTaxIdNotice},
                 {"IsSoldResaleProducts5000Plus", HasPayerMadeDirectSalesGt5000},

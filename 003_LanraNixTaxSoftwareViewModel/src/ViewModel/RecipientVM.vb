@@ -42,7 +42,7 @@ Namespace ViewModel
         ''' </summary>
         Public Shared Function GetRecipients(mdiHostVm As MdiHostVM, filerVm As FilerVm) As List(Of RecipientVM)
             Dim list As New List(Of RecipientVM)
-            For Each row As DataRow In Query(SelectRecipient & " WHERE r.FilerId = @FilerId ORDER BY b.PersNameLast, b.EntityName2", Param("@FilerId", filerVm.Id)).Rows
+            For Each row As DataRow In GetTable(SelectRecipient & " WHERE r.FilerId = @FilerId ORDER BY b.PersNameLast, b.EntityName2", "@FilerId", filerVm.Id).Rows
                 Dim vm As New RecipientVM(mdiHostVm, filerVm, 0)
                 vm.LoadRow(row)
                 list.Add(vm)
@@ -51,7 +51,7 @@ Namespace ViewModel
         End Function
 
         Public Overrides Sub GetData(id As Integer)
-            Dim dt = Query(SelectRecipient & " WHERE r.Id = @Id", Param("@Id", id))
+            Dim dt = GetTable(SelectRecipient & " WHERE r.Id = @Id", "@Id", id)
             If dt.Rows.Count > 0 Then LoadRow(dt.Rows(0))
         End Sub
 
@@ -71,8 +71,8 @@ Namespace ViewModel
         ''' A stored recipient with this tax id (encrypted as stored), to prefill a new one.
         ''' </summary>
         Public Function GetRecipientByTaxId(encryptedTaxId As String) As DataTable
-            Return Query("SELECT b.* FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE b.TaxId = @TaxId ORDER BY r.Id DESC LIMIT 1",
-                         Param("@TaxId", encryptedTaxId))
+            Return GetTable("SELECT b.* FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE b.TaxId = @TaxId ORDER BY r.Id DESC LIMIT 1",
+                         "@TaxId", encryptedTaxId)
         End Function
 
         Protected Overrides Function Validate() As Dictionary(Of String, String)
@@ -100,10 +100,10 @@ Namespace ViewModel
         ''' </summary>
         Public Overrides Sub Delete()
             For Each table In FormTables
-                Exec("DELETE FROM " & table & " WHERE RecipientId = @Id", Param("@Id", Id))
+                Exec("DELETE FROM " & table & " WHERE RecipientId = @Id", "@Id", Id)
             Next
-            Exec("DELETE FROM Recipient WHERE Id = @Id", Param("@Id", Id))
-            Exec("DELETE FROM BusinessEntity WHERE Id = @Id", Param("@Id", BusinessEntityId))
+            Exec("DELETE FROM Recipient WHERE Id = @Id", "@Id", Id)
+            Exec("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
         End Sub
     End Class
 End Namespace

@@ -1,48 +1,32 @@
-Imports System.Configuration
 Imports System.Data.SqlClient
 
 Namespace ViewModel
     ''' <summary>
-    ''' New SQL of the payer, recipient and form view models, run through DBUtils with its values
-    ''' as parameters.
+    ''' Writing SQL of the payer, recipient and form view models, beside _BaseVM.GetTable; values
+    ''' go in as parameters (pairs of name and value).
     ''' </summary>
     Friend Module SqlText
-        Friend ReadOnly Property ConnectionString As String
-            Get
-                Return ConfigurationManager.ConnectionStrings("TaxSoftwareConnection").ToString()
-            End Get
-        End Property
-
-        Friend Function Param(name As String, value As Object) As SqlParameter
-            Return New SqlParameter(name, If(value, DBNull.Value))
-        End Function
-
-        Friend Function Query(sql As String, ParamArray params() As SqlParameter) As DataTable
-            Return DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, sql, params).Tables(0)
-        End Function
-
-        Friend Sub Exec(sql As String, ParamArray params() As SqlParameter)
-            DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text, sql, params)
+        Friend Sub Exec(sql As String, ParamArray nameValues() As Object)
+            Dim params As New List(Of SqlParameter)
+            For i = 0 To nameValues.Length - 2 Step 2
+                params.Add(New SqlParameter(CStr(nameValues(i)), If(nameValues(i + 1), DBNull.Value)))
+            Next
+            DBUtils.ExecuteNonQuery(_BaseVM.ConnectionString, CommandType.Text, sql, params.ToArray())
         End Sub
-
-        Friend Function Proc(name As String, ParamArray params() As SqlParameter) As DataTable
-            Return DBUtils.ExecuteDataset(ConnectionString, CommandType.StoredProcedure, name, params).Tables(0)
-        End Function
 
         ''' <summary>
         ''' Inserts a row (id 0, returning the new id) or updates row <paramref name="id"/> of
         ''' <paramref name="table"/> with the given column values.
         ''' </summary>
         Friend Function SaveRow(table As String, id As Integer, values As Dictionary(Of String, Object)) As Integer
-            Dim ps = values.Select(Function(kv) Param("@" & kv.Key, kv.Value)).ToList()
+            Dim nameValues = values.SelectMany(Function(kv) New Object() {"@" & kv.Key, kv.Value}).ToList()
             If id = 0 Then
-                Dim sql = String.Format("INSERT INTO {0} ({1}) VALUES ({2}); SELECT LAST_INSERT_ID();", table,
-                                        String.Join(", ", values.Keys), String.Join(", ", values.Keys.Select(Function(k) "@" & k)))
-                Return CInt(Query(sql, ps.ToArray()).Rows(0)(0))
+                Return CInt(_BaseVM.GetTable(String.Format("INSERT INTO {0} ({1}) VALUES ({2}); SELECT LAST_INSERT_ID();", table,
+                                              String.Join(", ", values.Keys), String.Join(", ", values.Keys.Select(Function(k) "@" & k))),
+                                              nameValues.ToArray()).Rows(0)(0))
             End If
-            ps.Add(Param("@Id", id))
-            Exec(String.Format("UPDATE {0} SET {1} WHERE Id = @Id", table,
-                               String.Join(", ", values.Keys.Select(Function(k) k & " = @" & k))), ps.ToArray())
+            nameValues.AddRange({"@Id", id})
+            Exec(String.Format("UPDATE {0} SET {1} WHERE Id = @Id", table, String.Join(", ", values.Keys.Select(Function(k) k & " = @" & k))), nameValues.ToArray())
             Return id
         End Function
     End Module

@@ -3,6 +3,7 @@ Namespace ViewModel
     ''' The state ids of one payer (table StateCode), one per state code.
     ''' </summary>
     Public Class StateCodeVM
+        Inherits _BaseVM
         ''' <summary>
         ''' Form tables with two state slots: table, state code column, state id column (slot
         ''' number appended).
@@ -22,26 +23,26 @@ Namespace ViewModel
         ''' Columns: Id, StateCode, StateID, FilerId.
         ''' </summary>
         Public Function GetStateCode() As DataTable
-            Return Query("SELECT Id, StateCode, StateID, FilerId FROM StateCode WHERE FilerId = @FilerId ORDER BY StateCode", Param("@FilerId", Filerld))
+            Return GetTable("SELECT Id, StateCode, StateID, FilerId FROM StateCode WHERE FilerId = @FilerId ORDER BY StateCode", "@FilerId", Filerld)
         End Function
 
         Public Function GetStateByStateCode(stateCode As String, filerId As Integer) As DataTable
-            Return Query("SELECT Id, StateCode, StateID, FilerId FROM StateCode WHERE FilerId = @FilerId AND StateCode = @StateCode",
-                         Param("@FilerId", filerId), Param("@StateCode", If(stateCode, "").Trim()))
+            Return GetTable("SELECT Id, StateCode, StateID, FilerId FROM StateCode WHERE FilerId = @FilerId AND StateCode = @StateCode",
+                         "@FilerId", filerId, "@StateCode", If(stateCode, "").Trim())
         End Function
 
         Public Sub SaveStateCode()
             Exec("INSERT INTO StateCode (FilerId, StateCode, StateID) VALUES (@FilerId, @StateCode, @StateID)",
-                 Param("@FilerId", Filerld), Param("@StateCode", StateCode), Param("@StateID", StateID))
+                 "@FilerId", Filerld, "@StateCode", StateCode, "@StateID", StateID)
         End Sub
 
         Public Sub UpdateStateCode()
             Exec("UPDATE StateCode SET StateID = @StateID WHERE FilerId = @FilerId AND StateCode = @StateCode",
-                 Param("@FilerId", Filerld), Param("@StateCode", StateCode), Param("@StateID", StateID))
+                 "@FilerId", Filerld, "@StateCode", StateCode, "@StateID", StateID)
         End Sub
 
         Public Sub Delete()
-            Exec("DELETE FROM StateCode WHERE Id = @Id", Param("@Id", SId))
+            Exec("DELETE FROM StateCode WHERE Id = @Id", "@Id", SId)
         End Sub
 
         ''' <summary>
@@ -52,7 +53,7 @@ Namespace ViewModel
                 For slot = 1 To 2
                     Exec(String.Format("UPDATE {0} t JOIN Recipient r ON r.Id = t.RecipientId SET t.{2}{3} = @StateID WHERE r.FilerId = @FilerId AND t.{1}{3} = @StateCode",
                                        StateColumns(i, 0), StateColumns(i, 1), StateColumns(i, 2), slot),
-                         Param("@FilerId", Filerld), Param("@StateCode", StateCode), Param("@StateID", StateID))
+                         "@FilerId", Filerld, "@StateCode", StateCode, "@StateID", StateID)
                 Next
             Next
         End Sub
