@@ -67,6 +67,37 @@ Namespace ViewModel
             Return If(dt.Rows.Count = 0, String.Empty, dt.Rows(0)(0).ToString())
         End Function
 
+        ''' <summary>
+        ''' Saves the form's own columns with the shared ones into TaxTable; a new form (TransId
+        ''' empty) gets its ClientId here. Empty result = saved.
+        ''' </summary>
+        Protected Function SaveTaxData(values As Dictionary(Of String, Object)) As Dictionary(Of String, String)
+            values("RecipientId") = RecipientId
+            values("AccountNumber") = AccountNumber
+            values("IsCorrected") = IsCorrected
+            values("IsVoid") = IsVoid
+            If String.IsNullOrEmpty(TransId) Then
+                values("ClientId") = Guid.NewGuid().ToString("N").Substring(0, 12).ToUpper()
+                values("TaxYear") = SoftwareTaxYear
+                values("IsFinished") = "True"
+                Id = 0
+            Else
+                Id = CInt(GetTable("SELECT Id FROM " & TaxTable & " WHERE ClientId = @ClientId", "@ClientId", TransId).Rows(0)(0))
+            End If
+            Id = SaveRow(TaxTable, Id, values)
+            If values.ContainsKey("ClientId") Then TransId = CStr(values("ClientId"))
+            Return New Dictionary(Of String, String)
+        End Function
+
+        ''' <summary>
+        ''' An amount as typed ("1,234.50") as a number; blank is no amount.
+        ''' </summary>
+        Protected Shared Function Amount(text As String) As Object
+            text = If(text, "").Replace(",", "").Trim()
+            If text = "" Then Return Nothing
+            Return CDec(text)
+        End Function
+
     End Class
 
 End Namespace
