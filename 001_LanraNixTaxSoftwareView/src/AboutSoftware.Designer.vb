@@ -63,6 +63,7 @@ Partial Class AboutSoftware
         Me.MinimizeBox = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "About This Program"
+        Me.CancelButton = Me.cmdOK
         Me.Name = "AboutSoftware"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -72,7 +72,7 @@ Partial Class MdiHost
             ' This is an exact string compare, so any other software name keeps the default
             ' Data caption.
             If CurrMdiHostVm.SoftwareName = "2017 ACA Software by LanraNix" Then
-                mnuData.Text = "Companies & Employees"
+                mnuData.Text = "Companies && Employees"
             End If
             Dim rolloverVm As New RolloverDataVM()
             If bUserRegistered = "False" Then

@@ -9,7 +9,7 @@ Public Class MenuBuilder
     Private ReadOnly _host As MdiHost
 
     Public Sub New(ByVal host As Form)
-        _host = If(TryCast(host, MdiHost), My.Forms.MdiHost)
+        _host = If(TryCast(host, MdiHost), If(Application.OpenForms.OfType(Of MdiHost)().LastOrDefault(), My.Forms.MdiHost))
     End Sub
 
     Public Sub menuLSL()
@@ -41,8 +41,9 @@ Public Class MenuBuilder
                 If TypeOf item Is ToolStripSeparator Then
                     item.Visible = captions Is Nothing
                 ElseIf Regex.IsMatch(item.Text, "^(W-\d|\d{4})") Then
-                    item.Visible = captions Is Nothing OrElse captions.Contains(item.Text)
-                    If item.Visible AndAlso header IsNot Nothing Then header.Visible = True
+                    Dim shown = captions Is Nothing OrElse captions.Contains(item.Text)
+                    item.Visible = shown
+                    If shown AndAlso header IsNot Nothing Then header.Visible = True
                 Else
                     header = item
                     header.Visible = False

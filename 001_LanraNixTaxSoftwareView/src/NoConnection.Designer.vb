@@ -54,6 +54,7 @@ Partial Class NoConnection
         Me.MinimizeBox = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "No Internet Connection"
+        Me.CancelButton = Me.cmdClose
         Me.Name = "NoConnection"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -71,6 +71,7 @@ Partial Class frmRegistration
         Me.MinimizeBox = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Register Your Software"
+        Me.CancelButton = Me.cmdCancel
         Me.Name = "frmRegistration"
         Me.ResumeLayout(False)
         Me.PerformLayout()
