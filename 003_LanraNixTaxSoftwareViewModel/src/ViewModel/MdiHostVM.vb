@@ -68,8 +68,7 @@ Namespace ViewModel
         End Sub
 
         Public Function GetFilers() As Integer
-            Filers = (From r In GetTable("SELECT Id FROM Filer ORDER BY Id").Rows.Cast(Of DataRow)()
-                      Select New FilerVm(Me, CInt(r("Id")))).ToList()
+            Filers = FilerVm.GetFilers(Me)
             Return Filers.Count
         End Function
 
