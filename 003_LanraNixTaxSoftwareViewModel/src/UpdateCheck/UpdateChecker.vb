@@ -6,7 +6,7 @@ Imports LanraNix.TaxSoftware.ViewModel
 Namespace UpdateCheck
 
     ''' <summary>
-    ''' Asks the update server (https://&lt;Preparer.PartnerSite&gt;/Updates/latest?product=&amp;version=) for the newest
+    ''' Asks the update server (https://&lt;Preparer.PartnerSite&gt;/update/latest?version=&amp;product=) for the newest
     ''' installer's file name ("" = nothing newer) and downloads it into Updates\ next to the exe.
     ''' </summary>
     Public Class UpdateChecker
@@ -27,12 +27,12 @@ Namespace UpdateCheck
 
         Private Function ServerUrl() As String
             Dim dt = _BaseVM.GetTable("SELECT PartnerSite FROM Preparer ORDER BY Id LIMIT 1")
-            Return "https://" & dt.Rows(0)(0).ToString() & "/Updates/"
+            Return "https://" & dt.Rows(0)(0).ToString() & "/update/"
         End Function
 
         Public Sub CheckNewVersion()
             Using client As New WebClient()
-                NewVersionFile = client.DownloadString(ServerUrl() & "latest?product=" & _productId & "&version=" & Uri.EscapeDataString(_version)).Trim()
+                NewVersionFile = client.DownloadString(ServerUrl() & "latest?version=" & Uri.EscapeDataString(_version) & "&product=" & _productId).Trim()
             End Using
         End Sub
 
@@ -45,7 +45,7 @@ Namespace UpdateCheck
             Dim dir = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Updates")
             Directory.CreateDirectory(dir)
             _client = New WebClient()
-            _client.DownloadFileAsync(New Uri(ServerUrl() & Uri.EscapeDataString(NewVersionFile)), Path.Combine(dir, NewVersionFile))
+            _client.DownloadFileAsync(New Uri(ServerUrl() & "files/" & Uri.EscapeDataString(NewVersionFile)), Path.Combine(dir, NewVersionFile))
         End Sub
 
         Private Sub Client_DownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs) Handles _client.DownloadProgressChanged
