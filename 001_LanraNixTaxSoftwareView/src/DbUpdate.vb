@@ -31,7 +31,7 @@ Public Class DbUpdate
     Private Sub ProgressBar_ValueChanged(sender As Object, e As DbUpdateVm.ValueEventArgs)
         Dim valueInvoker As MethodInvoker = Sub() Me.ProgressBar1.Value = e.Value
         ' ValueChanged may be raised off the UI thread.
-        If InvokeRequired Then ProgressBar1.Invoke(valueInvoker, e) Else valueInvoker()
+        If InvokeRequired Then ProgressBar1.Invoke(valueInvoker) Else valueInvoker()
     End Sub
 
     Private Sub DbUpdate_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
