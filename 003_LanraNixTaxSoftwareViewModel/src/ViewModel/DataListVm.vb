@@ -23,7 +23,7 @@ Namespace ViewModel
             Dim caption = EnumUtil.GetEnumDescription(formType)
             If SummedForms.ContainsKey(caption) Then caption = SummedForms(caption)
             ' The 1096 screen fills its grids itself.
-            If caption <> "1096" Then _formTable = "IrsFormData" & caption.Replace("-", "")
+            If caption <> "1096" Then _formTable = FormTable(caption)
         End Sub
 
         Public ReadOnly Property Filers As List(Of FilerVm)

@@ -89,15 +89,15 @@ Namespace ViewModel
         ''' </summary>
         Public Overrides Sub Delete()
             For Each table In RecipientVM.FormTables
-                Exec("DELETE t FROM " & table & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @Id", "@Id", Id)
+                Execute("DELETE t FROM " & table & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @Id", "@Id", Id)
             Next
             For Each table In {"IrsFormData1094B", "IrsFormData1094C", "IrsFormData1096", "IrsFormDataW3", "IrsFormDataW3c", "StateCode"}
-                Exec("DELETE FROM " & table & " WHERE FilerId = @Id", "@Id", Id)
+                Execute("DELETE FROM " & table & " WHERE FilerId = @Id", "@Id", Id)
             Next
-            Exec("DELETE b FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE r.FilerId = @Id", "@Id", Id)
-            Exec("DELETE FROM Recipient WHERE FilerId = @Id", "@Id", Id)
-            Exec("DELETE FROM Filer WHERE Id = @Id", "@Id", Id)
-            Exec("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
+            Execute("DELETE b FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE r.FilerId = @Id", "@Id", Id)
+            Execute("DELETE FROM Recipient WHERE FilerId = @Id", "@Id", Id)
+            Execute("DELETE FROM Filer WHERE Id = @Id", "@Id", Id)
+            Execute("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
         End Sub
 
         ''' <summary>
