@@ -12,8 +12,9 @@ Public Class Form1099MiscTests
 
     <Fact>
     Public Sub ValidatorRefusesANegativeAmountAndAFormWithoutPayments()
-        Dim vm As New IrsForm1099miscVM(Nothing) With {.Rents = "-5"}
-        Assert.Contains("Box 1 Rents|amount", New Validation.FormValidation._1099MISCValidator().Valid(vm).Keys)
+        Dim vm As New IrsForm1099miscVM(Nothing) With {.Rents = "-5", .FederalTaxWithheld = -1D}
+        Assert.Equal({"Box 1 Rents|amount", "Box 4 Federal income tax withheld|amount"}, New Validation.FormValidation._1099MISCValidator().Valid(vm).Keys)
+        vm.FederalTaxWithheld = Nothing
         vm.Rents = ""
         Assert.Contains("Amounts|required", New Validation.FormValidation._1099MISCValidator().Valid(vm).Keys)
     End Sub
@@ -53,5 +54,35 @@ Public Class Form1099MiscTests
         Assert.Single(CType(ready.DataSource, DataTable).Rows)
         vm.PopulateNotFillRecipientsChange(payer.Id, notReady, "nobody")
         Assert.Empty(CType(notReady.DataSource, DataTable).Rows)
+    End Sub
+    <Fact>
+    Public Sub ScreenShowsPayerAndRecipientSavesReopensAndDeletes()
+        Dim payer = PayersTests.NewPayer("Screen Payer")
+        Dim recipient = PayersTests.NewRecipient(payer, "Screen")
+        Dim shown = New List(Of String)
+        Dim saved As Dictionary(Of String, String) = Nothing
+        UiThread.Run(Sub(closed)
+                         Using host As New Form, uc As New IrsForm1099miscUC With {.CurrentMDIHostVM = New MdiHostVM()}
+                             host.Controls.Add(uc)
+                             host.Show()
+                             uc.SetNewViewModel(recipient.Id, payer.Id)
+                             shown.AddRange({uc.txtFilerEntityName1.Text, uc.txtRecipientNameLast.Text, uc.txtRecipientTaxId.Text})
+                             uc.txtRents.Text = "-1"
+                             saved = uc.Save()
+                             shown.Add(saved.Count.ToString())
+                             uc.txtRents.Text = "750"
+                             saved = uc.Save()
+                             Dim trans = uc._VM.TransId
+                             uc.ResetWithoutRecipient()
+                             uc.SetViewModel(recipient.Id, payer.Id, trans)
+                             shown.Add(uc.txtRents.Text)
+                             uc.Delete()
+                             uc.SetNewViewModelByBtn(payer.Id)
+                             shown.AddRange({uc.txtFilerEntityName1.Text, uc.txtRecipientNameLast.Text})
+                         End Using
+                     End Sub)
+        Assert.Equal({"Screen Payer", "Screen", "212-45-6789", "1", "750.00", "Screen Payer", ""}, shown)
+        Assert.Empty(saved)
+        Assert.Equal(0, CInt(_BaseVM.GetTable("SELECT COUNT(*) FROM IrsFormData1099Misc WHERE RecipientId = @R", "@R", recipient.Id).Rows(0)(0)))
     End Sub
 End Class

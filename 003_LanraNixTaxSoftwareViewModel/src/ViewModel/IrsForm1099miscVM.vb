@@ -1,7 +1,7 @@
 Namespace ViewModel
     ''' <summary>
-    ''' One 1099-MISC (table IrsFormData1099Misc). Amounts are kept as typed; UpdateTaxData stores
-    ''' them as numbers.
+    ''' One 1099-MISC (table IrsFormData1099Misc). Boxes 1-3 are kept as typed, the other amounts as
+    ''' ValidationList.CheckAmtField gives them (blank = Nothing).
     ''' </summary>
     Public Class IrsForm1099miscVM
         Inherits _BaseIrsFormVM
@@ -12,24 +12,24 @@ Namespace ViewModel
         Public Property Rents As String
         Public Property Royalties As String
         Public Property OtherIncome As String
-        Public Property FederalTaxWithheld As String
-        Public Property FishingBoatProceeds As String
-        Public Property PmtMedicalAndHealthCare As String
-        Public Property NonEmployeeCompensation As String
-        Public Property PmtSubstituteInLieuOfDivOrInt As String
-        Public Property CropInsuranceProceeds As String
-        Public Property PmtExcessGoldenParachute As String
-        Public Property PmtGrossProceedsToAttorney As String
-        Public Property Section409ADeferrals As String
-        Public Property Section409AIncome As String
+        Public Property FederalTaxWithheld As Decimal?
+        Public Property FishingBoatProceeds As Decimal?
+        Public Property PmtMedicalAndHealthCare As Decimal?
+        Public Property NonEmployeeCompensation As Decimal?
+        Public Property PmtSubstituteInLieuOfDivOrInt As Decimal?
+        Public Property CropInsuranceProceeds As Decimal?
+        Public Property PmtExcessGoldenParachute As Decimal?
+        Public Property PmtGrossProceedsToAttorney As Decimal?
+        Public Property Section409ADeferrals As Decimal?
+        Public Property Section409AIncome As Decimal?
         Public Property StateCode1 As String
         Public Property StateCode2 As String
         Public Property StateId1 As String
         Public Property StateId2 As String
-        Public Property StateIncome1 As String
-        Public Property StateIncome2 As String
-        Public Property StateTaxWithheld1 As String
-        Public Property StateTaxWithheld2 As String
+        Public Property StateIncome1 As Decimal?
+        Public Property StateIncome2 As Decimal?
+        Public Property StateTaxWithheld1 As Decimal?
+        Public Property StateTaxWithheld2 As Decimal?
 
         Public ReadOnly Property F1099MiscInstruction As String
             Get

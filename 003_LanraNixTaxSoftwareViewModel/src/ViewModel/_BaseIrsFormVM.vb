@@ -90,10 +90,10 @@ Namespace ViewModel
         End Function
 
         ''' <summary>
-        ''' An amount as typed ("1,234.50") as a number; blank is no amount.
+        ''' An amount, as typed ("1,234.50") or as a number, for its column; blank is no amount.
         ''' </summary>
-        Protected Shared Function Amount(text As String) As Object
-            text = If(text, "").Replace(",", "").Trim()
+        Protected Shared Function Amount(value As Object) As Object
+            Dim text = If(value, "").ToString().Replace(",", "").Trim()
             If text = "" Then Return Nothing
             Return CDec(text)
         End Function

@@ -7,22 +7,23 @@ Namespace ViewModel.Validation.FormValidation
         Inherits BaseFormValidator
 
         Public Function Valid(vm As IrsForm1099miscVM) As Dictionary(Of String, String)
-            Dim payments As New Dictionary(Of String, String) From {
+            Dim payments As New Dictionary(Of String, Object) From {
                 {"1 Rents", vm.Rents}, {"2 Royalties", vm.Royalties}, {"3 Other income", vm.OtherIncome},
                 {"5 Fishing boat proceeds", vm.FishingBoatProceeds}, {"6 Medical and health care payments", vm.PmtMedicalAndHealthCare},
                 {"7 Nonemployee compensation", vm.NonEmployeeCompensation}, {"8 Substitute payments", vm.PmtSubstituteInLieuOfDivOrInt},
                 {"10 Crop insurance proceeds", vm.CropInsuranceProceeds}, {"13 Excess golden parachute payments", vm.PmtExcessGoldenParachute},
                 {"14 Gross proceeds paid to an attorney", vm.PmtGrossProceedsToAttorney},
                 {"15a Section 409A deferrals", vm.Section409ADeferrals}, {"15b Section 409A income", vm.Section409AIncome}}
-            Dim others As New Dictionary(Of String, String) From {
+            Dim others As New Dictionary(Of String, Object) From {
                 {"4 Federal income tax withheld", vm.FederalTaxWithheld},
                 {"16 State tax withheld (1)", vm.StateTaxWithheld1}, {"16 State tax withheld (2)", vm.StateTaxWithheld2},
                 {"18 State income (1)", vm.StateIncome1}, {"18 State income (2)", vm.StateIncome2}}
             Dim total As Decimal = 0
             For Each box In payments.Concat(others)
                 Dim value As Decimal
-                If IsBlank(box.Value) Then Continue For
-                If Not Decimal.TryParse(box.Value.Replace(",", ""), value) OrElse value < 0 Then
+                Dim text = If(box.Value, "").ToString()
+                If IsBlank(text) Then Continue For
+                If Not Decimal.TryParse(text.Replace(",", ""), value) OrElse value < 0 Then
                     AddError("Box " & box.Key & "|amount", "Box " & box.Key & ": enter a dollar amount of 0 or more.")
                 ElseIf payments.ContainsKey(box.Key) Then
                     total += value
