@@ -88,14 +88,11 @@ Namespace ViewModel
         ''' Deletes the payer with all its recipients, their forms, its summary forms and state ids.
         ''' </summary>
         Public Overrides Sub Delete()
-            For Each table In RecipientVM.FormTables
-                Execute("DELETE t FROM " & table & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @Id", "@Id", Id)
-            Next
+            DBUtils.ExecuteNonQuery(ConnectionString, CommandType.StoredProcedure, "DeleteAllFormsByFiler",
+                                    {New Data.SqlClient.SqlParameter("@FilerId", Id), New Data.SqlClient.SqlParameter("@IsDelete", "1")})
             For Each table In {"IrsFormData1094B", "IrsFormData1094C", "IrsFormData1096", "IrsFormDataW3", "IrsFormDataW3c", "StateCode"}
                 Execute("DELETE FROM " & table & " WHERE FilerId = @Id", "@Id", Id)
             Next
-            Execute("DELETE b FROM BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id WHERE r.FilerId = @Id", "@Id", Id)
-            Execute("DELETE FROM Recipient WHERE FilerId = @Id", "@Id", Id)
             Execute("DELETE FROM Filer WHERE Id = @Id", "@Id", Id)
             Execute("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
         End Sub
