@@ -106,4 +106,73 @@ Public Class PayersTests
                      End Sub)
         Assert.Equal(1, recipients)
     End Sub
+    <Fact>
+    Public Sub StateIdDialogSavesUpdatesAndDeletesAStateId()
+        Dim payer = NewPayer("Dialog State Payer")
+        Dim rows As New List(Of Integer)
+        UiThread.Run(Sub(closed)
+                         Using dialog As New StateId(payer.Id)
+                             dialog.Show()
+                             dialog.cboState.ValueMember = "StateOrProvinceCode"
+                             dialog.cboState.DisplayMember = "StateOrProvinceCode"
+                             dialog.cboState.DataSource = DBUtils.ExecuteDataset(_BaseVM.ConnectionString, CommandType.StoredProcedure, "GetUsStateCodeList").Tables(0)
+                             dialog.cboState.SelectedValue = "NY"
+                             dialog.txtStateId.Text = "NY-1"
+                             dialog.BtSave.PerformClick()
+                             dialog.txtStateId.Text = "NY-2"
+                             dialog.BtSave.PerformClick()
+                             rows.Add(dialog.GrideList.Rows.Count)
+                             dialog.btDelete.PerformClick()
+                             rows.Add(dialog.GrideList.Rows.Count)
+                         End Using
+                     End Sub)
+        Assert.Equal({1, 0}, rows)
+    End Sub
+    <Fact>
+    Public Sub FilerDialogSavesANewRecipientAndItsAlternateNameAndMailAddress()
+        Dim payer = NewPayer("Dialog Recipient Payer")
+        UiThread.Run(Sub(closed)
+                         Dim dialog As New Filer(New MdiHostVM(), payer, Nothing, Filer.EntityTypeEnum.Recipient)
+                         dialog.Show()
+                         dialog.optSSN.Checked = True
+                         dialog.txtTaxId.Text = "212-45-6789"
+                         dialog.txtRecipientNameFirst.Text = "Cy"
+                         dialog.txtRecipientNameLast.Text = "Dialog"
+                         dialog.txtAddressLine1.Text = "3 Elm St"
+                         dialog.txtCity.Text = "Utica"
+                         dialog.cboCountry.SelectedValue = "US"
+                         dialog.cboStateOrProvince.SelectedValue = "NY"
+                         dialog.txtPostalCode.Text = "13501"
+                         dialog.txtEmail.Text = "cy@example.com"
+                         dialog.btnSave.PerformClick()
+                         dialog.Dispose()
+                     End Sub)
+        Dim saved = RecipientVM.GetRecipients(New MdiHostVM(), payer).Single()
+        Assert.Equal({"Cy", "Dialog", "NY", "US", "cy@example.com", "212-45-6789 Cy Dialog"},
+                     {saved.PersonNameFirst, saved.PersonNameLast, saved.EntityAddress.StateOrProvince, saved.EntityAddress.CountryCode, saved.Email, saved.Description})
+    End Sub
+    <Fact>
+    Public Sub FilerDialogRefusesAPayerWithoutNameThenSavesIt()
+        Dim shown As New List(Of String)
+        Dim dialogs = UiThread.Run(Sub(closed)
+                                       Dim dialog As New Filer(New MdiHostVM(), Nothing, Nothing, Filer.EntityTypeEnum.Filer)
+                                       dialog.Show()
+                                       shown.Add(dialog.Text)
+                                       dialog.optEIN.Checked = True
+                                       dialog.txtTaxId.Text = "98-7654321"
+                                       dialog.txtAddressLine1.Text = "9 Pine St"
+                                       dialog.txtCity.Text = "Buffalo"
+                                       dialog.cboCountry.SelectedValue = "US"
+                                       dialog.cboStateOrProvince.SelectedValue = "NY"
+                                       dialog.txtPostalCode.Text = "14201"
+                                       dialog.btnSave.PerformClick()
+                                       shown.Add(closed.Count.ToString())
+                                       dialog.txtFilerName1.Text = "Dialog Payer Inc"
+                                       dialog.btnSave.PerformClick()
+                                       dialog.Dispose()
+                                   End Sub)
+        Assert.Equal({"New Payer/Company", "1"}, shown)
+        Dim saved = FilerVm.GetFilers(New MdiHostVM()).Single(Function(f) f.EntityName1 = "Dialog Payer Inc")
+        Assert.Equal("98-7654321", saved.TaxId)
+    End Sub
 End Class
