@@ -91,10 +91,10 @@ Namespace ViewModel
             DBUtils.ExecuteNonQuery(ConnectionString, CommandType.StoredProcedure, "DeleteAllFormsByFiler",
                                     {New Data.SqlClient.SqlParameter("@FilerId", Id), New Data.SqlClient.SqlParameter("@IsDelete", "1")})
             For Each table In {"IrsFormData1094B", "IrsFormData1094C", "IrsFormData1096", "IrsFormDataW3", "IrsFormDataW3c", "StateCode"}
-                Execute("DELETE FROM " & table & " WHERE FilerId = @Id", "@Id", Id)
+                Exec("DELETE FROM " & table & " WHERE FilerId = @Id", "@Id", Id)
             Next
-            Execute("DELETE FROM Filer WHERE Id = @Id", "@Id", Id)
-            Execute("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
+            Exec("DELETE FROM Filer WHERE Id = @Id", "@Id", Id)
+            Exec("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
         End Sub
 
         ''' <summary>

@@ -100,10 +100,10 @@ Namespace ViewModel
         ''' </summary>
         Public Overrides Sub Delete()
             For Each table In FormTables
-                Execute("DELETE FROM " & table & " WHERE RecipientId = @Id", "@Id", Id)
+                Exec("DELETE FROM " & table & " WHERE RecipientId = @Id", "@Id", Id)
             Next
-            Execute("DELETE FROM Recipient WHERE Id = @Id", "@Id", Id)
-            Execute("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
+            Exec("DELETE FROM Recipient WHERE Id = @Id", "@Id", Id)
+            Exec("DELETE FROM BusinessEntity WHERE Id = @Id", "@Id", BusinessEntityId)
         End Sub
     End Class
 End Namespace

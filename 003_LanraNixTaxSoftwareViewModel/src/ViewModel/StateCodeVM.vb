@@ -32,17 +32,17 @@ Namespace ViewModel
         End Function
 
         Public Sub SaveStateCode()
-            Execute("INSERT INTO StateCode (FilerId, StateCode, StateID) VALUES (@FilerId, @StateCode, @StateID)",
+            Exec("INSERT INTO StateCode (FilerId, StateCode, StateID) VALUES (@FilerId, @StateCode, @StateID)",
                  "@FilerId", Filerld, "@StateCode", StateCode, "@StateID", StateID)
         End Sub
 
         Public Sub UpdateStateCode()
-            Execute("UPDATE StateCode SET StateID = @StateID WHERE FilerId = @FilerId AND StateCode = @StateCode",
+            Exec("UPDATE StateCode SET StateID = @StateID WHERE FilerId = @FilerId AND StateCode = @StateCode",
                  "@FilerId", Filerld, "@StateCode", StateCode, "@StateID", StateID)
         End Sub
 
         Public Sub Delete()
-            Execute("DELETE FROM StateCode WHERE Id = @Id", "@Id", SId)
+            Exec("DELETE FROM StateCode WHERE Id = @Id", "@Id", SId)
         End Sub
 
         ''' <summary>
@@ -51,7 +51,7 @@ Namespace ViewModel
         Public Sub UpdateStateIdTaxForms()
             For i = 0 To StateColumns.GetUpperBound(0)
                 For slot = 1 To 2
-                    Execute(String.Format("UPDATE {0} t JOIN Recipient r ON r.Id = t.RecipientId SET t.{2}{3} = @StateID WHERE r.FilerId = @FilerId AND t.{1}{3} = @StateCode",
+                    Exec(String.Format("UPDATE {0} t JOIN Recipient r ON r.Id = t.RecipientId SET t.{2}{3} = @StateID WHERE r.FilerId = @FilerId AND t.{1}{3} = @StateCode",
                                        StateColumns(i, 0), StateColumns(i, 1), StateColumns(i, 2), slot),
                          "@FilerId", Filerld, "@StateCode", StateCode, "@StateID", StateID)
                 Next
