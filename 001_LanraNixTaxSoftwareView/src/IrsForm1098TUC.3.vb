@@ -62,7 +62,6 @@ Partial Public Class IrsForm1098TUC
 
             txtFilerPhone.Text = _VM.CurrRecipientVm.ParentFilerVm.Phone.Number.ToString
 
-            chkIsSsnRecipient.Text = _VM.CurrRecipientVm.ParentFilerVm.IsTaxIdSsn
             ' Id was already set from the "Id" column above. This later assignment from "filerId"
             ' is the value that stays. CInt throws if the column is empty or not numeric.
             _VM.CurrRecipientVm.ParentFilerVm.Id = CInt(_BaseIrsFormVM.DtFiler.Rows(0)("filerId").ToString())

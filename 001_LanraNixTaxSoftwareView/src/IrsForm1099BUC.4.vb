@@ -326,6 +326,7 @@ Partial Public Class IrsForm1099BUC
     ''' Loads the payer, blanks the recipient and tax fields, and shows gray date placeholders.
     ''' </summary>
     Public Sub SetNewViewModelByBtn(ByRef filer As Integer)
+        payerId = filer
         Me._VM.RetrievePayerData(filer)
         Me.FillPayerData()
         ResetOnlyRecipientData()

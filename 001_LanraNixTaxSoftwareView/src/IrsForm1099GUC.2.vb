@@ -24,7 +24,7 @@ Partial Public Class IrsForm1099GUC
             _VM.CurrRecipientVm.ParentFilerVm.TaxId = DataEncryption.Decrypt(_VM.DtFiler.Rows(0).Item("TaxId").ToString())
             _VM.CurrRecipientVm.ParentFilerVm.EntityName1 = _VM.DtFiler.Rows(0).Item("EntityName1").ToString()
             _VM.CurrRecipientVm.ParentFilerVm.EntityName2 = _VM.DtFiler.Rows(0).Item("EntityName2").ToString()
-            txtFilerPhone.Text = _VM.CurrRecipientVm.ParentFilerVm.TaxId
+            txtFederalNum.Text = _VM.CurrRecipientVm.ParentFilerVm.TaxId
             txtFilerName.Text = _VM.CurrRecipientVm.ParentFilerVm.EntityName1 + " " + _VM.CurrRecipientVm.ParentFilerVm.EntityName2
 
             If (_VM.CurrRecipientVm.ParentFilerVm.EntityAddress Is Nothing) Then
@@ -54,7 +54,7 @@ Partial Public Class IrsForm1099GUC
                 _VM.CurrRecipientVm.ParentFilerVm.Phone = New PhoneNumberVM
             End If
             _VM.CurrRecipientVm.ParentFilerVm.Phone.Number = _VM.DtFiler.Rows(0).Item("Phone").ToString()
-            txtFederalNum.Text = _VM.CurrRecipientVm.ParentFilerVm.Phone.Number
+            txtFilerPhone.Text = _VM.CurrRecipientVm.ParentFilerVm.Phone.Number
             _VM.CurrRecipientVm.ParentFilerVm.KindOfPayer = _VM.DtFiler.Rows(0).Item("CompKindOfPayer").ToString()
             _VM.CurrRecipientVm.ParentFilerVm.KindOfEmployer = _VM.DtFiler.Rows(0).Item("CompKindOfEmployer").ToString()
             _VM.CurrRecipientVm.ParentFilerVm.Id = _VM.DtFiler.Rows(0).Item("filerId").ToString()

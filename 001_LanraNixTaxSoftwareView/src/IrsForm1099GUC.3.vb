@@ -175,7 +175,7 @@ Partial Public Class IrsForm1099GUC
                 Me.Enabled = False
             End If
             filerSearch.checkSave = "return"
-            Dim reList As List(Of String) = filerSearch.SaveData()
+            Dim reList As Dictionary(Of String, String) = filerSearch.SaveData()
             ' A non-empty list from SaveData ends the handler without selecting a recipient.
             If reList.Count > 0 Then
                 Return
@@ -265,6 +265,7 @@ Partial Public Class IrsForm1099GUC
     ''' re-enables the control that the recipient search disabled.
     ''' </summary>
     Public Sub SetNewViewModelByBtn(ByRef filer As Integer)
+        payerId = filer
         Me._VM.RetrievePayerData(filer)
         FillPayerData()
         ResetOnlyRecipientData()
@@ -284,7 +285,7 @@ Partial Public Class IrsForm1099GUC
             _VM.CurrRecipientVm.ParentFilerVm.EntityName2 = _BaseIrsFormVM.DtFiler.Rows(0)("EntityName2").ToString
 
 
-            txtTaxpayerNo.Text = _VM.CurrRecipientVm.ParentFilerVm.TaxId
+            txtFederalNum.Text = _VM.CurrRecipientVm.ParentFilerVm.TaxId
             txtFilerName.Text = _VM.CurrRecipientVm.ParentFilerVm.EntityName1 & " " & _VM.CurrRecipientVm.ParentFilerVm.EntityName2
 
             If _VM.CurrRecipientVm.ParentFilerVm.EntityAddress Is Nothing Then _VM.CurrRecipientVm.ParentFilerVm.EntityAddress = New AddressInfo()

@@ -96,10 +96,10 @@ Partial Public Class IrsForm1099LtcUC
         If DtpCertified.Text = "MM/DD/YYYY" Then
             _VM.DateCertified = ""
         End If
-        ' A corrected form with a zero gross or death benefit amount is saved without running the
+        ' A corrected form with zero gross and death benefit amounts is saved without running the
         ' validator, and bChange stays set on this path.
         If chkIsCorrected.Checked = True Then
-            If (CheckAmtZero(txtAmtGrossBenefits.Text) = True Or CheckAmtZero(txtAmtDeathBenefits.Text) = True) Then
+            If (CheckAmtZero(txtAmtGrossBenefits.Text) = True AndAlso CheckAmtZero(txtAmtDeathBenefits.Text) = True) Then
                 Return _VM.UpdateTaxData()
             End If
         End If

@@ -200,7 +200,7 @@ Partial Public Class IrsForm1099LtcUC
             Me._VM.CurrRecipientVm.ParentFilerVm.EntityName2 = _BaseIrsFormVM.DtFiler.Rows(0)("EntityName2").ToString()
 
 
-            Me.txtFederalNum.Text = Me._VM.CurrRecipientVm.ParentFilerVm.TaxId
+            Me.txtTaxpayerNo.Text = Me._VM.CurrRecipientVm.ParentFilerVm.TaxId
             Me.txtFilerName.Text = Me._VM.CurrRecipientVm.ParentFilerVm.EntityName1 & " " & Me._VM.CurrRecipientVm.ParentFilerVm.EntityName2
 
             If Me._VM.CurrRecipientVm.ParentFilerVm.EntityAddress Is Nothing Then

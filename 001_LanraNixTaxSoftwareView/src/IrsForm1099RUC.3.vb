@@ -248,7 +248,7 @@ Partial Public Class IrsForm1099RUC
             End If
             ' SaveData runs whether the dialog was cancelled or not.
             fdo.checkSave = "return"
-            Dim lbre As List(Of String) = fdo.SaveData()
+            Dim lbre As Dictionary(Of String, String) = fdo.SaveData()
             ' An empty list from SaveData selects the first not-ready row and loads that
             ' recipient. Cell 0 holds the recipient id, and CurrentCell uses column 1, so the grid
             ' needs at least two columns.
@@ -319,6 +319,7 @@ txtFilerPhone.Click, txtFederalNum.Click
     ''' bChange is set False and the panel is re-enabled last.
     ''' </summary>
     Public Sub SetNewViewModelByBtn(ByRef filer As Integer)
+        payerId = filer
         _VM.RetrievePayerData(filer)
         FillPayerData()
         ResetOnlyRecipientData()

@@ -62,6 +62,8 @@ Partial Public Class IrsForm1099RUC
     ''' </summary>
     Public bChange As Boolean = False
     Private payerId As Integer
+    Dim ReadyFillNum As Int32
+    Dim FillNum As Int32
     Public _VM As IrsForm1099RVM = New IrsForm1099RVM(_CurrentRecipientVM)
 #End Region
 

@@ -253,6 +253,7 @@ Partial Public Class IrsForm1099divUC
     ''' filer is never assigned here, so the caller's variable keeps its value.
     ''' </summary>
     Public Sub SetNewViewModelByBtn(ByRef filer As Integer)
+        payerId = filer
         _VM.RetrievePayerData(filer)
         FillPayerData()
         ResetOnlyRecipientData()

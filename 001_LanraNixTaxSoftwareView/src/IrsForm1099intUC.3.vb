@@ -284,6 +284,7 @@ Partial Public Class IrsForm1099intUC
     ''' Recipient_Click disabled it.
     ''' </summary>
     Public Sub SetNewViewModelByBtn(ByRef filer As Integer)
+        payerId = filer
 
         Me._VM.RetrievePayerData(filer)
         FillPayerData()

@@ -332,6 +332,7 @@ Partial Public Class IrsForm1099oidUC
     ''' filer is only read here, never assigned.
     ''' </summary>
     Public Sub SetNewViewModelByBtn(ByRef filer As Int32)
+        payerId = filer
         _VM.RetrievePayerData(filer)
         FillPayerData()
         ResetOnlyRecipientData()

@@ -142,9 +142,8 @@ Partial Public Class IrsForm5498UC
 
             Else
 
-                ' With two or more characters, the check passes when two letters A to G appear
-                ' next to each other anywhere in the text.
-                If System.Text.RegularExpressions.Regex.IsMatch(txtCodeAsset.Text, "([a-g]|[A-G])([a-g]|[A-G])") = False Then
+                ' With two or more characters, the check passes only for two letters A to G.
+                If System.Text.RegularExpressions.Regex.IsMatch(txtCodeAsset.Text, "^([a-g]|[A-G])([a-g]|[A-G])$") = False Then
                     MsgBox("Code H cannot be present with any other codes.",, "5498")
                     txtCodeAsset.Focus()
                 End If

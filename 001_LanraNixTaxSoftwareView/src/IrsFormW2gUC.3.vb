@@ -54,6 +54,7 @@ Partial Public Class IrsFormW2gUC
     ''' missing. bChange is cleared only after all fills so the form starts unchanged.
     ''' </summary>
     Public Sub SetViewModel(ByRef currentRecipient As Integer, ByRef filer As Integer, ByRef trans As String)
+        payerId = filer
         _VM.RetrievePayerData(filer)
         _VM.RetrieveTaxData(currentRecipient, filer, trans)
         ResetTaxData()
@@ -240,6 +241,7 @@ Partial Public Class IrsFormW2gUC
     End Sub
 
     Public Sub SetNewViewModelByBtn(ByRef filer As Integer)
+        payerId = filer
         _VM.RetrievePayerData(filer)
         FillPayerData()
         ResetOnlyRecipientData()

@@ -51,7 +51,7 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
             ' "return" and SaveData is called again, and an empty message list counts as
             ' success.
             myfiler.checkSave = "return"
-            Dim messagelist As List(Of String) = myfiler.SaveData()
+            Dim messagelist As Dictionary(Of String, String) = myfiler.SaveData()
             If messagelist.Count = 0 Then
                 objbutton.CollectingRecipients()
 
@@ -130,6 +130,7 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
     ''' flag is reset, and the panel is enabled.
     ''' </summary>
     Public Sub SetNewViewModelByBtn(ByRef filer As Integer)
+        payerId = filer
         _VM.RetrievePayerData(filer)
         FillPayerData()
         ResetOnlyRecipientData()

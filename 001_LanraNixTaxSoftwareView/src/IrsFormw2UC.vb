@@ -50,6 +50,7 @@ Partial Public Class IrsFormw2UC
     Public WithEvents Label4 As System.Windows.Forms.Label
 
     Public WithEvents lblInstruction As Label
+    Public WithEvents lblFormYear As Label
 
     Public WithEvents Label44 As System.Windows.Forms.Label
 

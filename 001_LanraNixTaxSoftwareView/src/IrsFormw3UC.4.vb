@@ -102,7 +102,7 @@ Partial Public Class IrsFormw3UC
             If errors.Count = 0 Then
                 ' Data is written and the unsaved flag cleared only when validation returns no
                 ' errors. A non-empty dictionary means nothing was stored.
-                Vm.UpdateTaxData()
+                errors = Vm.UpdateTaxData()
                 BChange = False
             End If
         End If
@@ -351,9 +351,8 @@ Partial Public Class IrsFormw3UC
 
     Private Sub txtPhone_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPhoneNum.KeyPress, txtFaxNum.KeyPress
 
-        ' Swallows any character that is neither a digit nor one of the two listed key codes.
-        If Char.IsNumber(e.KeyChar) = False AndAlso e.KeyChar <> ChrW(Keys.Back) _
-            AndAlso e.KeyChar <> ChrW(Keys.Delete) Then
+        ' Swallows any character that is neither a digit nor Backspace.
+        If Char.IsNumber(e.KeyChar) = False AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub

@@ -276,7 +276,6 @@ Partial Public Class IrsForm1098TUC
 
             txtFilerPhone.Text = _VM.CurrRecipientVm.ParentFilerVm.Phone.Number.ToString()
 
-            chkIsSsnRecipient.Text = If(_VM.CurrRecipientVm.ParentFilerVm.IsTaxIdSsn, 1, 0)
             ' The final Id comes from the filerId column and replaces the value taken from the Id
             ' column above. BusinessEntityId keeps the Id column value.
             _VM.CurrRecipientVm.ParentFilerVm.Id = _BaseIrsFormVM.DtFiler.Rows(0).Item("filerId").ToString()

@@ -1,0 +1,28 @@
+''' <summary>
+''' Places the boxes of a form control that has no drawn layout: four columns, each box under
+''' a caption label.
+''' </summary>
+Friend Module PlainLayout
+
+    Public Sub Arrange(ByVal host As Control, ByVal ParamArray items() As Object)
+        host.SuspendLayout()
+        If TypeOf host Is ScrollableControl Then CType(host, ScrollableControl).AutoScroll = True
+        For i As Integer = 0 To items.Length - 1 Step 2
+            Dim ctl As Control = items(i)
+            Dim x As Integer = 6 + ((i \ 2) Mod 4) * 218
+            Dim y As Integer = 4 + ((i \ 2) \ 4) * 40
+            If TypeOf ctl Is Label Then
+                If ctl.Text = "" Then ctl.Text = items(i + 1)
+                ctl.AutoSize = True
+                ctl.Location = New Point(x, y + 14)
+            Else
+                host.Controls.Add(New Label With {.Text = items(i + 1), .AutoSize = True, .Location = New Point(x, y)})
+                ctl.Location = New Point(x, y + 15)
+                If TypeOf ctl Is CheckBox Then ctl.Size = New Size(20, 20) Else ctl.Width = 208
+            End If
+            host.Controls.Add(ctl)
+        Next
+        host.ResumeLayout(False)
+    End Sub
+
+End Module
