@@ -55,6 +55,8 @@ Partial Public Class IrsForm1099GUC
     '<---Prior Year Change--->
     Public bChange As Boolean = False
     Dim payerId As Integer
+    Dim ReadyFillNum As Int32
+    Dim FillNum As Int32
     ''' <summary>
     ''' Field initializers run when the control is constructed, before any recipient is set, so
     ''' _CurrentRecipientVM is still Nothing when it is passed here.

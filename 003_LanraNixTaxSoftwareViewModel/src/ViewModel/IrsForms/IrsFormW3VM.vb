@@ -1,6 +1,3 @@
-Imports System.Configuration
-Imports System.Data.SqlClient
-
 Namespace ViewModel
 
     ''' <summary>
@@ -18,10 +15,9 @@ Namespace ViewModel
         Private _notEfile As Integer
 
         Public Sub New(ByVal recipientVm As RecipientVM)
-            CurrRecipientVm = recipientVm
+            MyBase.New(recipientVm)
         End Sub
 
-        Public Property Id As Integer
         Public Property ControlNo As String
         Public Property IsThirdPartySickPay As Boolean
         Public Property KindOfPayer As String
@@ -59,16 +55,6 @@ Namespace ViewModel
             End Get
         End Property
 
-        Private Shared ReadOnly Property ConnectionString As String
-            Get
-                Return ConfigurationManager.ConnectionStrings("TaxSoftwareConnection").ToString
-            End Get
-        End Property
-
-        Private Function Params(ByVal ParamArray more() As SqlParameter) As SqlParameter()
-            Return {New SqlParameter("@FilerId", _filerId), New SqlParameter("@NotEfile", _notEfile)}.Concat(more).ToArray()
-        End Function
-
         ''' <summary>
         ''' Fills DtTax with one row: the sums of the payer's W-2s for the filing method (of one
         ''' state and state ID when stateCode is given) and the saved W-3 boxes.
@@ -89,8 +75,7 @@ Namespace ViewModel
                 " FROM (SELECT COUNT(*) AS W2Num" & amounts & ", SUM(0" & codeAmt & ") AS SumCodeAmt, COALESCE(SUM(0" & hasCode & "), 0) AS HasCode" & W2Filter &
                 " AND (@StateCode = '' OR (w.StateCode1 = @StateCode AND w.StateId1 = @StateId) OR (w.StateCode2 = @StateCode AND w.StateId2 = @StateId))) s" &
                 " LEFT JOIN IrsFormDataW3 t ON t.FilerId = @FilerId AND t.FILING = @Filing"
-            DtTax = DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, sql, Params(New SqlParameter("@StateCode", If(stateCode, "")),
-                                           New SqlParameter("@StateId", If(stateId, "")), New SqlParameter("@Filing", CStr(notEfile)))).Tables(0)
+            DtTax = GetTable(sql, "@FilerId", filerId, "@NotEfile", notEfile, "@StateCode", If(stateCode, ""), "@StateId", If(stateId, ""), "@Filing", CStr(notEfile))
         End Sub
 
         ''' <summary>
@@ -107,7 +92,7 @@ Namespace ViewModel
             Next
             Dim sql As String = "SELECT 0 AS Id, StateCode, StateId, SUM(SI) AS StateIncomeTotal, SUM(SW) AS StateWagesTotal, SUM(LW) AS LocalWagesTotal," &
                 " SUM(LI) AS LocalincomeTotal FROM (" & String.Join(" UNION ALL ", slots) & ") s WHERE StateCode <> '' GROUP BY StateCode, StateId ORDER BY StateCode"
-            dtTaxStates = DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, sql, Params()).Tables(0)
+            dtTaxStates = GetTable(sql, "@FilerId", filerId, "@NotEfile", notEfile)
             dtTaxStates.Columns("Id").ReadOnly = False
             For i As Integer = 0 To dtTaxStates.Rows.Count - 1
                 dtTaxStates.Rows(i)("Id") = i + 1
@@ -124,32 +109,22 @@ Namespace ViewModel
         ''' kind of payer and employer on the payer itself, where the screen reads them back.
         ''' </summary>
         Public Overrides Function UpdateTaxData() As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             Dim amount = Function(text As String) If(String.IsNullOrEmpty(If(text, "").Replace(",", "").Trim()), CObj(DBNull.Value), CDec(text.Replace(",", "")))
             Dim values As New Dictionary(Of String, Object) From {
                 {"ControlNo", ControlNo}, {"Establishment", Establishment}, {"IsSickPay", IsThirdPartySickPay}, {"ThirdPartySickPay", ThirdPartySickPay},
                 {"AmtThirdPartyIncomeTax", amount(IncomeBySickPay)}, {"OtherEIN", OtherEIN}, {"OfficeOnly", OfficeOnly}, {"StateCode", StateCode},
                 {"StateWages", amount(StateWages)}, {"StateIncome", amount(StateIncome)}, {"LocalWages", amount(LocalWages)}, {"LocalIncome", amount(LocalIncome)},
                 {"TotalFormCount", If(IsNumeric(TotalW2), CInt(TotalW2), 0)}, {"FilerId", _filerId}, {"FILING", CStr(_notEfile)}}
-            Dim pars As List(Of SqlParameter) = values.Select(Function(v) New SqlParameter("@" & v.Key, If(v.Value, ""))).ToList()
-            Dim sql As String
-            If Id > 0 Then
-                sql = "UPDATE IrsFormDataW3 SET " & String.Join(", ", values.Keys.Select(Function(k) k & " = @" & k)) & " WHERE Id = @Id"
-                pars.Add(New SqlParameter("@Id", Id))
-            Else
-                sql = "INSERT INTO IrsFormDataW3 (" & String.Join(", ", values.Keys) & ") VALUES (@" & String.Join(", @", values.Keys) & ")"
-            End If
-            pars.AddRange({New SqlParameter("@ContactPerson", If(ContactPerson, "")), New SqlParameter("@PhoneNum", If(PhoneNum, "")),
-                           New SqlParameter("@FaxNum", If(FaxNum, "")), New SqlParameter("@Email", If(Email, "")),
-                           New SqlParameter("@KindOfPayer", If(KindOfPayer, "")), New SqlParameter("@KindOfEmployer", If(KindOfEmployer, ""))})
-            sql &= "; UPDATE BusinessEntity b JOIN Filer f ON f.FilerEntityId = b.Id SET b.CompContactName = @ContactPerson, b.Phone = @PhoneNum," &
-                " b.Fax = @FaxNum, b.CompContactEmail = @Email, b.CompKindOfPayer = @KindOfPayer, b.CompKindOfEmployer = @KindOfEmployer WHERE f.Id = @FilerId"
             Try
-                DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text, sql, pars.ToArray())
+                Id = SaveRow("IrsFormDataW3", Id, values)
+                Exec("UPDATE BusinessEntity b JOIN Filer f ON f.FilerEntityId = b.Id SET b.CompContactName = @ContactPerson, b.Phone = @PhoneNum, b.Fax = @FaxNum," &
+                     " b.CompContactEmail = @Email, b.CompKindOfPayer = @KindOfPayer, b.CompKindOfEmployer = @KindOfEmployer WHERE f.Id = @FilerId",
+                     "@ContactPerson", ContactPerson, "@PhoneNum", PhoneNum, "@FaxNum", FaxNum, "@Email", Email,
+                     "@KindOfPayer", KindOfPayer, "@KindOfEmployer", KindOfEmployer, "@FilerId", _filerId)
             Catch ex As Exception
-                errors.Add("Database", ex.Message)
+                Return New Dictionary(Of String, String) From {{"Database", ex.Message}}
             End Try
-            Return errors
+            Return New Dictionary(Of String, String)
         End Function
 
     End Class

@@ -1,14 +1,11 @@
-Imports System.Configuration
-Imports System.Data.SqlClient
 Imports System.Reflection
 
 Namespace ViewModel
 
     ''' <summary>
-    ''' A form view model whose data is one row of the table named after the Model entity TEntity,
-    ''' found by its ClientId (the TransId). A column takes the value of the view model property of
-    ''' the same name, of that name without "Amt", or of the property Renames names for it
-    ''' ("Column=Property,...").
+    ''' A form view model whose table is named after the Model entity TEntity. On save a column
+    ''' takes the value of the view model property of the same name, of that name without "Amt",
+    ''' or of the property Renames names for it ("Column=Property,...").
     ''' </summary>
     Public MustInherit Class _BaseIrsFormDataVM(Of TEntity)
         Inherits _BaseIrsFormVM
@@ -22,12 +19,14 @@ Namespace ViewModel
             GetType(TEntity).GetProperties().Select(Function(p) p.Name).Where(Function(n) Not _keptColumns.Contains(n)).ToArray()
 
         Public Sub New(ByVal recipientVm As RecipientVM)
-            CurrRecipientVm = recipientVm
+            MyBase.New(recipientVm)
         End Sub
 
-        Public Property IsVoid As Boolean
-        Public Property IsCorrected As Boolean
-        Public Property AccountNumber As String
+        Protected Overrides ReadOnly Property TaxTable As String
+            Get
+                Return GetType(TEntity).Name
+            End Get
+        End Property
 
         Protected Overridable ReadOnly Property Renames As String
             Get
@@ -41,76 +40,36 @@ Namespace ViewModel
             End Get
         End Property
 
-        Protected Shared ReadOnly Property ConnectionString As String
-            Get
-                Return ConfigurationManager.ConnectionStrings("TaxSoftwareConnection").ToString
-            End Get
-        End Property
-
-        Private Shared ReadOnly Property Table As String
-            Get
-                Return GetType(TEntity).Name
-            End Get
-        End Property
-
-        ''' <summary>
-        ''' Fills DtTax with the recipient and adds the form row's columns to its first row.
-        ''' </summary>
-        Public Overrides Sub RetrieveTaxData(ByVal recipientId As Integer, ByVal filerId As Integer, ByVal transId As String)
-            RetrieveRecipientData(recipientId, filerId)
-            Dim form As DataTable = DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, "SELECT * FROM " & Table & " WHERE ClientId = @ClientId",
-                                                           {New SqlParameter("@ClientId", transId)}).Tables(0)
-            If form.Rows.Count = 0 OrElse DtTax.Rows.Count = 0 Then Return
-            For Each col As DataColumn In form.Columns
-                If col.ColumnName = "Id" OrElse col.ColumnName = "RecipientId" Then Continue For
-                If Not DtTax.Columns.Contains(col.ColumnName) Then DtTax.Columns.Add(col.ColumnName, col.DataType)
-                DtTax.Rows(0)(col.ColumnName) = form.Rows(0)(col)
-            Next
-        End Sub
-
         ''' <summary>
         ''' Writes the form: a new row when TransId is empty, else the row with that ClientId.
         ''' Returns the errors, none when saved.
         ''' </summary>
         Public Overrides Function UpdateTaxData() As Dictionary(Of String, String)
-            Dim cols As New List(Of String)
-            Dim pars As New List(Of SqlParameter)
-            For Each p As PropertyInfo In GetType(TEntity).GetProperties()
-                If Not ColumnNames.Contains(p.Name) Then Continue For
+            Dim values As New Dictionary(Of String, Object)
+            For Each p As PropertyInfo In GetType(TEntity).GetProperties().Where(Function(x) ColumnNames.Contains(x.Name))
                 Dim found As Boolean
                 Dim value As Object = BoxValue(p.Name, found)
-                If Not found Then Continue For
-                cols.Add(p.Name)
-                pars.Add(New SqlParameter("@" & p.Name, ToDbValue(value, p.PropertyType)))
+                If found Then values(p.Name) = ToDbValue(value, p.PropertyType)
             Next
-            Dim sql As String
-            If String.IsNullOrEmpty(TransId) Then
-                Dim fixedValues As New Dictionary(Of String, Object) From {
-                    {"RecipientId", RecipientId}, {"TaxYear", _BaseVM.SoftwareTaxYear}, {"YEAR", _BaseVM.SoftwareTaxYear},
-                    {"ClientId", Guid.NewGuid().ToString("N").Substring(0, 16)}, {"IsFinished", "True"}, {"IsPrinted", False}, {"IsEFile", False}}
-                For Each fixedValue In fixedValues
-                    If GetType(TEntity).GetProperty(fixedValue.Key) Is Nothing Then Continue For
-                    cols.Add(fixedValue.Key)
-                    pars.Add(New SqlParameter("@" & fixedValue.Key, fixedValue.Value))
-                Next
-                sql = "INSERT INTO " & Table & " (" & String.Join(", ", cols) & ") VALUES (@" & String.Join(", @", cols) & ")"
-            Else
-                sql = "UPDATE " & Table & " SET " & String.Join(", ", cols.Select(Function(c) c & " = @" & c)) & " WHERE ClientId = @TransId"
-                pars.Add(New SqlParameter("@TransId", TransId))
-            End If
-            Dim errors As New Dictionary(Of String, String)
             Try
-                DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text, sql, pars.ToArray())
+                If String.IsNullOrEmpty(TransId) Then
+                    Dim newRow As New Dictionary(Of String, Object) From {
+                        {"RecipientId", RecipientId}, {"TaxYear", SoftwareTaxYear}, {"YEAR", SoftwareTaxYear},
+                        {"ClientId", Guid.NewGuid().ToString("N").Substring(0, 12).ToUpper()}, {"IsFinished", "True"}, {"IsPrinted", False}, {"IsEFile", False}}
+                    For Each column In newRow.Where(Function(c) GetType(TEntity).GetProperty(c.Key) IsNot Nothing)
+                        values(column.Key) = column.Value
+                    Next
+                    Id = 0
+                Else
+                    Id = CInt(GetTable("SELECT Id FROM " & TaxTable & " WHERE ClientId = @ClientId", "@ClientId", TransId).Rows(0)(0))
+                End If
+                Id = SaveRow(TaxTable, Id, values)
+                If values.ContainsKey("ClientId") Then TransId = CStr(values("ClientId"))
             Catch ex As Exception
-                errors.Add("Database", ex.Message)
+                Return New Dictionary(Of String, String) From {{"Database", ex.Message}}
             End Try
-            Return errors
+            Return New Dictionary(Of String, String)
         End Function
-
-        Public Overrides Sub Delete()
-            DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text, "DELETE FROM " & Table & " WHERE ClientId = @ClientId",
-                                    {New SqlParameter("@ClientId", TransId)})
-        End Sub
 
         ''' <summary>
         ''' The value for a column; found is False when the view model has none.

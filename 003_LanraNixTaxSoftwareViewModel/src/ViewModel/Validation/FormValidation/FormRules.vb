@@ -7,7 +7,7 @@ Namespace ViewModel.Validation.FormValidation
     ''' </summary>
     Friend Module FormRules
 
-        Public Function IsBlank(ByVal text As String) As Boolean
+        Private Function IsBlank(ByVal text As String) As Boolean
             Return String.IsNullOrEmpty(If(text, "").Replace(",", "").Trim())
         End Function
 

@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form W-2c before it is saved: the year corrected, and every amount box.
     ''' </summary>
     Public Class W2CValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsFormW2CVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             Dim year As Object = Nothing
             vm.Values.TryGetValue("YearCorrected", year)
             If IsBlank(CStr(year)) Then errors("Box c Tax year corrected") = "Box c Tax year/Form corrected is required."

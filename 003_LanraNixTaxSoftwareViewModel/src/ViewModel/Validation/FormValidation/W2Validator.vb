@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form W-2 before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class W2Validator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsFormW2VM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 Wages, tips, other compensation", vm.Wages, "Box 2 Federal income tax withheld", vm.FedIncomeTWH,
                          "Box 3 Social security wages", vm.SSWages, "Box 4 Social security tax withheld", vm.SSTWH, "Box 5 Medicare wages and tips", vm.MedicareWagesTips,
                          "Box 6 Medicare tax withheld", vm.MedicareTWH, "Box 7 Social security tips", vm.SSTips, "Box 8 Allocated tips", vm.AllocatedTips,

@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form W-3 before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class W3Validator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsFormW3VM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 13 Third-party sick pay", vm.ThirdPartySickPay, "Box 14 Income tax withheld by payer of third-party sick pay", vm.IncomeBySickPay)
             If IsBlank(vm.KindOfPayer) Then errors("Box b Kind of Payer") = "Please check one Kind of Payer in box b."
             If IsBlank(vm.KindOfEmployer) Then errors("Box b Kind of Employer") = "Please check one Kind of Employer in box b."

@@ -6,9 +6,9 @@ Namespace ViewModel
     ''' Checks a Form 1099-B before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099BValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099BVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1d Proceeds", vm.AmtProceeds, "Box 1e Cost or other basis", vm.AmtCost, "Box 1f Accrued market discount", vm.AmtMarketDiscount,
                          "Box 1g Wash sale loss disallowed", vm.AmtWashSales, "Box 4 Federal income tax withheld", vm.AmtFederalTax,
                          "Box 8 Profit or loss on closed contracts", vm.AmtCurrentClosedContract, "Box 9 Unrealized profit on open contracts 12/31 prior year", vm.AmtPriorOpenContract,

@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form 1099-DIV before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099DivValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099divVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1a Total ordinary dividends", vm.TotalDividends, "Box 1b Qualified dividends", vm.QualifiedDividends,
                          "Box 2a Total capital gain distr.", vm.TotalCapital, "Box 2b Unrecap. Sec. 1250 gain", vm.Sec1250Gain, "Box 2c Section 1202 gain", vm.Sec1202Gain,
                          "Box 2d Collectibles (28%) gain", vm.Collectibles, "Box 3 Nondividend distributions", vm.NonDividend, "Box 4 Federal income tax withheld", vm.FederalTax,

@@ -6,9 +6,9 @@ Namespace ViewModel
     ''' Checks a Form 1099-G before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099GValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099GVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 Unemployment compensation", vm.AmtUnemployment, "Box 2 State or local income tax refunds", vm.AmtStateRefunds,
                          "Box 4 Federal income tax withheld", vm.AmtFederalTax, "Box 5 RTAA payments", vm.AmtRTAA, "Box 6 Taxable grants", vm.AmtGrants,
                          "Box 7 Agriculture payments", vm.AmtAgriculture, "Box 9 Market gain", vm.AmtMarketGain,

@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form 1099-INT before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099INTValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099intVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 Interest income", vm.InterestIncome, "Box 2 Early withdrawal penalty", vm.EarlyWithdrawal,
                          "Box 3 Interest on U.S. Savings Bonds and Treas. obligations", vm.USSavingsAndTreas, "Box 4 Federal income tax withheld", vm.FederalIncome,
                          "Box 5 Investment expenses", vm.Investment, "Box 6 Foreign tax paid", vm.ForeignTax, "Box 8 Tax-exempt interest", vm.TaxExempt,

@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form 1099-LTC before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099LTCValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099LtcVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 Gross long-term care benefits paid", vm.AmtGrossBenefits, "Box 2 Accelerated death benefits paid", vm.AmtDeathBenefits)
             CheckAnyAmount(errors, vm.AmtGrossBenefits, vm.AmtDeathBenefits)
             If vm.IsPerDiem AndAlso vm.IsReimbursed Then errors("Box 3") = "Box 3: check either Per diem or Reimbursed amount, not both."

@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form 1099-OID before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099OIDValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099oidVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 Original issue discount", vm.AmtOriginalIssue, "Box 2 Other periodic interest", vm.AmtPeriodicInterest,
                          "Box 3 Early withdrawal penalty", vm.AmtPenalty, "Box 4 Federal income tax withheld", vm.AmtFederalTax, "Box 5 Market discount", vm.AmtMaketDiscount,
                          "Box 6 Acquisition premium", vm.AmtAcquisition, "Box 8 Original issue discount on U.S. Treasury obligations", vm.AmtUsTreasury,

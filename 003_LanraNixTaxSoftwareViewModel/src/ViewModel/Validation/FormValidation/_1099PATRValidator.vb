@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form 1099-PATR before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099PATRValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099PATRVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 Patronage dividends", vm.AmtPatronage, "Box 2 Nonpatronage distributions", vm.AmtNonPatronage,
                          "Box 3 Per-unit retain allocations", vm.AmtPerUnit, "Box 4 Federal income tax withheld", vm.AmtFederalTax,
                          "Box 5 Redemption of nonqualified notices", vm.AmtRedemption, "Box 6 Domestic production activities deduction", vm.AmtDomestic,

@@ -6,9 +6,9 @@ Namespace ViewModel
     ''' Checks a Form 1099-R before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _1099RValidator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm1099RVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 Gross distribution", vm.AmtGrossDistribution, "Box 2a Taxable amount", vm.AmtTaxable, "Box 3 Capital gain", vm.AmtCapitalGain,
                          "Box 4 Federal income tax withheld", vm.AmtFederalTax, "Box 5 Employee contributions", vm.AmtInsurance, "Box 6 Net unrealized appreciation", vm.AmtSecurities,
                          "Box 8 Other", vm.AmtOther, "Box 10 Amount allocable to IRR", vm.AmtToIRR, "Box 9b Total employee contributions", vm.AmtTotalContribution,

@@ -4,9 +4,9 @@ Namespace ViewModel.Validation.FormValidation
     ''' Checks a Form 5498 before it is saved; the result maps each box in error to its message.
     ''' </summary>
     Public Class _5498Validator
+        Inherits BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsForm5498VM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
             CheckAmounts(errors, "Box 1 IRA contributions", vm.AmtIraContributions, "Box 2 Rollover contributions", vm.AmtRollover,
                          "Box 3 Roth IRA conversion amount", vm.AmtRothIraConversion, "Box 4 Recharacterized contributions", vm.AmtRecharacterized,
                          "Box 5 Fair market value of account", vm.AmtFairMarket, "Box 6 Life insurance cost", vm.AmtLifeInsurance, "Box 8 SEP contributions", vm.AmtSEP,
