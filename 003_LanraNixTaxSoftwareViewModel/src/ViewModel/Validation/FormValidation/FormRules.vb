@@ -40,7 +40,7 @@ Namespace ViewModel.Validation.FormValidation
         ''' <summary>
         ''' A state row holds a two-letter state code and, with it, the payer's state ID number.
         ''' </summary>
-        Public Sub CheckState(ByVal errors As Dictionary(Of String, String), ByVal label As String, ByVal state As String, ByVal stateId As String)
+        Public Sub CheckStateRow(ByVal errors As Dictionary(Of String, String), ByVal label As String, ByVal state As String, ByVal stateId As String)
             state = If(state, "").Trim()
             If state = "" Then
                 If Not IsBlank(stateId) Then errors(label) = label & ": enter the state code for the state ID number."

@@ -14,7 +14,7 @@ Namespace ViewModel
                          "Box 15 State income tax withheld", vm.StateTaxWithheld, "Box 16 Local winnings", vm.LocalWinnings, "Box 17 Local income tax withheld", vm.LocalTaxWithheld)
             If IsBlank(vm.AmtReportWinnings) Then errors("Box 1") = "Box 1 Reportable winnings is required."
             CheckDate(errors, "Box 2 Date won", vm.DateWon)
-            CheckState(errors, "Box 13 State", vm.StateName, vm.StateId)
+            CheckStateRow(errors, "Box 13 State", vm.StateName, vm.StateId)
             Return errors
         End Function
 

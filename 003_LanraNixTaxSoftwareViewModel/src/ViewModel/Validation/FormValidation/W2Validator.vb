@@ -22,8 +22,8 @@ Namespace ViewModel.Validation.FormValidation
                 Dim box As String = "Box 12" & "abcd"(i)
                 If IsBlank(codes(i)) <> IsBlank(amounts(i)) Then errors(box) = box & ": enter both a code and an amount, or neither."
             Next
-            CheckState(errors, "State (1)", vm.StateCode1, vm.StateId1)
-            CheckState(errors, "State (2)", vm.StateCode2, vm.StateId2)
+            CheckStateRow(errors, "State (1)", vm.StateCode1, vm.StateId1)
+            CheckStateRow(errors, "State (2)", vm.StateCode2, vm.StateId2)
             Return errors
         End Function
 

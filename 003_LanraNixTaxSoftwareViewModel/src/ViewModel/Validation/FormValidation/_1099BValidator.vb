@@ -20,8 +20,8 @@ Namespace ViewModel
             If IsDate(vm.DateAcquired) AndAlso IsDate(vm.DateSold) AndAlso CDate(vm.DateAcquired) > CDate(vm.DateSold) Then
                 errors("Box 1b") = "Box 1b Date acquired cannot be after box 1c Date sold or disposed."
             End If
-            CheckState(errors, "State (1)", vm.State1, vm.StateIdNo1)
-            CheckState(errors, "State (2)", vm.State2, vm.StateIdNo2)
+            CheckStateRow(errors, "State (1)", vm.State1, vm.StateIdNo1)
+            CheckStateRow(errors, "State (2)", vm.State2, vm.StateIdNo2)
             Return errors
         End Function
 

@@ -17,8 +17,8 @@ Namespace ViewModel.Validation.FormValidation
             If IsNumeric(vm.TotalDividends) AndAlso IsNumeric(vm.QualifiedDividends) AndAlso CDec(vm.QualifiedDividends) > CDec(vm.TotalDividends) Then
                 errors("Box 1b") = "Box 1b Qualified dividends cannot be more than box 1a Total ordinary dividends."
             End If
-            CheckState(errors, "State (1)", vm.State1, vm.StateIDNo1)
-            CheckState(errors, "State (2)", vm.State2, vm.StateIDNo2)
+            CheckStateRow(errors, "State (1)", vm.State1, vm.StateIDNo1)
+            CheckStateRow(errors, "State (2)", vm.State2, vm.StateIDNo2)
             Return errors
         End Function
 

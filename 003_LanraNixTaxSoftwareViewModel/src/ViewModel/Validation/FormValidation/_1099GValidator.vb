@@ -15,8 +15,8 @@ Namespace ViewModel
                          "Box 11 State tax withheld (1)", vm.StateTaxWithheld1, "Box 11 State tax withheld (2)", vm.StateTaxWithheld2)
             CheckAnyAmount(errors, vm.AmtUnemployment, vm.AmtStateRefunds, vm.AmtFederalTax, vm.AmtRTAA, vm.AmtGrants, vm.AmtAgriculture, vm.AmtMarketGain)
             CheckYear(errors, "Box 3", vm.Box2TaxYear)
-            CheckState(errors, "State (1)", vm.State1, vm.StateIDNo1)
-            CheckState(errors, "State (2)", vm.State2, vm.StateIDNo2)
+            CheckStateRow(errors, "State (1)", vm.State1, vm.StateIDNo1)
+            CheckStateRow(errors, "State (2)", vm.State2, vm.StateIDNo2)
             Return errors
         End Function
 

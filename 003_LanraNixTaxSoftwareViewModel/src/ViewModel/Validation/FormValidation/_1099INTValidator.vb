@@ -17,8 +17,8 @@ Namespace ViewModel.Validation.FormValidation
             If Not IsBlank(vm.PayerRTN) AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(vm.PayerRTN.Trim(), "^\d{9}$") Then
                 errors("Payer's RTN") = "Payer's RTN must have nine digits."
             End If
-            CheckState(errors, "State (1)", vm.State1, vm.StateIDNo1)
-            CheckState(errors, "State (2)", vm.State2, vm.StateIDNo2)
+            CheckStateRow(errors, "State (1)", vm.State1, vm.StateIDNo1)
+            CheckStateRow(errors, "State (2)", vm.State2, vm.StateIDNo2)
             Return errors
         End Function
 

@@ -13,8 +13,8 @@ Namespace ViewModel.Validation.FormValidation
                          "Box 9 Investment expenses", vm.AmtExpenses, "Box 10 Bond premium", vm.AmtBondPremium, "Box 11 Tax-exempt OID", vm.AmtExemptOID,
                          "Box 14 State tax withheld (1)", vm.StateTaxWithheld1, "Box 14 State tax withheld (2)", vm.StateTaxWithheld2)
             CheckAnyAmount(errors, vm.AmtOriginalIssue, vm.AmtPeriodicInterest, vm.AmtPenalty, vm.AmtFederalTax, vm.AmtMaketDiscount, vm.AmtAcquisition, vm.AmtUsTreasury, vm.AmtExpenses, vm.AmtBondPremium, vm.AmtExemptOID)
-            CheckState(errors, "State (1)", vm.State1, vm.StateIDNo1)
-            CheckState(errors, "State (2)", vm.State2, vm.StateIDNo2)
+            CheckStateRow(errors, "State (1)", vm.State1, vm.StateIDNo1)
+            CheckStateRow(errors, "State (2)", vm.State2, vm.StateIDNo2)
             Return errors
         End Function
 

@@ -28,8 +28,8 @@ Namespace ViewModel
                 If Not IsBlank(pct) AndAlso (Not IsNumeric(pct) OrElse CDec(pct) < 0 OrElse CDec(pct) > 100) Then errors("Percent") = "A percentage (boxes 8 and 9a) must be a number from 0 to 100."
             Next
             CheckYear(errors, "Box 11 1st year of desig. Roth contrib.", vm.FirstYearOfRoth)
-            CheckState(errors, "State (1)", vm.State1, vm.StateIdNo1)
-            CheckState(errors, "State (2)", vm.State2, vm.StateIdNo2)
+            CheckStateRow(errors, "State (1)", vm.State1, vm.StateIdNo1)
+            CheckStateRow(errors, "State (2)", vm.State2, vm.StateIdNo2)
             Return errors
         End Function
 
