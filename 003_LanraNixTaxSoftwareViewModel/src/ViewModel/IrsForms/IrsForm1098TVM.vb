@@ -24,7 +24,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1098TInstruction As String
             Get
-                Return "i1098et.txt"
+                Return "i1098et.pdf"
             End Get
         End Property
 

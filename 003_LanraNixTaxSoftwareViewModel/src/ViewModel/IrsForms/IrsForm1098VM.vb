@@ -30,7 +30,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1098Instruction As String
             Get
-                Return "i1098.txt"
+                Return "i1098.pdf"
             End Get
         End Property
 

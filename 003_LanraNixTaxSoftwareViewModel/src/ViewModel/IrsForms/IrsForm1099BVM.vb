@@ -46,7 +46,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099BInstruction As String
             Get
-                Return "i1099b.txt"
+                Return "i1099b.pdf"
             End Get
         End Property
 

@@ -28,7 +28,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099GInstruction As String
             Get
-                Return "i1099g.txt"
+                Return "i1099g.pdf"
             End Get
         End Property
 

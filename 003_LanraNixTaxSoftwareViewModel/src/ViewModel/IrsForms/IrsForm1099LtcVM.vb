@@ -31,7 +31,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099LtcInstruction As String
             Get
-                Return "i1099ltc.txt"
+                Return "i1099ltc.pdf"
             End Get
         End Property
 

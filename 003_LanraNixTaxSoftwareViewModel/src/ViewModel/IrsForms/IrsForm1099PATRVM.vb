@@ -25,7 +25,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099PATRInstruction As String
             Get
-                Return "i1099patr.txt"
+                Return "i1099patr.pdf"
             End Get
         End Property
 

@@ -36,7 +36,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099DivInstruction As String
             Get
-                Return "i1099div.txt"
+                Return "i1099div.pdf"
             End Get
         End Property
 

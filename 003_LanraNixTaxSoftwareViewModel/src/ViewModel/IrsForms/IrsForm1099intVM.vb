@@ -36,7 +36,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099IntInstruction As String
             Get
-                Return "i1099int.txt"
+                Return "i1099int.pdf"
             End Get
         End Property
 

@@ -33,7 +33,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099OidInstruction As String
             Get
-                Return "i1099oid.txt"
+                Return "i1099oid.pdf"
             End Get
         End Property
 

@@ -36,7 +36,7 @@ Namespace ViewModel
 
         Public ReadOnly Property F1099RInstruction As String
             Get
-                Return "i1099r.txt"
+                Return "i1099r.pdf"
             End Get
         End Property
 

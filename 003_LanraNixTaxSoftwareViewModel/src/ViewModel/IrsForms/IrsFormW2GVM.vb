@@ -32,7 +32,7 @@ Namespace ViewModel
 
         Public ReadOnly Property FW2GInstruction As String
             Get
-                Return "iw2g.txt"
+                Return "iw2g.pdf"
             End Get
         End Property
 

@@ -51,7 +51,7 @@ Namespace ViewModel
 
         Public ReadOnly Property Fw2Instruction As String
             Get
-                Return "iw2w3.txt"
+                Return "iw2w3.pdf"
             End Get
         End Property
 
