@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+
 Namespace ViewModel
 
     ''' <summary>
@@ -117,10 +119,12 @@ Namespace ViewModel
                 {"TotalFormCount", If(IsNumeric(TotalW2), CInt(TotalW2), 0)}, {"FilerId", _filerId}, {"FILING", CStr(_notEfile)}}
             Try
                 Id = SaveRow("IrsFormDataW3", Id, values)
-                Exec("UPDATE BusinessEntity b JOIN Filer f ON f.FilerEntityId = b.Id SET b.CompContactName = @ContactPerson, b.Phone = @PhoneNum, b.Fax = @FaxNum," &
-                     " b.CompContactEmail = @Email, b.CompKindOfPayer = @KindOfPayer, b.CompKindOfEmployer = @KindOfEmployer WHERE f.Id = @FilerId",
-                     "@ContactPerson", ContactPerson, "@PhoneNum", PhoneNum, "@FaxNum", FaxNum, "@Email", Email,
-                     "@KindOfPayer", KindOfPayer, "@KindOfEmployer", KindOfEmployer, "@FilerId", _filerId)
+                Dim contact = {New SqlParameter("@ContactPerson", If(ContactPerson, "")), New SqlParameter("@PhoneNum", If(PhoneNum, "")),
+                               New SqlParameter("@FaxNum", If(FaxNum, "")), New SqlParameter("@Email", If(Email, "")), New SqlParameter("@FilerId", _filerId),
+                               New SqlParameter("@KindOfPayer", If(KindOfPayer, "")), New SqlParameter("@KindOfEmployer", If(KindOfEmployer, ""))}
+                DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text, "UPDATE BusinessEntity b JOIN Filer f ON f.FilerEntityId = b.Id SET b.CompContactName = @ContactPerson," &
+                                        " b.Phone = @PhoneNum, b.Fax = @FaxNum, b.CompContactEmail = @Email, b.CompKindOfPayer = @KindOfPayer, b.CompKindOfEmployer = @KindOfEmployer" &
+                                        " WHERE f.Id = @FilerId", contact)
             Catch ex As Exception
                 Return New Dictionary(Of String, String) From {{"Database", ex.Message}}
             End Try
