@@ -207,7 +207,7 @@ Partial Public Class IrsForm1099GUC
         ' True.
         _VM.IsVoid = CBool(chkIsVoid.CheckState)
         _VM.IsCorrected = CBool(chkIsCorrected.CheckState)
-        _VM.AccountNumber = ValidationList.CheckAmtField(txtAccountNumber.Text)
+        _VM.AccountNumber = txtAccountNumber.Text
         _VM.AmtUnemployment = ValidationList.CheckAmtField(txtAmtUnemployment.Text)
         _VM.AmtStateRefunds = ValidationList.CheckAmtField(txtAmtStateRefunds.Text)
         _VM.Box2TaxYear = ValidationList.CheckAmtField(txtBox2TaxYear.Text)

@@ -11,11 +11,11 @@ Namespace ViewModel
         End Sub
 
         Public Property Origination As String
-        Public Property Mortage As String
+        Public Property Mortage As Object
         Public Property OutStandingMor As String
-        Public Property RefundOverpaid As String
-        Public Property MortgageIns As String
-        Public Property PointPaid As String
+        Public Property RefundOverpaid As Object
+        Public Property MortgageIns As Object
+        Public Property PointPaid As Object
         Public Property HasSameAddress As Boolean
         Public Property PropertyAddress1 As String
         Public Property PropertyAddress2 As String

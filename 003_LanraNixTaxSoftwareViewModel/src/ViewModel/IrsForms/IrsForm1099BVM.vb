@@ -18,20 +18,20 @@ Namespace ViewModel
         Public Property CUSIP As String
         Public Property AmtProceeds As String
         Public Property AmtCost As String
-        Public Property AmtMarketDiscount As String
+        Public Property AmtMarketDiscount As Object
         Public Property AmtWashSales As String
-        Public Property AmtFederalTax As String
-        Public Property AmtCurrentClosedContract As String
-        Public Property AmtPriorOpenContract As String
-        Public Property AmtCurrentOpenContract As String
+        Public Property AmtFederalTax As Object
+        Public Property AmtCurrentClosedContract As Object
+        Public Property AmtPriorOpenContract As Object
+        Public Property AmtCurrentOpenContract As Object
         Public Property AmtAggregateProfit As String
-        Public Property AmtBartering As String
+        Public Property AmtBartering As Object
         Public Property State1 As String
         Public Property State2 As String
         Public Property StateIdNo1 As String
         Public Property StateIdNo2 As String
-        Public Property StateTaxWithheld1 As String
-        Public Property StateTaxWithheld2 As String
+        Public Property StateTaxWithheld1 As Object
+        Public Property StateTaxWithheld2 As Object
         Public Property IsSecondTaxIdNoted As Boolean
         Public Property IsIrsReported As Boolean
         Public Property IsLongTerm As Boolean

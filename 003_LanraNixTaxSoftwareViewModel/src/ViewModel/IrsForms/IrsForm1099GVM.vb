@@ -10,20 +10,20 @@ Namespace ViewModel
             MyBase.New(recipientVm)
         End Sub
 
-        Public Property AmtUnemployment As String
-        Public Property AmtStateRefunds As String
-        Public Property Box2TaxYear As String
-        Public Property AmtFederalTax As String
-        Public Property AmtRTAA As String
-        Public Property AmtGrants As String
-        Public Property AmtAgriculture As String
-        Public Property AmtMarketGain As String
+        Public Property AmtUnemployment As Object
+        Public Property AmtStateRefunds As Object
+        Public Property Box2TaxYear As Object
+        Public Property AmtFederalTax As Object
+        Public Property AmtRTAA As Object
+        Public Property AmtGrants As Object
+        Public Property AmtAgriculture As Object
+        Public Property AmtMarketGain As Object
         Public Property State1 As String
         Public Property State2 As String
         Public Property StateIDNo1 As String
         Public Property StateIDNo2 As String
-        Public Property StateTaxWithheld1 As String
-        Public Property StateTaxWithheld2 As String
+        Public Property StateTaxWithheld1 As Object
+        Public Property StateTaxWithheld2 As Object
         Public Property IsTradeIncome As Boolean
 
         Public ReadOnly Property F1099GInstruction As String

@@ -12,8 +12,8 @@ Namespace ViewModel
 
         Public Property DateCertified As String
         Public Property IsQualifiedContract As Boolean
-        Public Property AmtGrossBenefits As String
-        Public Property AmtDeathBenefits As String
+        Public Property AmtGrossBenefits As Object
+        Public Property AmtDeathBenefits As Object
         Public Property IsPerDiem As Boolean
         Public Property IsReimbursed As Boolean
         Public Property InsuredTaxId As String

@@ -11,16 +11,16 @@ Namespace ViewModel
         End Sub
 
         Public Property IsSecondTaxIdNotice As Boolean
-        Public Property AmtPatronage As String
-        Public Property AmtNonPatronage As String
-        Public Property AmtPerUnit As String
-        Public Property AmtFederalTax As String
-        Public Property AmtRedemption As String
-        Public Property AmtDomestic As String
-        Public Property AmtInvestment As String
-        Public Property AmtWorkCredit As String
-        Public Property AmtAdjustment As String
-        Public Property AmtOtherCredits As String
+        Public Property AmtPatronage As Object
+        Public Property AmtNonPatronage As Object
+        Public Property AmtPerUnit As Object
+        Public Property AmtFederalTax As Object
+        Public Property AmtRedemption As Object
+        Public Property AmtDomestic As Object
+        Public Property AmtInvestment As Object
+        Public Property AmtWorkCredit As Object
+        Public Property AmtAdjustment As Object
+        Public Property AmtOtherCredits As Object
         Public Property OtherCredits As String
 
         Public ReadOnly Property F1099PATRInstruction As String

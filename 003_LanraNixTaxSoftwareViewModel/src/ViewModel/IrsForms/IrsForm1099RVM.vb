@@ -10,29 +10,29 @@ Namespace ViewModel
             MyBase.New(recipientVm)
         End Sub
 
-        Public Property AmtGrossDistribution As String
-        Public Property AmtTaxable As String
-        Public Property AmtCapitalGain As String
-        Public Property AmtFederalTax As String
-        Public Property AmtInsurance As String
-        Public Property AmtSecurities As String
+        Public Property AmtGrossDistribution As Object
+        Public Property AmtTaxable As Object
+        Public Property AmtCapitalGain As Object
+        Public Property AmtFederalTax As Object
+        Public Property AmtInsurance As Object
+        Public Property AmtSecurities As Object
         Public Property DistributionCode As String
-        Public Property AmtOther As String
+        Public Property AmtOther As Object
         Public Property PercentOther As String
         Public Property YourPercentage As String
-        Public Property AmtToIRR As String
-        Public Property AmtTotalContribution As String
+        Public Property AmtToIRR As Object
+        Public Property AmtTotalContribution As Object
         Public Property FirstYearOfRoth As String
-        Public Property StateTaxWithheld1 As String
-        Public Property StateTaxWithheld2 As String
+        Public Property StateTaxWithheld1 As Object
+        Public Property StateTaxWithheld2 As Object
         Public Property StateIdNo1 As String
         Public Property StateIdNo2 As String
-        Public Property StateDistribution1 As String
-        Public Property StateDistribution2 As String
-        Public Property LocalTaxWithheld1 As String
-        Public Property LocalTaxWithheld2 As String
-        Public Property LocalDistribution1 As String
-        Public Property LocalDistribution2 As String
+        Public Property StateDistribution1 As Object
+        Public Property StateDistribution2 As Object
+        Public Property LocalTaxWithheld1 As Object
+        Public Property LocalTaxWithheld2 As Object
+        Public Property LocalDistribution1 As Object
+        Public Property LocalDistribution2 As Object
         Public Property Local1 As String
         Public Property Local2 As String
         Public Property State1 As String

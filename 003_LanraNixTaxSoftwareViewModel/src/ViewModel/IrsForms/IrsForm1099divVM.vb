@@ -23,14 +23,14 @@ Namespace ViewModel
         Public Property CountryPossession As String
         Public Property CashLiquidation As String
         Public Property NonCashLiquidation As String
-        Public Property ExemptInterest As String
-        Public Property BondInterest As String
+        Public Property ExemptInterest As Object
+        Public Property BondInterest As Object
         Public Property State1 As String
         Public Property State2 As String
         Public Property StateIDNo1 As String
         Public Property StateIDNo2 As String
-        Public Property StateTaxWithheld1 As String
-        Public Property StateTaxWithheld2 As String
+        Public Property StateTaxWithheld1 As Object
+        Public Property StateTaxWithheld2 As Object
         Public Property IsFatcaFilingRequirement As Boolean
         Public Property IsSecondTaxIdNotice As Boolean
 

@@ -11,26 +11,26 @@ Namespace ViewModel
         End Sub
 
         Public Property PayerRTN As String
-        Public Property InterestIncome As String
-        Public Property EarlyWithdrawal As String
-        Public Property USSavingsAndTreas As String
-        Public Property FederalIncome As String
-        Public Property Investment As String
-        Public Property ForeignTax As String
+        Public Property InterestIncome As Object
+        Public Property EarlyWithdrawal As Object
+        Public Property USSavingsAndTreas As Object
+        Public Property FederalIncome As Object
+        Public Property Investment As Object
+        Public Property ForeignTax As Object
         Public Property ForeignOrUSpossession As String
-        Public Property TaxExempt As String
-        Public Property SpecifiedPrivate As String
-        Public Property MarketDiscount As String
-        Public Property BondPremium As String
-        Public Property BondPremiumOnTreasury As String
-        Public Property BondPremiumOnTaxExempt As String
-        Public Property TaxExemptAndCUSIPNo As String
+        Public Property TaxExempt As Object
+        Public Property SpecifiedPrivate As Object
+        Public Property MarketDiscount As Object
+        Public Property BondPremium As Object
+        Public Property BondPremiumOnTreasury As Object
+        Public Property BondPremiumOnTaxExempt As Object
+        Public Property TaxExemptAndCUSIPNo As Object
         Public Property State1 As String
         Public Property State2 As String
         Public Property StateIDNo1 As String
         Public Property StateIDNo2 As String
-        Public Property StateTaxWithheld1 As String
-        Public Property StateTaxWithheld2 As String
+        Public Property StateTaxWithheld1 As Object
+        Public Property StateTaxWithheld2 As Object
         Public Property IsFatcaFilingRequirement As Boolean
         Public Property IsSecondTaxIdNotice As Boolean
 

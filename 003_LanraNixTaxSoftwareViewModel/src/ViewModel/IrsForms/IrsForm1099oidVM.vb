@@ -10,24 +10,24 @@ Namespace ViewModel
             MyBase.New(recipientVm)
         End Sub
 
-        Public Property AmtOriginalIssue As String
-        Public Property AmtPeriodicInterest As String
-        Public Property AmtPenalty As String
-        Public Property AmtFederalTax As String
-        Public Property AmtMaketDiscount As String
-        Public Property AmtAcquisition As String
+        Public Property AmtOriginalIssue As Object
+        Public Property AmtPeriodicInterest As Object
+        Public Property AmtPenalty As Object
+        Public Property AmtFederalTax As Object
+        Public Property AmtMaketDiscount As Object
+        Public Property AmtAcquisition As Object
         Public Property Description1 As String
         Public Property Description2 As String
-        Public Property AmtUsTreasury As String
-        Public Property AmtExpenses As String
-        Public Property AmtBondPremium As String
-        Public Property AmtExemptOID As String
+        Public Property AmtUsTreasury As Object
+        Public Property AmtExpenses As Object
+        Public Property AmtBondPremium As Object
+        Public Property AmtExemptOID As Object
         Public Property State1 As String
         Public Property State2 As String
         Public Property StateIDNo1 As String
         Public Property StateIDNo2 As String
-        Public Property StateTaxWithheld1 As String
-        Public Property StateTaxWithheld2 As String
+        Public Property StateTaxWithheld1 As Object
+        Public Property StateTaxWithheld2 As Object
         Public Property IsFATCA As Boolean
         Public Property IsSecondTaxIdNoticed As Boolean
 

@@ -11,27 +11,27 @@ Namespace ViewModel
         End Sub
 
         Public Property DateRMD As String
-        Public Property AmtIraContributions As String
-        Public Property AmtRollover As String
-        Public Property AmtRothIraConversion As String
-        Public Property AmtRecharacterized As String
-        Public Property AmtFairMarket As String
-        Public Property AmtLifeInsurance As String
+        Public Property AmtIraContributions As Object
+        Public Property AmtRollover As Object
+        Public Property AmtRothIraConversion As Object
+        Public Property AmtRecharacterized As Object
+        Public Property AmtFairMarket As Object
+        Public Property AmtLifeInsurance As Object
         Public Property IsIRA As Boolean
         Public Property IsSEP As Boolean
         Public Property IsSIMPLE As Boolean
         Public Property IsRothIRA As Boolean
-        Public Property AmtSEP As String
-        Public Property AmtSIMPLE As String
-        Public Property AmtRothIRA As String
+        Public Property AmtSEP As Object
+        Public Property AmtSIMPLE As Object
+        Public Property AmtRothIRA As Object
         Public Property IsRMD As Boolean
-        Public Property AmtRMD As String
-        Public Property AmtPostponed As String
+        Public Property AmtRMD As Object
+        Public Property AmtPostponed As Object
         Public Property YearPostponed As String
         Public Property CodePostponed As String
-        Public Property AmtRepayments As String
+        Public Property AmtRepayments As Object
         Public Property CodeRepayments As String
-        Public Property AmtAssetFairMarket As String
+        Public Property AmtAssetFairMarket As Object
         Public Property CodeAsset As String
 
         Public ReadOnly Property F1099RInstruction As String

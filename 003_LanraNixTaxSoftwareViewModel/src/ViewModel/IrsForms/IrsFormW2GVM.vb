@@ -10,13 +10,13 @@ Namespace ViewModel
             MyBase.New(recipientVm)
         End Sub
 
-        Public Property AmtReportWinnings As String
+        Public Property AmtReportWinnings As Object
         Public Property DateWon As String
         Public Property WagerType As String
-        Public Property AmtFederalTax As String
+        Public Property AmtFederalTax As Object
         Public Property TransactionName As String
         Public Property RaceName As String
-        Public Property AmtWagerWinnings As String
+        Public Property AmtWagerWinnings As Object
         Public Property CashierNumber As String
         Public Property WindowTaxId As String
         Public Property WindowNumber As String
@@ -24,10 +24,10 @@ Namespace ViewModel
         Public Property SecondId As String
         Public Property StateName As String
         Public Property StateId As String
-        Public Property StateWinnings As String
-        Public Property StateTaxWithheld As String
-        Public Property LocalWinnings As String
-        Public Property LocalTaxWithheld As String
+        Public Property StateWinnings As Object
+        Public Property StateTaxWithheld As Object
+        Public Property LocalWinnings As Object
+        Public Property LocalTaxWithheld As Object
         Public Property LocalName As String
 
         Public ReadOnly Property FW2GInstruction As String
