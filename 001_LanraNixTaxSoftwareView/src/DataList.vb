@@ -21,7 +21,7 @@ Partial Friend Class DataList
     Private ReadOnly _vm As DataListVm
 
     Private _selectedRecipientId As Integer
-    Private _selectedtransId As Integer
+    Private _selectedtransId As String
     Public CurrentFilerId As Integer
     Public selectdRecipName As String
 
