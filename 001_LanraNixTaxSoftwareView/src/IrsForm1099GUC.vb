@@ -55,6 +55,8 @@ Partial Public Class IrsForm1099GUC
     '<---Prior Year Change--->
     Public bChange As Boolean = False
     Dim payerId As Integer
+    Dim ReadyFillNum As Int32
+    Dim FillNum As Int32
     ''' <summary>
     ''' Field initializers run when the control is constructed, before any recipient is set, so
     ''' _CurrentRecipientVM is still Nothing when it is passed here.
@@ -205,7 +207,7 @@ Partial Public Class IrsForm1099GUC
         ' True.
         _VM.IsVoid = CBool(chkIsVoid.CheckState)
         _VM.IsCorrected = CBool(chkIsCorrected.CheckState)
-        _VM.AccountNumber = ValidationList.CheckAmtField(txtAccountNumber.Text)
+        _VM.AccountNumber = txtAccountNumber.Text
         _VM.AmtUnemployment = ValidationList.CheckAmtField(txtAmtUnemployment.Text)
         _VM.AmtStateRefunds = ValidationList.CheckAmtField(txtAmtStateRefunds.Text)
         _VM.Box2TaxYear = ValidationList.CheckAmtField(txtBox2TaxYear.Text)
