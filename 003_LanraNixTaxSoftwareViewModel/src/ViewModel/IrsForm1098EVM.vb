@@ -1,0 +1,9 @@
+Namespace ViewModel
+    Public Class IrsForm1098EVM
+        Inherits IrsFormFieldsVM
+
+        Public Sub New(ByVal recipient As RecipientVM)
+            MyBase.New(recipient, GetType(IrsFormData1098E), "i1098e.pdf")
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,9 @@
+Namespace ViewModel
+    Public Class IrsForm1099CVM
+        Inherits IrsFormFieldsVM
+
+        Public Sub New(ByVal recipient As RecipientVM)
+            MyBase.New(recipient, GetType(IrsFormData1099c), "i1099c.pdf")
+        End Sub
+    End Class
+End Namespace

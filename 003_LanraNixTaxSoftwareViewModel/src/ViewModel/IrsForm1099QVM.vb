@@ -1,0 +1,9 @@
+Namespace ViewModel
+    Public Class IrsForm1099QVM
+        Inherits IrsFormFieldsVM
+
+        Public Sub New(ByVal recipient As RecipientVM)
+            MyBase.New(recipient, GetType(IrsFormData1099Q), "i1099q.pdf")
+        End Sub
+    End Class
+End Namespace

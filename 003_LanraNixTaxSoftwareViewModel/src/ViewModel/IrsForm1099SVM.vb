@@ -1,0 +1,9 @@
+Namespace ViewModel
+    Public Class IrsForm1099SVM
+        Inherits IrsFormFieldsVM
+
+        Public Sub New(ByVal recipient As RecipientVM)
+            MyBase.New(recipient, GetType(IrsFormData1099S), "i1099s.pdf")
+        End Sub
+    End Class
+End Namespace

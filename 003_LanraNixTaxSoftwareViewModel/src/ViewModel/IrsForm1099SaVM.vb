@@ -1,0 +1,9 @@
+Namespace ViewModel
+    Public Class IrsForm1099SaVM
+        Inherits IrsFormFieldsVM
+
+        Public Sub New(ByVal recipient As RecipientVM)
+            MyBase.New(recipient, GetType(IrsFormData1099Sa), "i1099sa.pdf")
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,9 @@
+Namespace ViewModel
+    Public Class IrsForm5498ESAVM
+        Inherits IrsFormFieldsVM
+
+        Public Sub New(ByVal recipient As RecipientVM)
+            MyBase.New(recipient, GetType(IrsFormData5498Esa), "i5498esa.pdf")
+        End Sub
+    End Class
+End Namespace

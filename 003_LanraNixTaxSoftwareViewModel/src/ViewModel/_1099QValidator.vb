@@ -1,0 +1,5 @@
+Namespace ViewModel
+    Public Class _1099QValidator
+        Inherits IrsFormFieldsValidator
+    End Class
+End Namespace

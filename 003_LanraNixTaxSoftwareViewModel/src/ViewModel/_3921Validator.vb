@@ -1,0 +1,5 @@
+Namespace ViewModel
+    Public Class _3921Validator
+        Inherits IrsFormFieldsValidator
+    End Class
+End Namespace
