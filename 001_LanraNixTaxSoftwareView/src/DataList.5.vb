@@ -446,7 +446,7 @@ Partial Friend Class DataList
                 Case CDS.IrsFormType.IrsFormw3c
                     ' W3c loads through SetViewModel, while every other recipient type goes
                     ' through SetNewViewModel.
-                    IrsFormW3cUC1.SetViewModel(_selectedRecipientId, CurrentFilerId)
+                    IrsFormW3cUC1.SetViewModel(CurrentFilerId, GetFillingMethod())
                 Case CDS.IrsFormType.IrsForm1095C
                     IrsForm1095CUC1.SetNewViewModel(_selectedRecipientId, CurrentFilerId)
             End Select

@@ -26,7 +26,7 @@ Namespace ViewModel
 
         Public Overloads Function RetrieveTaxData(ByVal filerId As Integer) As DataTable
             Me.FilerId = filerId
-            DtTax = DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, "SELECT * FROM " & EntityType.Name & " WHERE FilerId = @FilerId", New SqlParameter("@FilerId", filerId)).Tables(0)
+            DtTax = GetTable("SELECT * FROM " & EntityType.Name & " WHERE FilerId = @FilerId", "@FilerId", filerId)
             Return DtTax
         End Function
 
@@ -37,21 +37,19 @@ Namespace ViewModel
         End Function
 
         ''' <summary>
-        ''' Replaces the filer's form with the entries held here.
+        ''' Writes the filer's form (its one row) with the entries held here.
         ''' </summary>
         Public Overrides Function UpdateTaxData() As Dictionary(Of String, String)
             Dim errors As New Dictionary(Of String, String)
-            Dim columns = Fields.Select(Function(p) p.Name).ToList()
-            Dim params As New List(Of SqlParameter) From {New SqlParameter("@FilerId", FilerId)}
-            For Each column In columns
+            Dim values As New Dictionary(Of String, Object) From {{"FilerId", FilerId}}
+            For Each field In Fields
                 Dim value As Object = Nothing
-                TryColumnValue(column, value)
-                params.Add(New SqlParameter("@" & column, value))
+                TryColumnValue(field.Name, value)
+                values(field.Name) = value
             Next
             Try
-                Id = CInt(DBUtils.ExecuteScalar(ConnectionString, CommandType.Text,
-                    "DELETE FROM " & EntityType.Name & " WHERE FilerId = @FilerId; INSERT INTO " & EntityType.Name & " (FilerId" & String.Concat(columns.Select(Function(n) ", " & n)) &
-                    ") VALUES (@FilerId" & String.Concat(columns.Select(Function(n) ", @" & n)) & "); SELECT LAST_INSERT_ID();", params.ToArray()))
+                Dim existing As DataTable = GetTable("SELECT Id FROM " & EntityType.Name & " WHERE FilerId = @FilerId", "@FilerId", FilerId)
+                Id = SaveRow(EntityType.Name, If(existing.Rows.Count = 0, 0, CInt(existing.Rows(0)(0))), values)
             Catch ex As Exception
                 errors.Add("[Database]", ex.Message)
             End Try

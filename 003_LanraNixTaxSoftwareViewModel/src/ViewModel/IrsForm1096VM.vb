@@ -75,25 +75,16 @@ Namespace ViewModel
             Dim count As Integer = 0
             If DtTax IsNot Nothing Then count = DtTax.AsEnumerable().Sum(Function(r) CInt(r("TotalFormCount")))
             Try
-                DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text,
-                    "DELETE FROM IrsFormData1096 WHERE FilerId = @FilerId AND FormType = @FormType AND FILING = @FILING; " &
-                    "INSERT INTO IrsFormData1096 (FilerId, FormType, TotalFormCount, FederalTaxWithheld, TotalReportedAmount, IsNonEeCompensationOn1099Misc, ContactName, ContactPhone, ContactEmail, ContactFax, IsCorrected, TaxYear, FILING) " &
-                    "VALUES (@FilerId, @FormType, @TotalFormCount, @FederalTaxWithheld, @TotalReportedAmount, 0, @ContactName, @ContactPhone, @ContactEmail, @ContactFax, 0, @TaxYear, @FILING)",
-                    New SqlParameter("@FilerId", FilerId), New SqlParameter("@FormType", formType), New SqlParameter("@FILING", FilingName(FilingMethod)),
-                    New SqlParameter("@TotalFormCount", count), New SqlParameter("@FederalTaxWithheld", Amount(Federal)), New SqlParameter("@TotalReportedAmount", Amount(TotalAmout)),
-                    New SqlParameter("@ContactName", If(ContactName, String.Empty)), New SqlParameter("@ContactPhone", If(ContactNum, String.Empty)),
-                    New SqlParameter("@ContactEmail", If(ContactEmail, String.Empty)), New SqlParameter("@ContactFax", If(ContactFaxNum, String.Empty)),
-                    New SqlParameter("@TaxYear", _BaseVM.SoftwareTaxYear))
+                Dim existing As DataTable = GetTable("SELECT Id FROM IrsFormData1096 WHERE FilerId = @FilerId AND FormType = @FormType AND FILING = @FILING",
+                                                     "@FilerId", FilerId, "@FormType", formType, "@FILING", FilingName(FilingMethod))
+                SaveRow("IrsFormData1096", If(existing.Rows.Count = 0, 0, CInt(existing.Rows(0)(0))), New Dictionary(Of String, Object) From {
+                    {"FilerId", FilerId}, {"FormType", formType}, {"FILING", FilingName(FilingMethod)}, {"TotalFormCount", count},
+                    {"FederalTaxWithheld", If(Amount(Federal), 0D)}, {"TotalReportedAmount", If(Amount(TotalAmout), 0D)}, {"ContactName", ContactName}, {"ContactPhone", ContactNum},
+                    {"ContactEmail", ContactEmail}, {"ContactFax", ContactFaxNum}, {"TaxYear", SoftwareTaxYear}})
             Catch ex As Exception
                 errors.Add("[Database]", ex.Message)
             End Try
             Return errors
-        End Function
-
-        Public Shared Function Amount(ByVal text As String) As Decimal
-            Dim value As Decimal
-            Decimal.TryParse(If(text, String.Empty).Replace(",", String.Empty), value)
-            Return value
         End Function
 
     End Class

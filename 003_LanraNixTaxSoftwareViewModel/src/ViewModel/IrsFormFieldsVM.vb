@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Reflection
 
 Namespace ViewModel
@@ -50,26 +49,22 @@ Namespace ViewModel
         ''' </summary>
         Public Overrides Function UpdateTaxData() As Dictionary(Of String, String)
             Dim errors As New Dictionary(Of String, String)
-            Dim names As List(Of String) = Fields.Select(Function(p) p.Name).ToList()
-            Dim params As New List(Of SqlParameter) From {
-                New SqlParameter("@RecipientId", RecipientId), New SqlParameter("@ClientId", If(TransId, String.Empty)),
-                New SqlParameter("@IsVoid", IsVoid), New SqlParameter("@IsCorrected", IsCorrected), New SqlParameter("@TaxYear", _BaseVM.SoftwareTaxYear)}
+            Dim values As New Dictionary(Of String, Object) From {{"RecipientId", RecipientId}, {"IsVoid", IsVoid}, {"IsCorrected", IsCorrected}, {"IsFinished", "True"}}
             For Each field In Fields
                 Dim value As Object = Nothing
                 TryColumnValue(field, value)
-                params.Add(New SqlParameter("@" & field.Name, value))
+                values(field.Name) = value
             Next
-            Dim sql As String
-            If String.IsNullOrEmpty(TransId) Then
-                sql = "INSERT INTO " & TableName & " (RecipientId, IsVoid, IsCorrected, TaxYear, IsPrinted, IsEFile, IsFinished" & String.Concat(names.Select(Function(n) ", " & n)) &
-                    ") VALUES (@RecipientId, @IsVoid, @IsCorrected, @TaxYear, 0, 0, 'True'" & String.Concat(names.Select(Function(n) ", @" & n)) & "); " &
-                    "UPDATE " & TableName & " SET ClientId = LAST_INSERT_ID() WHERE Id = LAST_INSERT_ID(); SELECT LAST_INSERT_ID();"
-            Else
-                sql = "UPDATE " & TableName & " SET IsVoid = @IsVoid, IsCorrected = @IsCorrected, IsFinished = 'True'" & String.Concat(names.Select(Function(n) ", " & n & " = @" & n)) &
-                    " WHERE RecipientId = @RecipientId AND ClientId = @ClientId; SELECT ClientId FROM " & TableName & " WHERE RecipientId = @RecipientId AND ClientId = @ClientId;"
-            End If
             Try
-                TransId = Convert.ToString(DBUtils.ExecuteScalar(ConnectionString, CommandType.Text, sql, params.ToArray()))
+                If String.IsNullOrEmpty(TransId) Then
+                    values("TaxYear") = SoftwareTaxYear
+                    Id = SaveRow(TaxTable, 0, values)
+                    TransId = CStr(Id)
+                    SaveRow(TaxTable, Id, New Dictionary(Of String, Object) From {{"ClientId", TransId}})
+                Else
+                    Id = CInt(GetTable("SELECT Id FROM " & TaxTable & " WHERE ClientId = @ClientId", "@ClientId", TransId).Rows(0)(0))
+                    SaveRow(TaxTable, Id, values)
+                End If
             Catch ex As Exception
                 errors.Add("[Database]", ex.Message)
             End Try
