@@ -166,9 +166,7 @@ Partial Public Class IrsForm1094CUC
             End If
 
             drTax = _VM.RetrieveTaxData(FilerId)
-            ' Unlike the other flags, this one goes through CBool. An empty or non-boolean value
-            ' throws instead of leaving the box unchecked.
-            If CBool(drTax.Rows(0)("Is98percent").ToString) Then
+            If drTax.Rows(0)("Is98percent").ToString = "True" Then
 
                 Is98percent.Checked = True
 
