@@ -48,8 +48,8 @@ Partial Public Class IrsForm1096UC
                 ' With two or more tax rows, only the first two are added; for example 3 and 5
                 ' forms show 8.
                 Dim intNumberofForms As Integer = _BaseIrsFormVM.DtTax.Rows(0)("TotalFormCount") + _BaseIrsFormVM.DtTax.Rows(1)("TotalFormCount")
-                Dim intFedTaxWD As Integer = _BaseIrsFormVM.DtTax.Rows(0)("FederalTaxWithheld") + _BaseIrsFormVM.DtTax.Rows(1)("FederalTaxWithheld")
-                Dim intTotalReportedAmt As Integer = _BaseIrsFormVM.DtTax.Rows(0)("TotalReportedAmount") + _BaseIrsFormVM.DtTax.Rows(1)("TotalReportedAmount")
+                Dim intFedTaxWD As Decimal = _BaseIrsFormVM.DtTax.Rows(0)("FederalTaxWithheld") + _BaseIrsFormVM.DtTax.Rows(1)("FederalTaxWithheld")
+                Dim intTotalReportedAmt As Decimal = _BaseIrsFormVM.DtTax.Rows(0)("TotalReportedAmount") + _BaseIrsFormVM.DtTax.Rows(1)("TotalReportedAmount")
                 ' The checkbox follows the first row's IsNonEeCompensationOn1099Misc value in both
                 ' branches.
                 chkIsFatcaFilingRequirement.CheckState = If(CBool(_BaseIrsFormVM.DtTax.Rows(0)("IsNonEeCompensationOn1099Misc")), CheckState.Checked, CheckState.Unchecked)
@@ -199,6 +199,8 @@ Partial Public Class IrsForm1096UC
                     GetFormName = "1099-PATR"
                 Case "IrsFormData1099Q"
                     GetFormName = "1099-Q"
+                Case "IrsFormData1099QA"
+                    GetFormName = "1099-QA"
                 Case "IrsFormData1099R"
                     GetFormName = "1099-R"
                 Case "IrsFormData1099S"
