@@ -916,4 +916,57 @@ Partial Class IrsForm1095CUC
     Friend WithEvents Label92 As System.Windows.Forms.Label
     Friend WithEvents lblInstruction As System.Windows.Forms.Label
 
+    ''' <summary>
+    ''' The tab control, the Part II monthly grid (lines 14 to 16) and the boxes whose settings
+    ''' were lost, in their plainest form; the Part I boxes are placed on the first tab.
+    ''' </summary>
+    Private Sub InitializeComponentPart2()
+        Me.SuspendLayout()
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.Controls.Add(Me.TabPage3)
+        Me.TabControl1.Location = New System.Drawing.Point(0, 22)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.Size = New System.Drawing.Size(880, 500)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Text = "Part I - II"
+        Me.TabPage1.AutoScroll = True
+        For Each name In {"txtFilerName", "txtFederalNum", "txtFilerPhone", "txtFilerAddressLine1", "txtFilerAddressLine2", "txtFilerAddressCity", "txtFilerAddressState", "txtFilerAddressZip",
+                          "txtRecipientNameFirst", "txtRecipientNameMiddleInitial", "txtRecipientNameLast", "txtRecipientNameSuffix", "txtRecipientAddressLine1", "txtRecipientAddressLine2",
+                          "txtRecipientAddressCity", "txtRecipientAddressState", "txtRecipientAddressZip"}
+            Me.TabPage1.Controls.Add(CType(CallByName(Me, name, CallType.Get), System.Windows.Forms.Control))
+        Next
+        Me.txtTaxpayerNo.Name = "txtTaxpayerNo"
+        Me.txtTaxpayerNo.MaxLength = 11
+        Me.txtTaxpayerNo.Location = New System.Drawing.Point(300, 30)
+        Me.txtStartMonth.Name = "txtStartMonth"
+        Me.txtStartMonth.MaxLength = 2
+        Me.txtStartMonth.Location = New System.Drawing.Point(300, 290)
+        Me.TabPage1.Controls.Add(Me.txtTaxpayerNo)
+        Me.TabPage1.Controls.Add(Me.txtStartMonth)
+        Dim months As String() = {"AllMonths", "Jan", "Feb", "Mar", "April", "May", "June", "July", "Aug", "Sep", "Oct", "Nov", "Dec"}
+        For i As Integer = 0 To months.Length - 1
+            Dim column As Integer = 60 + i * 62
+            Me.TabPage1.Controls.Add(New System.Windows.Forms.Label With {.Text = months(i), .Location = New System.Drawing.Point(column, 320), .Size = New System.Drawing.Size(60, 14)})
+            Dim row As Integer = 336
+            For Each prefix In {"cbbCoverage", "txtContribution", "cbbSection4980h"}
+                Dim box As System.Windows.Forms.Control = CType(CallByName(Me, prefix & months(i), CallType.Get), System.Windows.Forms.Control)
+                box.Name = prefix & months(i)
+                box.Location = New System.Drawing.Point(column, row)
+                box.Size = New System.Drawing.Size(60, 21)
+                Me.TabPage1.Controls.Add(box)
+                row += 24
+            Next
+        Next
+        Me.lblFormYear.Name = "lblFormYear"
+        Me.lblFormYear.Location = New System.Drawing.Point(780, 2)
+        Me.chkIsVoid.Name = "chkIsVoid"
+        Me.chkIsVoid.Text = "VOID"
+        Me.chkIsVoid.Location = New System.Drawing.Point(520, 2)
+        Me.chkIsCorrected.Name = "chkIsCorrected"
+        Me.chkIsCorrected.Text = "CORRECTED"
+        Me.chkIsCorrected.Location = New System.Drawing.Point(600, 2)
+        Me.Controls.Add(Me.lblFormYear)
+    End Sub
+
 End Class
