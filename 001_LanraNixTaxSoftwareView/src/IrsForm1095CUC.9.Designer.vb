@@ -931,10 +931,10 @@ Partial Class IrsForm1095CUC
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "Part I - II"
         Me.TabPage1.AutoScroll = True
-        For Each name In {"txtFilerName", "txtFederalNum", "txtFilerPhone", "txtFilerAddressLine1", "txtFilerAddressLine2", "txtFilerAddressCity", "txtFilerAddressState", "txtFilerAddressZip",
+        For Each boxName In {"txtFilerName", "txtFederalNum", "txtFilerPhone", "txtFilerAddressLine1", "txtFilerAddressLine2", "txtFilerAddressCity", "txtFilerAddressState", "txtFilerAddressZip",
                           "txtRecipientNameFirst", "txtRecipientNameMiddleInitial", "txtRecipientNameLast", "txtRecipientNameSuffix", "txtRecipientAddressLine1", "txtRecipientAddressLine2",
                           "txtRecipientAddressCity", "txtRecipientAddressState", "txtRecipientAddressZip"}
-            Me.TabPage1.Controls.Add(CType(CallByName(Me, name, CallType.Get), System.Windows.Forms.Control))
+            Me.TabPage1.Controls.Add(CType(CallByName(Me, boxName, CallType.Get), System.Windows.Forms.Control))
         Next
         Me.txtTaxpayerNo.Name = "txtTaxpayerNo"
         Me.txtTaxpayerNo.MaxLength = 11
