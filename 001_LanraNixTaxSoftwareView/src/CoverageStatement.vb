@@ -3,7 +3,7 @@ Imports LanraNix.Utilities
 
 ''' <summary>
 ''' Moves a 1095 statement between its drawn controls and its view model: each entity column
-''' has the control named chk/txt/cbb/lbl plus the column (or the name Aliases gives), and the
+''' has the control named chk/txt/cbb/lbl/Dtp plus the column (or the name Aliases gives), and the
 ''' payer and recipient boxes are named as in the other form controls.
 ''' </summary>
 Friend Module CoverageStatement
@@ -15,7 +15,7 @@ Friend Module CoverageStatement
         "txtRecipientAddressState|AddressStateOrProvince", "txtRecipientAddressZip|AddressPostalCode"}
 
     Public Function FindBox(ByVal uc As Control, ByVal column As String, ByVal aliases As Dictionary(Of String, String)) As Control
-        Dim names As IEnumerable(Of String) = If(aliases.ContainsKey(column), {aliases(column)}, {"chk", "txt", "cbb", "lbl"}.Select(Function(p) p & column))
+        Dim names As IEnumerable(Of String) = If(aliases.ContainsKey(column), {aliases(column)}, {"chk", "txt", "cbb", "lbl", "Dtp"}.Select(Function(p) p & column))
         Return names.SelectMany(Function(n) uc.Controls.Find(n, True)).FirstOrDefault()
     End Function
 
@@ -52,6 +52,7 @@ Friend Module CoverageStatement
                 box.Text = text
             End If
         Next
+        ShowCoveredNames(uc)
     End Sub
 
     Public Sub CopyViewToVm(ByVal uc As Control, ByVal vm As IrsFormFieldsVM, ByVal aliases As Dictionary(Of String, String))
@@ -61,6 +62,52 @@ Friend Module CoverageStatement
         Next
         vm.IsVoid = CType(FindBox(uc, "IsVoid", aliases), CheckBox).Checked
         vm.IsCorrected = CType(FindBox(uc, "IsCorrected", aliases), CheckBox).Checked
+    End Sub
+
+    Private ReadOnly NameParts As String() = {"FirstName", "MI", "LastName", "Suffix"}
+
+    Private Function NameLabels(ByVal uc As Control, ByVal line As Integer) As Control()
+        Return NameParts.Select(Function(p) uc.Controls.Find("lblL" & line & "_" & p, True).FirstOrDefault()).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' A click on a covered individual's name box (lines 17 to 34) edits the name in the
+    ''' CoveredIndividual dialog; the name parts are kept in the line's hidden labels.
+    ''' </summary>
+    Public Sub JoinCoveredIndividuals(ByVal uc As Control, ByVal formType As String)
+        For line As Integer = 17 To 34
+            Dim n As Integer = line
+            For Each box In uc.Controls.Find("txtL" & n & "_Name", True)
+                AddHandler box.Click, Sub() EditCoveredIndividual(uc, n, formType)
+            Next
+        Next
+    End Sub
+
+    Private Sub EditCoveredIndividual(ByVal uc As Control, ByVal line As Integer, ByVal formType As String)
+        Dim labels As Control() = NameLabels(uc, line)
+        Using dialog As New CoveredIndividual(CType(CallByName(uc, "CurrentMdiHostVM", CallType.Get), MdiHostVM), CStr(line), formType)
+            Dim boxes As TextBox() = {dialog.txtFirstName, dialog.txtMiName, dialog.txtLastName, dialog.txtSuffix}
+            For i As Integer = 0 To 3
+                boxes(i).Text = labels(i).Text
+            Next
+            dialog.ShowDialog()
+            If dialog.NotCancel = "Save" OrElse dialog.NotCancel = "Delete" Then
+                For i As Integer = 0 To 3
+                    labels(i).Text = boxes(i).Text.Trim()
+                Next
+                CallByName(uc, "bChange", CallType.Let, True)
+            End If
+        End Using
+        ShowCoveredNames(uc)
+    End Sub
+
+    Public Sub ShowCoveredNames(ByVal uc As Control)
+        For line As Integer = 17 To 34
+            Dim names As String = String.Join(" ", NameLabels(uc, line).Where(Function(l) l IsNot Nothing AndAlso l.Text <> String.Empty).Select(Function(l) l.Text))
+            For Each box In uc.Controls.Find("txtL" & line & "_Name", True)
+                box.Text = names
+            Next
+        Next
     End Sub
 
     ''' <summary>

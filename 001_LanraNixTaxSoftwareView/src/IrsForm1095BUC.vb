@@ -19,6 +19,7 @@ Partial Class IrsForm1095BUC
 
     Public Sub New()
         InitializeComponent()
+        CoverageStatement.JoinCoveredIndividuals(Me, "1095-B")
     End Sub
 
     Private Sub IrsForm1095BUC_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -19,6 +19,7 @@ Partial Class IrsForm1095CUC
 
     Public Sub New()
         InitializeComponent()
+        CoverageStatement.JoinCoveredIndividuals(Me, "1095-C")
     End Sub
 
     Private Sub IrsForm1095CUC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
