@@ -3,14 +3,15 @@ Namespace ViewModel
     ''' Every entry of a filer form converts to its column's type.
     ''' </summary>
     Public Class IrsFilerFormValidator
+        Inherits Validation.FormValidation.BaseFormValidator
 
         Public Function Valid(ByVal vm As IrsFilerFormVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
+            Errors.Clear()
             For Each column In vm.Values.Keys
                 Dim value As Object = Nothing
-                If Not vm.TryColumnValue(column, value) Then errors.Add(column, column & " is not valid.")
+                If Not vm.TryColumnValue(column, value) Then AddError(column, column & " is not valid.")
             Next
-            Return errors
+            Return Errors
         End Function
 
     End Class

@@ -72,6 +72,10 @@ Namespace ViewModel
         ''' </summary>
         Public Overloads Function UpdateTaxData(ByVal formType As String) As Dictionary(Of String, String)
             Dim errors As New Dictionary(Of String, String)
+            If String.IsNullOrEmpty(formType) Then
+                errors.Add("FormType", "Please select a form type first.")
+                Return errors
+            End If
             Dim count As Integer = 0
             If DtTax IsNot Nothing Then count = DtTax.AsEnumerable().Sum(Function(r) CInt(r("TotalFormCount")))
             Try

@@ -4,6 +4,7 @@ Namespace ViewModel
     ''' column's type, no amount is negative, and a form that is not void reports an amount.
     ''' </summary>
     Public Class IrsFormFieldsValidator
+        Inherits Validation.FormValidation.BaseFormValidator
 
         Protected Overridable ReadOnly Property RequiresAmount As Boolean
             Get
@@ -12,23 +13,23 @@ Namespace ViewModel
         End Property
 
         Public Function Valid(ByVal vm As IrsFormFieldsVM) As Dictionary(Of String, String)
-            Dim errors As New Dictionary(Of String, String)
+            Errors.Clear()
             Dim hasAmount As Boolean = False
             Dim amountFields As Integer = 0
             For Each field In vm.Fields
                 Dim value As Object = Nothing
                 If Not vm.TryColumnValue(field, value) Then
-                    errors.Add(field.Name, field.Name & " is not valid.")
+                    AddError(field.Name, field.Name & " is not valid.")
                 ElseIf TypeOf value Is Decimal Then
-                    If CDec(value) < 0 Then errors.Add(field.Name, field.Name & " cannot be negative.")
+                    If CDec(value) < 0 Then AddError(field.Name, field.Name & " cannot be negative.")
                     If CDec(value) <> 0 Then hasAmount = True
                 End If
                 If Nullable.GetUnderlyingType(field.PropertyType) Is GetType(Decimal) Then amountFields += 1
             Next
-            If errors.Count = 0 AndAlso RequiresAmount AndAlso amountFields > 0 AndAlso Not hasAmount AndAlso Not vm.IsVoid Then
-                errors.Add("[Amount]", "Please enter at least one amount.")
+            If Errors.Count = 0 AndAlso RequiresAmount AndAlso amountFields > 0 AndAlso Not hasAmount AndAlso Not vm.IsVoid Then
+                AddError("[Amount]", "Please enter at least one amount.")
             End If
-            Return errors
+            Return Errors
         End Function
 
     End Class

@@ -10,13 +10,13 @@ Namespace ViewModel
 
         Public Overloads Function Valid(ByVal vm As IrsForm1094CVM) As Dictionary(Of String, String)
             vm.CopyListsToValues()
-            Dim errors As Dictionary(Of String, String) = MyBase.Valid(vm)
+            MyBase.Valid(vm)
             Dim eins = New List(Of String) From {Convert.ToString(If(vm.Values.ContainsKey("ProviderEin"), vm.Values("ProviderEin"), String.Empty))}
             eins.AddRange(vm.ALEEINList)
             For Each ein In eins.Where(Function(e) Not String.IsNullOrEmpty(e))
-                If Not Regex.IsMatch(ein, "^\d{2}-?\d{7}$") Then errors("EIN") = "EIN " & ein & " is invalid; enter 9 digits (12-3456789)."
+                If Not Regex.IsMatch(ein, "^\d{2}-?\d{7}$") Then AddError("EIN", "EIN " & ein & " is invalid; enter 9 digits (12-3456789).")
             Next
-            Return errors
+            Return Errors
         End Function
 
     End Class
