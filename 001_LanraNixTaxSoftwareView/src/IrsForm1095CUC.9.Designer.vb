@@ -931,11 +931,9 @@ Partial Class IrsForm1095CUC
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "Part I - II"
         Me.TabPage1.AutoScroll = True
-        For Each boxName In {"txtFilerName", "txtFederalNum", "txtFilerPhone", "txtFilerAddressLine1", "txtFilerAddressLine2", "txtFilerAddressCity", "txtFilerAddressState", "txtFilerAddressZip",
-                          "txtRecipientNameFirst", "txtRecipientNameMiddleInitial", "txtRecipientNameLast", "txtRecipientNameSuffix", "txtRecipientAddressLine1", "txtRecipientAddressLine2",
-                          "txtRecipientAddressCity", "txtRecipientAddressState", "txtRecipientAddressZip"}
-            Me.TabPage1.Controls.Add(CType(CallByName(Me, boxName, CallType.Get), System.Windows.Forms.Control))
-        Next
+        Me.TabPage1.Controls.AddRange({Me.txtFilerName, Me.txtFederalNum, Me.txtFilerPhone, Me.txtFilerAddressLine1, Me.txtFilerAddressLine2, Me.txtFilerAddressCity, Me.txtFilerAddressState, Me.txtFilerAddressZip,
+            Me.txtRecipientNameFirst, Me.txtRecipientNameMiddleInitial, Me.txtRecipientNameLast, Me.txtRecipientNameSuffix, Me.txtRecipientAddressLine1, Me.txtRecipientAddressLine2,
+            Me.txtRecipientAddressCity, Me.txtRecipientAddressState, Me.txtRecipientAddressZip})
         Me.txtTaxpayerNo.Name = "txtTaxpayerNo"
         Me.txtTaxpayerNo.MaxLength = 11
         Me.txtTaxpayerNo.Location = New System.Drawing.Point(300, 30)
@@ -945,17 +943,27 @@ Partial Class IrsForm1095CUC
         Me.TabPage1.Controls.Add(Me.txtTaxpayerNo)
         Me.TabPage1.Controls.Add(Me.txtStartMonth)
         Dim months As String() = {"AllMonths", "Jan", "Feb", "Mar", "April", "May", "June", "July", "Aug", "Sep", "Oct", "Nov", "Dec"}
+        Dim grid As System.Windows.Forms.Control(,) = {{Me.cbbCoverageAllMonths, Me.txtContributionAllMonths, Me.cbbSection4980hAllMonths},
+            {Me.cbbCoverageJan, Me.txtContributionJan, Me.cbbSection4980hJan},
+            {Me.cbbCoverageFeb, Me.txtContributionFeb, Me.cbbSection4980hFeb},
+            {Me.cbbCoverageMar, Me.txtContributionMar, Me.cbbSection4980hMar},
+            {Me.cbbCoverageApril, Me.txtContributionApril, Me.cbbSection4980hApril},
+            {Me.cbbCoverageMay, Me.txtContributionMay, Me.cbbSection4980hMay},
+            {Me.cbbCoverageJune, Me.txtContributionJune, Me.cbbSection4980hJune},
+            {Me.cbbCoverageJuly, Me.txtContributionJuly, Me.cbbSection4980hJuly},
+            {Me.cbbCoverageAug, Me.txtContributionAug, Me.cbbSection4980hAug},
+            {Me.cbbCoverageSep, Me.txtContributionSep, Me.cbbSection4980hSep},
+            {Me.cbbCoverageOct, Me.txtContributionOct, Me.cbbSection4980hOct},
+            {Me.cbbCoverageNov, Me.txtContributionNov, Me.cbbSection4980hNov},
+            {Me.cbbCoverageDec, Me.txtContributionDec, Me.cbbSection4980hDec}}
         For i As Integer = 0 To months.Length - 1
             Dim column As Integer = 60 + i * 62
             Me.TabPage1.Controls.Add(New System.Windows.Forms.Label With {.Text = months(i), .Location = New System.Drawing.Point(column, 320), .Size = New System.Drawing.Size(60, 14)})
-            Dim row As Integer = 336
-            For Each prefix In {"cbbCoverage", "txtContribution", "cbbSection4980h"}
-                Dim box As System.Windows.Forms.Control = CType(CallByName(Me, prefix & months(i), CallType.Get), System.Windows.Forms.Control)
-                box.Name = prefix & months(i)
-                box.Location = New System.Drawing.Point(column, row)
-                box.Size = New System.Drawing.Size(60, 21)
-                Me.TabPage1.Controls.Add(box)
-                row += 24
+            For j As Integer = 0 To 2
+                grid(i, j).Name = {"cbbCoverage", "txtContribution", "cbbSection4980h"}(j) & months(i)
+                grid(i, j).Location = New System.Drawing.Point(column, 336 + j * 24)
+                grid(i, j).Size = New System.Drawing.Size(60, 21)
+                Me.TabPage1.Controls.Add(grid(i, j))
             Next
         Next
         Me.lblFormYear.Name = "lblFormYear"
