@@ -8,7 +8,6 @@ Partial Public Class IrsForm1094CUC
     Private Sub ResetTaxData()
         ResetTaxControls(TabControl1)
         Reserved.Enabled = False
-        cboCountry.SelectedValue = "US"
     End Sub
 
     Private Sub ResetTaxControls(ByVal parent As Control)
