@@ -33,21 +33,21 @@ Namespace ViewModel
         Public Sub LoadReport()
             Dt2 = New DataTable()
             Dim payer = If(IsNumeric(StrWhere), " AND fl.Id = @c", "")
-            Dim payerId = PrintTaxBase.Prm("@c", Val(StrWhere))
+            Dim payerId = Val(StrWhere)
             Select Case StrReport
                 Case "Master Database Report"
-                    Dt = PrintTaxBase.Query("SELECT fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, pb.AddressStreetLine1 AS P_ADDRLN1, " &
+                    Dt = _BaseVM.GetTable("SELECT fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, pb.AddressStreetLine1 AS P_ADDRLN1, " &
                         "pb.AddressCity AS FilerCity, pb.AddressStateOrProvince AS FilerState, pb.AddressPostalCode AS FilerZip, pb.Phone, " &
                         "(SELECT COUNT(*) FROM Recipient x WHERE x.FilerId = fl.Id) AS Recipients FROM Filer fl JOIN BusinessEntity pb ON pb.Id = fl.FilerEntityId ORDER BY pb.EntityName1")
-                    Dt2 = PrintTaxBase.Query(RecipientSql & " ORDER BY pb.EntityName1, rb.EntityName1")
+                    Dt2 = _BaseVM.GetTable(RecipientSql & " ORDER BY pb.EntityName1, rb.EntityName1")
                 Case "Payer/Recipient Report", "Company/Employee Report"
-                    Dt = PrintTaxBase.Query(RecipientSql & " WHERE 1 = 1" & payer & " ORDER BY pb.EntityName1, rb.EntityName1", payerId)
+                    Dt = _BaseVM.GetTable(RecipientSql & " WHERE 1 = 1" & payer & " ORDER BY pb.EntityName1, rb.EntityName1", "@c", payerId)
                 Case "Summary Report"
-                    Dt = PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE 1 = 1" & payer, payerId)
+                    Dt = PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE 1 = 1" & payer, "@c", payerId)
                 Case "Totals Report"
-                    Dt = Totals(PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE 1 = 1" & payer, payerId))
+                    Dt = Totals(PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE 1 = 1" & payer, "@c", payerId))
                 Case "Efile"
-                    Dt = If(FormTables.ContainsKey(StrTaxForm), PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE f.IsEFile = 1" & payer, payerId), New DataTable())
+                    Dt = If(FormTables.ContainsKey(StrTaxForm), PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE f.IsEFile = 1" & payer, "@c", payerId), New DataTable())
                 Case Else
                     Dt = PrintTaxBase.TakePrepared()
             End Select

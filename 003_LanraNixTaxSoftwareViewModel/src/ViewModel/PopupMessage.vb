@@ -4,7 +4,7 @@ Namespace ViewModel
     Public Class PopupMessage
 
         Public Function CheckTestPrint() As Boolean
-            Dim dt = PrintTaxBase.Query("SELECT IsTestPrint FROM Preparer")
+            Dim dt = _BaseVM.GetTable("SELECT IsTestPrint FROM Preparer")
             Return dt.Rows.Count = 0 OrElse dt.Rows(0)(0) Is DBNull.Value OrElse PrintTaxBase.IsTrue(dt.Rows(0)(0))
         End Function
 

@@ -12,7 +12,7 @@ Namespace ViewModel
 
         ''' <summary>Prepares the payer's 1094-B with the number of forms it transmits.</summary>
         Public Sub Prepare1094B(compId As String, count As Integer)
-            Dim row = Query("SELECT * FROM IrsFormData1094B WHERE FilerId = @c", Prm("@c", CInt(compId))).AsEnumerable().FirstOrDefault()
+            Dim row = _BaseVM.GetTable("SELECT * FROM IrsFormData1094B WHERE FilerId = @c", "@c", CInt(compId)).AsEnumerable().FirstOrDefault()
             Dim forms As New DataTable()
             forms.Columns.Add("TotalFormCount")
             PrepareTransmittal(compId, row, forms.Rows.Add(count))

@@ -17,7 +17,7 @@ Namespace ViewModel
         End Sub
 
         Private Shared Function Totals(table As String, compId As Integer, corrected As Boolean, method As Integer) As DataTable
-            Dim forms = Records(table, "WHERE r.FilerId = @c AND f.IsFinished = 'True' AND f.IsCorrected = @k" & MethodFilter(method), Prm("@c", compId), Prm("@k", corrected))
+            Dim forms = Records(table, "WHERE r.FilerId = @c AND f.IsFinished = 'True' AND f.IsCorrected = @k" & MethodFilter(method), "@c", compId, "@k", corrected)
             Dim dt As New DataTable()
             dt.Columns.Add("FormType")
             dt.Columns.Add("TotalFormCount", GetType(Integer))

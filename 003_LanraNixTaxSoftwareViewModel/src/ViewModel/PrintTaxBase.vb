@@ -1,5 +1,3 @@
-Imports System.Configuration
-Imports System.Data.SqlClient
 Imports System.Windows.Forms
 Imports CrystalDecisions.CrystalReports.Engine
 
@@ -24,24 +22,6 @@ Namespace ViewModel
             _table = table
         End Sub
 
-        Friend Shared ReadOnly Property ConnectionString As String
-            Get
-                Return ConfigurationManager.ConnectionStrings("TaxSoftwareConnection").ToString()
-            End Get
-        End Property
-
-        Friend Shared Function Query(sql As String, ParamArray prms() As SqlParameter) As DataTable
-            Return DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, sql, prms).Tables(0)
-        End Function
-
-        Friend Shared Sub Execute(sql As String, ParamArray prms() As SqlParameter)
-            DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text, sql, prms)
-        End Sub
-
-        Friend Shared Function Prm(name As String, value As Object) As SqlParameter
-            Return New SqlParameter(name, If(value, DBNull.Value))
-        End Function
-
         ''' <summary>Filer and recipient columns under the names the report layouts use, then the form's own.</summary>
         Friend Shared Function FormSql(table As String) As String
             Return "SELECT r.Id AS PERSID, '' AS TransId, fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, " &
@@ -59,8 +39,8 @@ Namespace ViewModel
         End Function
 
         ''' <summary>The forms of a table in recipient order, each numbered within its recipient (TransId).</summary>
-        Friend Shared Function Records(table As String, where As String, ParamArray prms() As SqlParameter) As DataTable
-            Dim dt = Query(FormSql(table) & where & " ORDER BY r.Id, f.Id", prms)
+        Friend Shared Function Records(table As String, where As String, ParamArray nameValues() As Object) As DataTable
+            Dim dt = _BaseVM.GetTable(FormSql(table) & where & " ORDER BY r.Id, f.Id", nameValues)
             Dim n = 0
             For i = 0 To dt.Rows.Count - 1
                 n = If(i > 0 AndAlso dt.Rows(i - 1)("PERSID").Equals(dt.Rows(i)("PERSID")), n + 1, 1)
@@ -80,7 +60,7 @@ Namespace ViewModel
         End Function
 
         Friend Shared Function FindRecord(table As String, recipId As String, transId As String) As DataRow
-            Return Records(table, "WHERE r.Id = @r", Prm("@r", CInt(recipId))).Select("TransId = '" & Val(transId).ToString("00") & "'").FirstOrDefault()
+            Return Records(table, "WHERE r.Id = @r", "@r", CInt(recipId)).Select("TransId = '" & Val(transId).ToString("00") & "'").FirstOrDefault()
         End Function
 
         ''' <summary>Binds the top list to the forms not printed and the bottom list to those printed.</summary>
@@ -88,7 +68,7 @@ Namespace ViewModel
                                                  searchText As String, reprint As Boolean, filingMethod As Integer, topWindow As Boolean)
             Dim where = "WHERE r.FilerId = @f"
             If HasCorrected Then where &= " AND f.IsCorrected = @c"
-            Dim dt = Records(_table, where & ListFilter, Prm("@f", filerId), Prm("@c", reprint), Prm("@x", FilterValue))
+            Dim dt = Records(_table, where & ListFilter, "@f", filerId, "@c", reprint, "@x", FilterValue)
             dt.Columns.Add("ListText")
             dt.Columns.Add("TIN")
             For Each row As DataRow In dt.Rows
@@ -223,9 +203,9 @@ Namespace ViewModel
 
         ''' <summary>The filer's name, address and tax id (decrypted) as a one-row table.</summary>
         Friend Shared Function FilerTable(compId As String) As DataTable
-            Dim dt = Query("SELECT fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, pb.AddressStreetLine1 AS P_ADDRLN1, " &
+            Dim dt = _BaseVM.GetTable("SELECT fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, pb.AddressStreetLine1 AS P_ADDRLN1, " &
                 "pb.AddressStreetLine2 AS P_ADDRLN2, pb.AddressCity AS FilerCity, pb.AddressStateOrProvince AS FilerState, pb.AddressPostalCode AS FilerZip, pb.Phone, " &
-                "pb.Fax, pb.EMail, pb.CompContactName FROM Filer fl JOIN BusinessEntity pb ON pb.Id = fl.FilerEntityId WHERE fl.Id = @c", Prm("@c", CInt(compId)))
+                "pb.Fax, pb.EMail, pb.CompContactName FROM Filer fl JOIN BusinessEntity pb ON pb.Id = fl.FilerEntityId WHERE fl.Id = @c", "@c", CInt(compId))
             For Each row As DataRow In dt.Rows
                 row("FEDERALID") = DataEncryption.Decrypt(row("FEDERALID").ToString())
             Next
@@ -247,20 +227,20 @@ Namespace ViewModel
 
         ''' <summary>Marks every form of the table unfinished, remembering those that were finished.</summary>
         Friend Shared Sub RevertToUnfinished(table As String)
-            _finished = Query("SELECT Id FROM " & CheckTable(table) & " WHERE IsFinished = 'True'").AsEnumerable().Select(Function(r) r(0)).ToList()
-            Execute("UPDATE " & table & " SET IsFinished = 'False'")
+            _finished = _BaseVM.GetTable("SELECT Id FROM " & CheckTable(table) & " WHERE IsFinished = 'True'").AsEnumerable().Select(Function(r) r(0)).ToList()
+            Exec("UPDATE " & table & " SET IsFinished = 'False'")
         End Sub
 
         Friend Shared Sub ConvertToFinished(table As String, recipId As String, transId As String)
             Dim row = FindRecord(table, recipId, transId)
-            If row IsNot Nothing Then Execute("UPDATE " & table & " SET IsFinished = 'True' WHERE Id = @id", Prm("@id", row("Id")))
+            If row IsNot Nothing Then Exec("UPDATE " & table & " SET IsFinished = 'True' WHERE Id = @id", "@id", row("Id"))
         End Sub
 
         ''' <summary>Gives back the finished marks RevertToUnfinished took.</summary>
         Friend Shared Sub RestoreFinished(table As String)
-            Execute("UPDATE " & CheckTable(table) & " SET IsFinished = 'False'")
+            Exec("UPDATE " & CheckTable(table) & " SET IsFinished = 'False'")
             For Each id In _finished
-                Execute("UPDATE " & CheckTable(table) & " SET IsFinished = 'True' WHERE Id = @id", Prm("@id", id))
+                Exec("UPDATE " & CheckTable(table) & " SET IsFinished = 'True' WHERE Id = @id", "@id", id)
             Next
             _finished.Clear()
         End Sub
@@ -282,7 +262,7 @@ Namespace ViewModel
             If recipId = "99999" Then Return
             Dim row = Record(recipId, transId)
             If row Is Nothing Then Return
-            Execute("UPDATE " & _table & " SET IsPrinted = @p WHERE Id = @id", Prm("@p", printed), Prm("@id", row("Id")))
+            Exec("UPDATE " & _table & " SET IsPrinted = @p WHERE Id = @id", "@p", printed, "@id", row("Id"))
         End Sub
 
     End Class

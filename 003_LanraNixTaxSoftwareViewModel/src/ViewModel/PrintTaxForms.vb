@@ -57,21 +57,21 @@ Namespace ViewModel
         End Sub
 
         Public Function FormAlignmentList() As DataTable
-            Return PrintTaxBase.Query("SELECT Id, AlignmentMeasure FROM FormAlignment")
+            Return _BaseVM.GetTable("SELECT Id, AlignmentMeasure FROM FormAlignment")
         End Function
 
         ''' <summary>"form;line;column;second form" saved for the form, or empty.</summary>
         Public Function DisplayAlignment(code As String) As String
-            Dim dt = PrintTaxBase.Query("SELECT AlignmentMeasure FROM FormAlignment WHERE AlignmentMeasure LIKE CONCAT(@c, ';%')", PrintTaxBase.Prm("@c", code))
+            Dim dt = _BaseVM.GetTable("SELECT AlignmentMeasure FROM FormAlignment WHERE AlignmentMeasure LIKE CONCAT(@c, ';%')", "@c", code)
             Return If(dt.Rows.Count = 0, String.Empty, dt.Rows(0)(0).ToString())
         End Function
 
         Public Sub UpdateAlignment(formId As String, line As String, column As String, secondForm As String)
-            Dim measure = PrintTaxBase.Prm("@m", String.Join(";", formId, line, column, secondForm))
+            Dim measure = String.Join(";", formId, line, column, secondForm)
             If DisplayAlignment(formId) = String.Empty Then
-                PrintTaxBase.Execute("INSERT INTO FormAlignment (Id, AlignmentMeasure) SELECT COALESCE(MAX(Id), 0) + 1, @m FROM FormAlignment", measure)
+                Exec("INSERT INTO FormAlignment (Id, AlignmentMeasure) SELECT COALESCE(MAX(Id), 0) + 1, @m FROM FormAlignment", "@m", measure)
             Else
-                PrintTaxBase.Execute("UPDATE FormAlignment SET AlignmentMeasure = @m WHERE AlignmentMeasure LIKE CONCAT(@c, ';%')", measure, PrintTaxBase.Prm("@c", formId))
+                Exec("UPDATE FormAlignment SET AlignmentMeasure = @m WHERE AlignmentMeasure LIKE CONCAT(@c, ';%')", "@m", measure, "@c", formId)
             End If
         End Sub
 

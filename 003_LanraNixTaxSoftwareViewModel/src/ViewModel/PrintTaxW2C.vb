@@ -33,8 +33,8 @@ Namespace ViewModel
 
         ''' <summary>The years the payer's W-2Cs correct, as DtTaxYear {Id, YearCorrected}.</summary>
         Public Sub RetrieveTaxYear(compId As String, method As Integer)
-            DtTaxYear = Query("SELECT DISTINCT f.YearCorrected AS Id, f.YearCorrected FROM IrsFormDataW2c f JOIN Recipient r ON r.Id = f.RecipientId " &
-                              "WHERE r.FilerId = @c ORDER BY f.YearCorrected", Prm("@c", CInt(compId)))
+            DtTaxYear = _BaseVM.GetTable("SELECT DISTINCT f.YearCorrected AS Id, f.YearCorrected FROM IrsFormDataW2c f JOIN Recipient r ON r.Id = f.RecipientId " &
+                              "WHERE r.FilerId = @c ORDER BY f.YearCorrected", "@c", CInt(compId))
         End Sub
 
         Public Sub PrepareW2C(compId As String, recipId As String, transId As String)

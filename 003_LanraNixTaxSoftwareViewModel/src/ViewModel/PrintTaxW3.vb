@@ -39,35 +39,35 @@ Namespace ViewModel
         End Sub
 
         Public Sub RetrieveTaxData(compId As String, method As Integer)
-            DtTax = Query(Sums & MethodFilter(method), Prm("@c", CInt(compId)))
+            DtTax = _BaseVM.GetTable(Sums & MethodFilter(method), "@c", CInt(compId))
         End Sub
 
         Public Sub RetrieveTaxDataByState(compId As String, state As String, stateId As String, method As Integer)
-            DtTax = Query(Sums & " AND f.StateCode1 = @s" & MethodFilter(method), Prm("@c", CInt(compId)), Prm("@s", state))
+            DtTax = _BaseVM.GetTable(Sums & " AND f.StateCode1 = @s" & MethodFilter(method), "@c", CInt(compId), "@s", state)
         End Sub
 
         ''' <summary>DtTaxStates {Id, StateId, StateCode}: "X" for the whole payer, then the states of its W-2s.</summary>
         Public Sub RetrieveTaxStates(compId As String, method As Integer)
-            DtTaxStates = Query("SELECT 0 AS Id, '' AS StateId, 'X' AS StateCode UNION ALL SELECT MIN(f.Id), MIN(f.StateId1), f.StateCode1 " &
+            DtTaxStates = _BaseVM.GetTable("SELECT 0 AS Id, '' AS StateId, 'X' AS StateCode UNION ALL SELECT MIN(f.Id), MIN(f.StateId1), f.StateCode1 " &
                                 "FROM IrsFormDataW2 f JOIN Recipient r ON r.Id = f.RecipientId WHERE r.FilerId = @c AND COALESCE(f.StateCode1, '') <> ''" &
-                                MethodFilter(method) & " GROUP BY f.StateCode1", Prm("@c", CInt(compId)))
+                                MethodFilter(method) & " GROUP BY f.StateCode1", "@c", CInt(compId))
         End Sub
 
         Public Sub PrepareW3ByFiler(compId As String)
-            PrepareTransmittal(compId, Query(Sums, Prm("@c", CInt(compId))).Rows(0), W3Row(compId))
+            PrepareTransmittal(compId, _BaseVM.GetTable(Sums, "@c", CInt(compId)).Rows(0), W3Row(compId))
         End Sub
 
         Public Sub PrepareW3ByFilerByState(compId As String, state As String, stateId As String)
-            Dim sums = Query(Sums & " AND f.StateCode1 = @s", Prm("@c", CInt(compId)), Prm("@s", state))
-            sums.Columns.Add("StateCode")
-            sums.Columns.Add("StateId")
-            sums.Rows(0)("StateCode") = state
-            sums.Rows(0)("StateId") = stateId
-            PrepareTransmittal(compId, W3Row(compId), sums.Rows(0))
+            Dim byState = _BaseVM.GetTable(Sums & " AND f.StateCode1 = @s", "@c", CInt(compId), "@s", state)
+            byState.Columns.Add("StateCode")
+            byState.Columns.Add("StateId")
+            byState.Rows(0)("StateCode") = state
+            byState.Rows(0)("StateId") = stateId
+            PrepareTransmittal(compId, W3Row(compId), byState.Rows(0))
         End Sub
 
         Private Shared Function W3Row(compId As String) As DataRow
-            Return Query("SELECT * FROM IrsFormDataW3 WHERE FilerId = @c", Prm("@c", CInt(compId))).AsEnumerable().FirstOrDefault()
+            Return _BaseVM.GetTable("SELECT * FROM IrsFormDataW3 WHERE FilerId = @c", "@c", CInt(compId)).AsEnumerable().FirstOrDefault()
         End Function
 
         Public Sub RevertW2ToUnFinished()
