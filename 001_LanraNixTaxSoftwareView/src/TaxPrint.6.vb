@@ -11,6 +11,8 @@ Partial Friend Class TaxPrint
 #Region "Event handlers"
 
     Private Sub cmdPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrint.Click
+        Dim strDefaultPrinterName, strPrinterName As String
+        Dim objNetwork As Object
         Try
             Dim EfileForm As DialogResult
             ' The e-file encouragement dialog is only offered while the host's CheckEfilePopUp
@@ -38,8 +40,6 @@ Partial Friend Class TaxPrint
 
                 Dim reportPage As CrystalDecisions.CrystalReports.Engine.ReportDocument
                 Dim PrintPage As PrintTaxForms = New ViewModel.PrintTaxForms
-                Dim strDefaultPrinterName, strPrinterName As String
-                Dim objNetwork As Object
 
                 bBoth = False
 
@@ -1421,10 +1421,6 @@ Partial Friend Class TaxPrint
                 txtTrans.Text = ""
                 lstSSN.Items.Clear()
                 lstTemp.Items.Clear()
-                ' The earlier default printer is put back only here. Any Exit Sub above, and the
-                ' Catch path, return with strPrinterName still set as the default.
-                objNetwork.SetDefaultPrinter(strDefaultPrinterName)
-                objNetwork = Nothing
             End If
         Catch ex As Exception
             ' Errors whose message contains "RPC server" are reported as a printer problem. Every
@@ -1435,6 +1431,9 @@ Partial Friend Class TaxPrint
                 MsgBox(ex.Message)
             End If
 
+        Finally
+            ' The earlier default printer is put back on every way out, early exits and errors included.
+            If objNetwork IsNot Nothing Then objNetwork.SetDefaultPrinter(strDefaultPrinterName)
         End Try
     End Sub
 

@@ -1336,7 +1336,7 @@ Partial Friend Class TaxPrint
 
                 If optPreprinted.Checked Then
 
-                    Dim ReportDocument As ReportDocument = New rpt99div_a_pre
+                    Dim ReportDocument As ReportDocument = New rpt99div_b_pre
 
                     _vm1099Div.Print1099DivPreprinted(ReportDocument, Me.txtTwipUpDown1.Text, Me.txtTwipUpDown2.Text, Me.txtTwipLeftRight.Text, PreprintedW2)
 
@@ -1390,7 +1390,7 @@ Partial Friend Class TaxPrint
 
                 If optPreprinted.Checked Then
 
-                    Dim ReportDocument As ReportDocument = New rpt99div_a_pre
+                    Dim ReportDocument As ReportDocument = New rpt99div_c_pre
 
                     _vm1099Div.Print1099DivPreprinted(ReportDocument, Me.txtTwipUpDown1.Text, Me.txtTwipUpDown2.Text, Me.txtTwipLeftRight.Text, PreprintedW2)
 
