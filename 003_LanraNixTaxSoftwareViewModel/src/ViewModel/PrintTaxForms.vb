@@ -79,7 +79,8 @@ Namespace ViewModel
         Public Sub PrintInstructions(fileName As String)
             Dim file = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Instructions", fileName)
             If Environment.OSVersion.Platform = PlatformID.Unix Then
-                Process.Start("lp", "-d """ & GetPrinterName() & """ """ & file & """").WaitForExit()
+                Dim printer = GetPrinterName()
+                Process.Start("lp", If(printer = "", "", "-d """ & printer & """ ") & """" & file & """").WaitForExit()
             Else
                 Process.Start(New ProcessStartInfo(file) With {.Verb = "print", .UseShellExecute = True})
             End If
