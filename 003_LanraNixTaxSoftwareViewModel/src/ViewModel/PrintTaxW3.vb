@@ -28,7 +28,7 @@ Namespace ViewModel
 
         Protected Overrides ReadOnly Property ListFilter As String
             Get
-                Return If(CStr(FilterValue).Length = 2, " AND f.StateCode1 = @x", "")
+                Return If(Len(CStr(FilterValue)) = 2, " AND f.StateCode1 = @x", "")
             End Get
         End Property
 
