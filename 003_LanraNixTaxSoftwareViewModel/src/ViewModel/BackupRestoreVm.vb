@@ -15,12 +15,6 @@ Namespace ViewModel
             End Get
         End Property
 
-        Public ReadOnly Property SoftwareName As String
-            Get
-                Return SoftwareTitle
-            End Get
-        End Property
-
         Public ReadOnly Property BackupHelpTopic As String
             Get
                 Return "Backup_Restore.htm"

@@ -19,7 +19,7 @@ Namespace ViewModel
         ''' Payers with forms of the type: flag 0 not yet e-filed, 1 e-filed, 2 any.
         ''' </summary>
         Public Function GetFilterByFormType(ByVal formType As String, ByVal flag As Integer) As DataTable
-            Return Query("SELECT DISTINCT f.Id, fb.EntityName1" & String.Format(FormJoin, FormTable(formType)) &
+            Return _BaseVM.GetTable("SELECT DISTINCT f.Id, fb.EntityName1" & String.Format(FormJoin, FormTable(formType)) &
                          " JOIN Filer f ON f.Id = r.FilerId JOIN BusinessEntity fb ON fb.Id = f.FilerEntityId" &
                          " WHERE (@Flag = 2 OR t.IsEFile = @Flag) ORDER BY fb.EntityName1", "@Flag", flag)
         End Function
@@ -29,7 +29,7 @@ Namespace ViewModel
         ''' and form id (fid), sorted by "TIN", "First Name", "Last Name" or "Company Name".
         ''' </summary>
         Public Function GetEmployeeByFormType(ByVal formType As String, ByVal flag As Integer, ByVal payerId As String, ByVal sort As String) As DataTable
-            Dim dt = Query("SELECT t.Id AS fid, b.TaxId, b.EntityName1, b.PersNameFirst, b.PersNameLast" & String.Format(FormJoin, FormTable(formType)) &
+            Dim dt = _BaseVM.GetTable("SELECT t.Id AS fid, b.TaxId, b.EntityName1, b.PersNameFirst, b.PersNameLast" & String.Format(FormJoin, FormTable(formType)) &
                            " WHERE r.FilerId = @FilerId AND t.IsEFile = @Flag", "@FilerId", payerId, "@Flag", flag)
             dt.Columns.Add("TaxIdAndEntityName")
             For Each row As DataRow In dt.Rows
@@ -48,7 +48,7 @@ Namespace ViewModel
         End Function
 
         Public Sub GetTaxDataByFilterFor94C(ByVal formType As String, ByVal filerId As String)
-            Dim dt = Query("SELECT * FROM " & FormTable(formType) & " WHERE FilerId = @FilerId", "@FilerId", filerId)
+            Dim dt = _BaseVM.GetTable("SELECT * FROM " & FormTable(formType) & " WHERE FilerId = @FilerId", "@FilerId", filerId)
             dt.TableName = formType & "_" & filerId
             TableListFor94C.Add(dt)
         End Sub
@@ -65,7 +65,7 @@ Namespace ViewModel
         ''' Adds the form rows with the recipient's name, address and decrypted TIN and the payer's id.
         ''' </summary>
         Private Sub AddTaxData(ByVal formType As String, ByVal where As String, ParamArray nameValues() As Object)
-            Dim dt = Query("SELECT t.*, r.FilerId, b.TaxId AS RecipientTaxId, b.EntityName1, b.PersNameFirst, b.PersNameLast, b.AddressStreetLine1, b.AddressCity," &
+            Dim dt = _BaseVM.GetTable("SELECT t.*, r.FilerId, b.TaxId AS RecipientTaxId, b.EntityName1, b.PersNameFirst, b.PersNameLast, b.AddressStreetLine1, b.AddressCity," &
                            " b.AddressStateOrProvince, b.AddressPostalCode" & String.Format(FormJoin, FormTable(formType)) & " WHERE " & where, nameValues)
             For Each row As DataRow In dt.Rows
                 row("RecipientTaxId") = Utilities.DataEncryption.Decrypt(row("RecipientTaxId").ToString)
@@ -84,7 +84,7 @@ Namespace ViewModel
         Private Sub SetEfiled(ByVal tables As List(Of DataTable), ByVal formType As String, ByVal filed As Boolean)
             For Each dt In tables
                 For Each row As DataRow In dt.Rows
-                    Execute("UPDATE " & FormTable(formType) & " SET IsEFile = @IsEFile WHERE Id = @Id", "@IsEFile", filed, "@Id", row("Id"))
+                    Exec("UPDATE " & FormTable(formType) & " SET IsEFile = @IsEFile WHERE Id = @Id", "@IsEFile", filed, "@Id", row("Id"))
                 Next
             Next
         End Sub
@@ -105,7 +105,7 @@ Namespace ViewModel
         ''' number of forms sent so far.
         ''' </summary>
         Public Sub Submit(ByVal progress As Action(Of Integer))
-            Dim preparer = DBUtils.ExecuteDataset(ConnectionString, CommandType.StoredProcedure, "GetPreparer").Tables(0).Rows(0)
+            Dim preparer = DBUtils.ExecuteDataset(_BaseVM.ConnectionString, CommandType.StoredProcedure, "GetPreparer").Tables(0).Rows(0)
             Dim client As New EfileServiceClient("https://" & preparer("PartnerSite").ToString & "/WebService/TaxFormImportService.svc")
             Dim sent As Integer = 0
             For Each payer In TableList.SelectMany(Function(t) t.Rows.Cast(Of DataRow)).GroupBy(Function(r) r("FilerId").ToString)
@@ -123,7 +123,7 @@ Namespace ViewModel
         End Sub
 
         Private Function PayerTable(ByVal filerId As String) As DataTable
-            Dim dt = Query("SELECT f.Id, b.EntityName1, b.TaxId, b.AddressStreetLine1, b.AddressCity, b.AddressStateOrProvince, b.AddressPostalCode" &
+            Dim dt = _BaseVM.GetTable("SELECT f.Id, b.EntityName1, b.TaxId, b.AddressStreetLine1, b.AddressCity, b.AddressStateOrProvince, b.AddressPostalCode" &
                            " FROM Filer f JOIN BusinessEntity b ON b.Id = f.FilerEntityId WHERE f.Id = @Id", "@Id", filerId)
             For Each row As DataRow In dt.Rows
                 row("TaxId") = Utilities.DataEncryption.Decrypt(row("TaxId").ToString)
@@ -135,9 +135,9 @@ Namespace ViewModel
         Private Function Form1094C(ByVal filerId As String) As DataTable
             Dim existing = TableListFor94C.FirstOrDefault(Function(t) t.TableName = "1094-C_" & filerId)
             If existing Is Nothing OrElse existing.Rows.Count = 0 Then
-                Execute("INSERT INTO IrsFormData1094C (FilerId) VALUES (@FilerId)", "@FilerId", filerId)
+                Exec("INSERT INTO IrsFormData1094C (FilerId) VALUES (@FilerId)", "@FilerId", filerId)
             End If
-            Dim dt = Query("SELECT * FROM IrsFormData1094C WHERE FilerId = @FilerId", "@FilerId", filerId)
+            Dim dt = _BaseVM.GetTable("SELECT * FROM IrsFormData1094C WHERE FilerId = @FilerId", "@FilerId", filerId)
             dt.TableName = "Form1094C"
             Return dt
         End Function

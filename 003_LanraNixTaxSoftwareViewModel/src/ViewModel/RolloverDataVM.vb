@@ -68,7 +68,7 @@ Namespace ViewModel
         End Sub
 
         Public Overrides Sub ResetBusinessEntityDescription()
-            Execute("UPDATE BusinessEntity SET Description = NULL WHERE Description LIKE 'PY:%'")
+            Exec("UPDATE BusinessEntity SET Description = NULL WHERE Description LIKE 'PY:%'")
         End Sub
 
         Public Overrides Sub CreateBusinessEntityAllPayers()
@@ -110,7 +110,7 @@ Namespace ViewModel
 
         Private Sub CreatePayer(ByVal row As DataRow)
             Dim entityId = NewEntity("PY:" & row("COMPFEDID").ToString, row("FEDERALID"), row("P_NAME"), Cell(row, "P_NAME2"), row, "P_", "@IsTaxIdSSN", False)
-            Execute("INSERT INTO Filer (FilerEntityId) VALUES (@EntityId)", "@EntityId", entityId)
+            Exec("INSERT INTO Filer (FilerEntityId) VALUES (@EntityId)", "@EntityId", entityId)
         End Sub
 
         Private Sub CreateRecipient(ByVal row As DataRow)
@@ -119,7 +119,7 @@ Namespace ViewModel
             Dim name = (row("R_FNAME").ToString & " " & row("R_LNAME").ToString).Trim
             Dim entityId = NewEntity("PY:R" & row("PERSID").ToString, row("R_SSN"), name, Cell(row, "R_NAME2"), row, "R_", "@PersNameFirst", row("R_FNAME"), "@PersNameMiddle", Cell(row, "R_MNAME"),
                                      "@PersNameLast", row("R_LNAME"), "@PersNameSuffix", Cell(row, "R_SUFFIX"), "@IsTaxIdSSN", True)
-            Execute("INSERT INTO Recipient (RecipientEntityId, FilerId) VALUES (@EntityId, @FilerId)", "@EntityId", entityId, "@FilerId", filerId)
+            Exec("INSERT INTO Recipient (RecipientEntityId, FilerId) VALUES (@EntityId, @FilerId)", "@EntityId", entityId, "@FilerId", filerId)
         End Sub
 
         ''' <summary>
@@ -128,11 +128,11 @@ Namespace ViewModel
         Public Overrides Sub CreateEfileAccountforPreparer()
             If _efile.Rows.Count = 0 OrElse Not _efile.Columns.Contains("USERID") Then Return
             Dim row = _efile.Rows(0)
-            Execute("UPDATE Preparer SET UserId = @UserId, PreparerEmail = @Email, IsUsed = 1 WHERE IsUsed IS NULL", "@UserId", row("USERID").ToString, "@Email", Cell(row, "EMAIL").ToString)
+            Exec("UPDATE Preparer SET UserId = @UserId, PreparerEmail = @Email, IsUsed = 1 WHERE IsUsed IS NULL", "@UserId", row("USERID").ToString, "@Email", Cell(row, "EMAIL").ToString)
         End Sub
 
         Public Overrides Sub UpdateStateOrProvince()
-            Execute("UPDATE BusinessEntity SET AddressStateOrProvince = UPPER(TRIM(AddressStateOrProvince)) WHERE Description LIKE 'PY:%'")
+            Exec("UPDATE BusinessEntity SET AddressStateOrProvince = UPPER(TRIM(AddressStateOrProvince)) WHERE Description LIKE 'PY:%'")
         End Sub
 
         Public Overrides Sub ListOfRecipientsPerPayer(ByVal payerId As String, ByRef dt As DataTable)
@@ -153,7 +153,7 @@ Namespace ViewModel
             Dim prior = _payers.Select("CompanyId = '" & payerId.Replace("'", "''") & "'")
             If prior.Length = 0 Then Return False
             Dim tin = prior(0)("FEDERALID").ToString
-            Return Query("SELECT b.TaxId FROM Filer f JOIN BusinessEntity b ON b.Id = f.FilerEntityId").Rows.Cast(Of DataRow).
+            Return _BaseVM.GetTable("SELECT b.TaxId FROM Filer f JOIN BusinessEntity b ON b.Id = f.FilerEntityId").Rows.Cast(Of DataRow).
                 Any(Function(r) Utilities.DataEncryption.Decrypt(r("TaxId").ToString) = tin)
         End Function
 
@@ -173,7 +173,7 @@ Namespace ViewModel
         ''' start no longer offers it.
         ''' </summary>
         Public Sub UpdatePriorYearImportWhenExit(ByVal path As String)
-            Execute("UPDATE Setting SET PriorVersion_DirectoryName = @Folder, Status = 'PriorYearImported'", "@Folder", If(path = String.Empty, String.Empty, IO.Path.GetDirectoryName(path)))
+            Exec("UPDATE Setting SET PriorVersion_DirectoryName = @Folder, Status = 'PriorYearImported'", "@Folder", If(path = String.Empty, String.Empty, IO.Path.GetDirectoryName(path)))
         End Sub
 
         ''' <summary>

@@ -61,7 +61,7 @@ Namespace ViewModel
         ''' </summary>
         Public Sub DeleteData()
             If IsRecipientsList Then Return
-            Execute("DELETE t FROM " & FormTable(_formName) & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @FilerId AND t.IsEFile = 0", "@FilerId", _filer.Id)
+            Exec("DELETE t FROM " & FormTable(_formName) & " t JOIN Recipient r ON r.Id = t.RecipientId WHERE r.FilerId = @FilerId AND t.IsEFile = 0", "@FilerId", _filer.Id)
         End Sub
 
         Public Sub ValidateExcelData(ByVal dt As DataTable)
@@ -95,9 +95,9 @@ Namespace ViewModel
         ''' Replaces the error list of this payer and form with the rows just refused.
         ''' </summary>
         Public Sub SaveToErrorExcel(ByVal dt As DataTable)
-            Execute("DELETE FROM ErrorExcel WHERE FilerId = @FilerId AND TaxForm = @TaxForm", "@FilerId", _filer.Id, "@TaxForm", _formName)
+            Exec("DELETE FROM ErrorExcel WHERE FilerId = @FilerId AND TaxForm = @TaxForm", "@FilerId", _filer.Id, "@TaxForm", _formName)
             For Each e As DataRow In _errors.Rows
-                Execute("INSERT INTO ErrorExcel (FilerId, TaxForm, RowNumber, RecipientTaxId, RecipientName, ErrorMessage, ImportDate) VALUES (@FilerId, @TaxForm, @RowNumber, @RecipientTaxId, @RecipientName, @ErrorMessage, @ImportDate)",
+                Exec("INSERT INTO ErrorExcel (FilerId, TaxForm, RowNumber, RecipientTaxId, RecipientName, ErrorMessage, ImportDate) VALUES (@FilerId, @TaxForm, @RowNumber, @RecipientTaxId, @RecipientName, @ErrorMessage, @ImportDate)",
                         "@FilerId", _filer.Id, "@TaxForm", _formName, "@RowNumber", e("RowNumber"), "@RecipientTaxId", Utilities.DataEncryption.Encrypt(e("RecipientTaxId").ToString),
                         "@RecipientName", e("RecipientName"), "@ErrorMessage", e("ErrorMessage"), "@ImportDate", Date.Now)
             Next
@@ -122,7 +122,7 @@ Namespace ViewModel
         ''' </summary>
         Public Sub PrepareData()
             _recipientIds.Clear()
-            For Each r As DataRow In Query("SELECT r.Id, b.TaxId FROM Recipient r JOIN BusinessEntity b ON b.Id = r.RecipientEntityId WHERE r.FilerId = @FilerId", "@FilerId", _filer.Id).Rows
+            For Each r As DataRow In _BaseVM.GetTable("SELECT r.Id, b.TaxId FROM Recipient r JOIN BusinessEntity b ON b.Id = r.RecipientEntityId WHERE r.FilerId = @FilerId", "@FilerId", _filer.Id).Rows
                 _recipientIds(Digits(Utilities.DataEncryption.Decrypt(r("TaxId").ToString))) = CInt(r("Id"))
             Next
         End Sub
@@ -147,14 +147,14 @@ Namespace ViewModel
                 Next
                 If HasTaxYear Then values.AddRange({"@TaxYear", 2017})
                 If _formName = "W-2C" Then values.AddRange({"@YearCorrected", CInt(Val(CorrectedYear))})
-                Execute(sql, values.ToArray)
+                Exec(sql, values.ToArray)
             Next
             message = dt.Rows.Count & " " & _formName & " forms imported."
         End Sub
 
         Private ReadOnly Property HasTaxYear As Boolean
             Get
-                Return Query("SHOW COLUMNS FROM " & FormTable(_formName) & " LIKE 'TaxYear'").Rows.Count > 0
+                Return _BaseVM.GetTable("SHOW COLUMNS FROM " & FormTable(_formName) & " LIKE 'TaxYear'").Rows.Count > 0
             End Get
         End Property
 
@@ -178,7 +178,7 @@ Namespace ViewModel
                 Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN"}).ToList
                 If _recipientIds.ContainsKey(tin) Then
                     If overwrite Then
-                        Execute("UPDATE BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id SET " & String.Join(", ", names.Select(Function(n) "b." & n & " = @" & n)) & " WHERE r.Id = @RecipientId",
+                        Exec("UPDATE BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id SET " & String.Join(", ", names.Select(Function(n) "b." & n & " = @" & n)) & " WHERE r.Id = @RecipientId",
                                 values.Concat({"@RecipientId", _recipientIds(tin)}).ToArray)
                     End If
                 Else
