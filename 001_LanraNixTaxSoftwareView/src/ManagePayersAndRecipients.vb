@@ -43,7 +43,7 @@ Public Class ManagePayersAndRecipients
     End Sub
 
     Private Sub LoadRecipients()
-        lstRecipients.DataSource = If(SelectedPayer Is Nothing, Nothing, RecipientVM.GetRecipients(_currMdiHostVm, SelectedPayer))
+        lstRecipients.DataSource = If(SelectedPayer Is Nothing, New List(Of RecipientVM), RecipientVM.GetRecipients(_currMdiHostVm, SelectedPayer))
         btnEditPayer.Enabled = SelectedPayer IsNot Nothing
         btnDeletePayer.Enabled = SelectedPayer IsNot Nothing
         btnNewRecipient.Enabled = SelectedPayer IsNot Nothing

@@ -4,7 +4,7 @@
 Public Class PayersTests
 
     Friend Shared Function NewPayer(name As String) As FilerVm
-        Dim payer As New FilerVm(New MdiHostVM(), 0) With {.EntityName1 = name, .TaxId = "12-3456789", .OfficeLocationCode = "0001"}
+        Dim payer As New FilerVm(New MdiHostVM(), 0) With {.EntityName1 = name, .TaxId = "12-3456789", .OfficeLocationCode = "0001", .ContactPerson = "Pat"}
         payer.EntityAddress = New AddressInfo With {.AddressLine1 = "1 Main St", .City = "Albany", .StateOrProvince = "NY", .PostalCode = "12207", .CountryCode = "US"}
         Assert.Empty(payer.Update())
         Return payer
@@ -165,6 +165,7 @@ Public Class PayersTests
                                        dialog.cboCountry.SelectedValue = "US"
                                        dialog.cboStateOrProvince.SelectedValue = "NY"
                                        dialog.txtPostalCode.Text = "14201"
+                                       dialog.txtContactName.Text = "Pat"
                                        dialog.btnSave.PerformClick()
                                        shown.Add(closed.Count.ToString())
                                        dialog.txtFilerName1.Text = "Dialog Payer Inc"

@@ -7,6 +7,8 @@ Namespace ViewModel
         Public Function FilerValid(vm As BaseBusinessEntityVm, lstError As Dictionary(Of String, String)) As Dictionary(Of String, String)
             lstError = If(lstError, New Dictionary(Of String, String))
             If String.IsNullOrWhiteSpace(vm.EntityName1) Then lstError.Add("EntityName1|required", "Payer/Company name is required.")
+            If String.IsNullOrWhiteSpace(vm.OfficeLocationCode) Then lstError.Add("OfficeLocationCode|required", "Location code is required.")
+            If String.IsNullOrWhiteSpace(TryCast(vm, FilerVm)?.ContactPerson) Then lstError.Add("ContactPerson|required", "Contact name is required.")
             Return EntityValid(vm, lstError)
         End Function
 
