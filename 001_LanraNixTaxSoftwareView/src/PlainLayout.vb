@@ -1,5 +1,5 @@
 ''' <summary>
-''' Places the boxes of a form control that has no drawn layout: four columns, each box under
+''' Places the boxes of a form control that has no drawn layout: three columns, each box under
 ''' a caption label.
 ''' </summary>
 Friend Module PlainLayout
@@ -9,8 +9,8 @@ Friend Module PlainLayout
         If TypeOf host Is ScrollableControl Then CType(host, ScrollableControl).AutoScroll = True
         For i As Integer = 0 To items.Length - 1 Step 2
             Dim ctl As Control = items(i)
-            Dim x As Integer = 6 + ((i \ 2) Mod 4) * 218
-            Dim y As Integer = 4 + ((i \ 2) \ 4) * 40
+            Dim x As Integer = 6 + ((i \ 2) Mod 3) * 218
+            Dim y As Integer = 4 + ((i \ 2) \ 3) * 40
             If TypeOf ctl Is Label Then
                 If ctl.Text = "" Then ctl.Text = items(i + 1)
                 ctl.AutoSize = True
