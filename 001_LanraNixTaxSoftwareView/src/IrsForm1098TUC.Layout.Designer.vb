@@ -17,13 +17,13 @@ Partial Class IrsForm1098TUC
         Me.txtRecipientAddressLine1 = New TextBox With {.Name = "txtRecipientAddressLine1"}
         Me.txtRecipientAddressLine2 = New TextBox With {.Name = "txtRecipientAddressLine2"}
         Me.chkIsCorrected = New CheckBox With {.Name = "chkIsCorrected"}
+        Me.txtAccountNumber = New TextBox With {.Name = "txtAccountNumber"}
         Me.txtQualifiledReceived = New TextBox With {.Name = "txtQualifiledReceived"}
         Me.txtAmountsBilled = New TextBox With {.Name = "txtAmountsBilled"}
         Me.txtAdjustmentsYear = New TextBox With {.Name = "txtAdjustmentsYear"}
         Me.txtScholarships = New TextBox With {.Name = "txtScholarships"}
-        Me.txtAdjustCsholarships = New TextBox With {.Name = "txtAdjustCsholarships"}
         Me.txtInsrefund = New TextBox With {.Name = "txtInsrefund"}
-        Me.txtAccountNumber = New TextBox With {.Name = "txtAccountNumber"}
+        Me.txtAdjustCsholarships = New TextBox With {.Name = "txtAdjustCsholarships"}
         Me.chkIsVoid = New CheckBox With {.Name = "chkIsVoid"}
         Me.chkMethod = New CheckBox With {.Name = "chkMethod"}
         Me.chkGraduate = New CheckBox With {.Name = "chkGraduate"}
@@ -47,13 +47,13 @@ Partial Class IrsForm1098TUC
             Me.txtRecipientAddressLine1, "Recipient Address Line1", _
             Me.txtRecipientAddressLine2, "Recipient Address Line2", _
             Me.chkIsCorrected, "Is Corrected", _
+            Me.txtAccountNumber, "Account Number", _
             Me.txtQualifiledReceived, "Qualifiled Received", _
             Me.txtAmountsBilled, "Amounts Billed", _
             Me.txtAdjustmentsYear, "Adjustments Year", _
             Me.txtScholarships, "Scholarships", _
-            Me.txtAdjustCsholarships, "Adjust Csholarships", _
             Me.txtInsrefund, "Insrefund", _
-            Me.txtAccountNumber, "Account Number", _
+            Me.txtAdjustCsholarships, "Adjust Csholarships", _
             Me.chkIsVoid, "Is Void", _
             Me.chkMethod, "Method", _
             Me.chkGraduate, "Graduate", _

@@ -17,11 +17,11 @@ Partial Class IrsForm1098UC
         Me.txtRecipientAddressLine1 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine1"}
         Me.txtRecipientAddressLine2 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine2"}
         Me.txtRecipientAddressCityStateZip = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressCityStateZip"}
-        Me.dtpOrigination = New System.Windows.Forms.TextBox With {.Name = "dtpOrigination"}
         Me.chkIsCorrected = New System.Windows.Forms.CheckBox With {.Name = "chkIsCorrected"}
-        Me.txtOutStandingMor = New System.Windows.Forms.TextBox With {.Name = "txtOutStandingMor"}
         Me.txtMortage = New System.Windows.Forms.TextBox With {.Name = "txtMortage"}
+        Me.txtOutStandingMor = New System.Windows.Forms.TextBox With {.Name = "txtOutStandingMor"}
         Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
+        Me.dtpOrigination = New System.Windows.Forms.TextBox With {.Name = "dtpOrigination"}
         Me.txtRefundOverpaid = New System.Windows.Forms.TextBox With {.Name = "txtRefundOverpaid"}
         Me.txtAccontNum = New System.Windows.Forms.TextBox With {.Name = "txtAccontNum"}
         Me.txtMortgageIns = New System.Windows.Forms.TextBox With {.Name = "txtMortgageIns"}
@@ -54,11 +54,11 @@ Partial Class IrsForm1098UC
             Me.txtRecipientAddressLine1, "Recipient Address Line1", _
             Me.txtRecipientAddressLine2, "Recipient Address Line2", _
             Me.txtRecipientAddressCityStateZip, "Recipient Address City State Zip", _
-            Me.dtpOrigination, "Origination", _
             Me.chkIsCorrected, "Is Corrected", _
-            Me.txtOutStandingMor, "Out Standing Mor", _
             Me.txtMortage, "Mortage", _
+            Me.txtOutStandingMor, "Out Standing Mor", _
             Me.chkIsVoid, "Is Void", _
+            Me.dtpOrigination, "Origination", _
             Me.txtRefundOverpaid, "Refund Overpaid", _
             Me.txtAccontNum, "Accont Num", _
             Me.txtMortgageIns, "Mortgage Ins", _

@@ -17,24 +17,24 @@ Partial Class IrsForm1099BUC
         Me.txtRecipientAddressLine1 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine1"}
         Me.txtRecipientAddressLine2 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine2"}
         Me.txtRecipientAddressCityStateZip = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressCityStateZip"}
-        Me.txtDateAcquired = New System.Windows.Forms.TextBox With {.Name = "txtDateAcquired"}
-        Me.txtDateSold = New System.Windows.Forms.TextBox With {.Name = "txtDateSold"}
         Me.chkIsCorrected = New System.Windows.Forms.CheckBox With {.Name = "chkIsCorrected"}
-        Me.txtAmtProceeds = New System.Windows.Forms.TextBox With {.Name = "txtAmtProceeds"}
-        Me.txtAmtCost = New System.Windows.Forms.TextBox With {.Name = "txtAmtCost"}
-        Me.txtAmtWashSales = New System.Windows.Forms.TextBox With {.Name = "txtAmtWashSales"}
-        Me.txtAmtAggregateProfit = New System.Windows.Forms.TextBox With {.Name = "txtAmtAggregateProfit"}
         Me.cbb8949 = New System.Windows.Forms.ComboBox With {.Name = "cbb8949"}
         Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
         Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
         Me.txtPropertyDescription = New System.Windows.Forms.TextBox With {.Name = "txtPropertyDescription"}
         Me.txtFORM8949CodeDescription = New System.Windows.Forms.TextBox With {.Name = "txtFORM8949CodeDescription"}
         Me.txtCUSIP = New System.Windows.Forms.TextBox With {.Name = "txtCUSIP"}
+        Me.txtDateAcquired = New System.Windows.Forms.TextBox With {.Name = "txtDateAcquired"}
+        Me.txtDateSold = New System.Windows.Forms.TextBox With {.Name = "txtDateSold"}
+        Me.txtAmtProceeds = New System.Windows.Forms.TextBox With {.Name = "txtAmtProceeds"}
+        Me.txtAmtCost = New System.Windows.Forms.TextBox With {.Name = "txtAmtCost"}
         Me.txtAmtMarketDiscount = New System.Windows.Forms.TextBox With {.Name = "txtAmtMarketDiscount"}
+        Me.txtAmtWashSales = New System.Windows.Forms.TextBox With {.Name = "txtAmtWashSales"}
         Me.txtAmtFederalTax = New System.Windows.Forms.TextBox With {.Name = "txtAmtFederalTax"}
         Me.txtAmtCurrentClosedContract = New System.Windows.Forms.TextBox With {.Name = "txtAmtCurrentClosedContract"}
         Me.txtAmtPriorOpenContract = New System.Windows.Forms.TextBox With {.Name = "txtAmtPriorOpenContract"}
         Me.txtAmtCurrentOpenContract = New System.Windows.Forms.TextBox With {.Name = "txtAmtCurrentOpenContract"}
+        Me.txtAmtAggregateProfit = New System.Windows.Forms.TextBox With {.Name = "txtAmtAggregateProfit"}
         Me.txtAmtBartering = New System.Windows.Forms.TextBox With {.Name = "txtAmtBartering"}
         Me.txtState1 = New System.Windows.Forms.TextBox With {.Name = "txtState1"}
         Me.txtState2 = New System.Windows.Forms.TextBox With {.Name = "txtState2"}
@@ -70,24 +70,24 @@ Partial Class IrsForm1099BUC
             Me.txtRecipientAddressLine1, "Recipient Address Line1", _
             Me.txtRecipientAddressLine2, "Recipient Address Line2", _
             Me.txtRecipientAddressCityStateZip, "Recipient Address City State Zip", _
-            Me.txtDateAcquired, "Date Acquired", _
-            Me.txtDateSold, "Date Sold", _
             Me.chkIsCorrected, "Is Corrected", _
-            Me.txtAmtProceeds, "Amt Proceeds", _
-            Me.txtAmtCost, "Amt Cost", _
-            Me.txtAmtWashSales, "Amt Wash Sales", _
-            Me.txtAmtAggregateProfit, "Amt Aggregate Profit", _
             Me.cbb8949, "8949", _
             Me.chkIsVoid, "Is Void", _
             Me.txtAccountNumber, "Account Number", _
             Me.txtPropertyDescription, "Property Description", _
             Me.txtFORM8949CodeDescription, "FORM8949 Code Description", _
             Me.txtCUSIP, "CUSIP", _
+            Me.txtDateAcquired, "Date Acquired", _
+            Me.txtDateSold, "Date Sold", _
+            Me.txtAmtProceeds, "Amt Proceeds", _
+            Me.txtAmtCost, "Amt Cost", _
             Me.txtAmtMarketDiscount, "Amt Market Discount", _
+            Me.txtAmtWashSales, "Amt Wash Sales", _
             Me.txtAmtFederalTax, "Amt Federal Tax", _
             Me.txtAmtCurrentClosedContract, "Amt Current Closed Contract", _
             Me.txtAmtPriorOpenContract, "Amt Prior Open Contract", _
             Me.txtAmtCurrentOpenContract, "Amt Current Open Contract", _
+            Me.txtAmtAggregateProfit, "Amt Aggregate Profit", _
             Me.txtAmtBartering, "Amt Bartering", _
             Me.txtState1, "State1", _
             Me.txtState2, "State2", _

@@ -17,22 +17,22 @@ Partial Class IrsForm1099LtcUC
         Me.txtRecipientAddressLine1 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine1"}
         Me.txtRecipientAddressLine2 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine2"}
         Me.txtRecipientAddressCityStateZip = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressCityStateZip"}
-        Me.DtpCertified = New System.Windows.Forms.TextBox With {.Name = "DtpCertified"}
+        Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
         Me.chkIsCorrected = New System.Windows.Forms.CheckBox With {.Name = "chkIsCorrected"}
+        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
+        Me.chkIsQualifiedContract = New System.Windows.Forms.CheckBox With {.Name = "chkIsQualifiedContract"}
         Me.txtAmtGrossBenefits = New System.Windows.Forms.TextBox With {.Name = "txtAmtGrossBenefits"}
         Me.txtAmtDeathBenefits = New System.Windows.Forms.TextBox With {.Name = "txtAmtDeathBenefits"}
         Me.chkIsPerDiem = New System.Windows.Forms.CheckBox With {.Name = "chkIsPerDiem"}
         Me.chkIsReimbursed = New System.Windows.Forms.CheckBox With {.Name = "chkIsReimbursed"}
-        Me.chkIsChronically = New System.Windows.Forms.CheckBox With {.Name = "chkIsChronically"}
-        Me.chkIsTerminally = New System.Windows.Forms.CheckBox With {.Name = "chkIsTerminally"}
-        Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
-        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
-        Me.chkIsQualifiedContract = New System.Windows.Forms.CheckBox With {.Name = "chkIsQualifiedContract"}
         Me.txtInsuredTaxId = New System.Windows.Forms.TextBox With {.Name = "txtInsuredTaxId"}
         Me.txtInsuredName1 = New System.Windows.Forms.TextBox With {.Name = "txtInsuredName1"}
         Me.txtInsuredName2 = New System.Windows.Forms.TextBox With {.Name = "txtInsuredName2"}
         Me.txtInsuredAddress1 = New System.Windows.Forms.TextBox With {.Name = "txtInsuredAddress1"}
         Me.txtInsuredAddress2 = New System.Windows.Forms.TextBox With {.Name = "txtInsuredAddress2"}
+        Me.chkIsChronically = New System.Windows.Forms.CheckBox With {.Name = "chkIsChronically"}
+        Me.chkIsTerminally = New System.Windows.Forms.CheckBox With {.Name = "chkIsTerminally"}
+        Me.DtpCertified = New System.Windows.Forms.TextBox With {.Name = "DtpCertified"}
         PlainLayout.Arrange(Me, Me.lblFormYear, "Form Year", _
             Me.lblInstruction, "Instruction", _
             Me.txtTaxpayerNo, "Payer's TIN", _
@@ -50,21 +50,21 @@ Partial Class IrsForm1099LtcUC
             Me.txtRecipientAddressLine1, "Recipient Address Line1", _
             Me.txtRecipientAddressLine2, "Recipient Address Line2", _
             Me.txtRecipientAddressCityStateZip, "Recipient Address City State Zip", _
-            Me.DtpCertified, "Dtp Certified", _
+            Me.chkIsVoid, "Is Void", _
             Me.chkIsCorrected, "Is Corrected", _
+            Me.txtAccountNumber, "Account Number", _
+            Me.chkIsQualifiedContract, "Is Qualified Contract", _
             Me.txtAmtGrossBenefits, "Amt Gross Benefits", _
             Me.txtAmtDeathBenefits, "Amt Death Benefits", _
             Me.chkIsPerDiem, "Is Per Diem", _
             Me.chkIsReimbursed, "Is Reimbursed", _
-            Me.chkIsChronically, "Is Chronically", _
-            Me.chkIsTerminally, "Is Terminally", _
-            Me.chkIsVoid, "Is Void", _
-            Me.txtAccountNumber, "Account Number", _
-            Me.chkIsQualifiedContract, "Is Qualified Contract", _
             Me.txtInsuredTaxId, "Insured Tax Id", _
             Me.txtInsuredName1, "Insured Name1", _
             Me.txtInsuredName2, "Insured Name2", _
             Me.txtInsuredAddress1, "Insured Address1", _
-            Me.txtInsuredAddress2, "Insured Address2")
+            Me.txtInsuredAddress2, "Insured Address2", _
+            Me.chkIsChronically, "Is Chronically", _
+            Me.chkIsTerminally, "Is Terminally", _
+            Me.DtpCertified, "Dtp Certified")
     End Sub
 End Class

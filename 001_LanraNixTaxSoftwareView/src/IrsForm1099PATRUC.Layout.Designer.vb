@@ -17,15 +17,15 @@ Partial Class IrsForm1099PATRUC
         Me.txtRecipientAddressLine1 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine1"}
         Me.txtRecipientAddressLine2 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine2"}
         Me.txtRecipientAddressCityStateZip = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressCityStateZip"}
+        Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
         Me.chkIsCorrected = New System.Windows.Forms.CheckBox With {.Name = "chkIsCorrected"}
+        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
+        Me.chkIsSecondTaxIdNotice = New Windows.Forms.CheckBox With {.Name = "chkIsSecondTaxIdNotice"}
         Me.txtAmtPatronage = New System.Windows.Forms.TextBox With {.Name = "txtAmtPatronage"}
         Me.txtAmtNonPatronage = New System.Windows.Forms.TextBox With {.Name = "txtAmtNonPatronage"}
         Me.txtAmtPerUnit = New System.Windows.Forms.TextBox With {.Name = "txtAmtPerUnit"}
-        Me.txtAmtRedemption = New TextBox With {.Name = "txtAmtRedemption"}
-        Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
-        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
-        Me.chkIsSecondTaxIdNotice = New Windows.Forms.CheckBox With {.Name = "chkIsSecondTaxIdNotice"}
         Me.txtAmtFederalTax = New TextBox With {.Name = "txtAmtFederalTax"}
+        Me.txtAmtRedemption = New TextBox With {.Name = "txtAmtRedemption"}
         Me.txtAmtDomestic = New TextBox With {.Name = "txtAmtDomestic"}
         Me.txtAmtInvestment = New TextBox With {.Name = "txtAmtInvestment"}
         Me.txtAmtWorkCredit = New TextBox With {.Name = "txtAmtWorkCredit"}
@@ -49,15 +49,15 @@ Partial Class IrsForm1099PATRUC
             Me.txtRecipientAddressLine1, "Recipient Address Line1", _
             Me.txtRecipientAddressLine2, "Recipient Address Line2", _
             Me.txtRecipientAddressCityStateZip, "Recipient Address City State Zip", _
+            Me.chkIsVoid, "Is Void", _
             Me.chkIsCorrected, "Is Corrected", _
+            Me.txtAccountNumber, "Account Number", _
+            Me.chkIsSecondTaxIdNotice, "Is Second Tax Id Notice", _
             Me.txtAmtPatronage, "Amt Patronage", _
             Me.txtAmtNonPatronage, "Amt Non Patronage", _
             Me.txtAmtPerUnit, "Amt Per Unit", _
-            Me.txtAmtRedemption, "Amt Redemption", _
-            Me.chkIsVoid, "Is Void", _
-            Me.txtAccountNumber, "Account Number", _
-            Me.chkIsSecondTaxIdNotice, "Is Second Tax Id Notice", _
             Me.txtAmtFederalTax, "Amt Federal Tax", _
+            Me.txtAmtRedemption, "Amt Redemption", _
             Me.txtAmtDomestic, "Amt Domestic", _
             Me.txtAmtInvestment, "Amt Investment", _
             Me.txtAmtWorkCredit, "Amt Work Credit", _

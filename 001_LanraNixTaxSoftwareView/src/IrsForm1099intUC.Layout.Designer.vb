@@ -17,11 +17,9 @@ Partial Class IrsForm1099intUC
         Me.txtRecipientAddressLine1 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine1"}
         Me.txtRecipientAddressLine2 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine2"}
         Me.txtRecipientAddressCityStateZip = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressCityStateZip"}
-        Me.txtState1 = New System.Windows.Forms.TextBox With {.Name = "txtState1"}
-        Me.txtStateIDNo1 = New System.Windows.Forms.TextBox With {.Name = "txtStateIDNo1"}
-        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
-        Me.chkIsCorrected = New System.Windows.Forms.CheckBox With {.Name = "chkIsCorrected"}
         Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
+        Me.chkIsCorrected = New System.Windows.Forms.CheckBox With {.Name = "chkIsCorrected"}
+        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
         Me.txtPayerRTN = New System.Windows.Forms.TextBox With {.Name = "txtPayerRTN"}
         Me.txtInterestIncome = New System.Windows.Forms.TextBox With {.Name = "txtInterestIncome"}
         Me.txtEarlyWithdrawal = New System.Windows.Forms.TextBox With {.Name = "txtEarlyWithdrawal"}
@@ -37,7 +35,9 @@ Partial Class IrsForm1099intUC
         Me.txtBondPremiumOnTreasury = New System.Windows.Forms.TextBox With {.Name = "txtBondPremiumOnTreasury"}
         Me.txtBondPremiumOnTaxExempt = New System.Windows.Forms.TextBox With {.Name = "txtBondPremiumOnTaxExempt"}
         Me.txtTaxExemptAndCUSIPNo = New System.Windows.Forms.TextBox With {.Name = "txtTaxExemptAndCUSIPNo"}
+        Me.txtState1 = New System.Windows.Forms.TextBox With {.Name = "txtState1"}
         Me.txtState2 = New System.Windows.Forms.TextBox With {.Name = "txtState2"}
+        Me.txtStateIDNo1 = New System.Windows.Forms.TextBox With {.Name = "txtStateIDNo1"}
         Me.txtStateIDNo2 = New System.Windows.Forms.TextBox With {.Name = "txtStateIDNo2"}
         Me.txtStateTaxWithheld1 = New System.Windows.Forms.TextBox With {.Name = "txtStateTaxWithheld1"}
         Me.txtStateTaxWithheld2 = New System.Windows.Forms.TextBox With {.Name = "txtStateTaxWithheld2"}
@@ -60,11 +60,9 @@ Partial Class IrsForm1099intUC
             Me.txtRecipientAddressLine1, "Recipient Address Line1", _
             Me.txtRecipientAddressLine2, "Recipient Address Line2", _
             Me.txtRecipientAddressCityStateZip, "Recipient Address City State Zip", _
-            Me.txtState1, "State1", _
-            Me.txtStateIDNo1, "State IDNo1", _
-            Me.txtAccountNumber, "Account Number", _
-            Me.chkIsCorrected, "Is Corrected", _
             Me.chkIsVoid, "Is Void", _
+            Me.chkIsCorrected, "Is Corrected", _
+            Me.txtAccountNumber, "Account Number", _
             Me.txtPayerRTN, "Payer RTN", _
             Me.txtInterestIncome, "Interest Income", _
             Me.txtEarlyWithdrawal, "Early Withdrawal", _
@@ -80,7 +78,9 @@ Partial Class IrsForm1099intUC
             Me.txtBondPremiumOnTreasury, "Bond Premium On Treasury", _
             Me.txtBondPremiumOnTaxExempt, "Bond Premium On Tax Exempt", _
             Me.txtTaxExemptAndCUSIPNo, "Tax Exempt And CUSIPNo", _
+            Me.txtState1, "State1", _
             Me.txtState2, "State2", _
+            Me.txtStateIDNo1, "State IDNo1", _
             Me.txtStateIDNo2, "State IDNo2", _
             Me.txtStateTaxWithheld1, "State Tax Withheld1", _
             Me.txtStateTaxWithheld2, "State Tax Withheld2", _

@@ -17,18 +17,18 @@ Partial Class IrsForm1099oidUC
         Me.txtRecipientAddressLine1 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine1"}
         Me.txtRecipientAddressLine2 = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressLine2"}
         Me.txtRecipientAddressCityStateZip = New System.Windows.Forms.TextBox With {.Name = "txtRecipientAddressCityStateZip"}
+        Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
         Me.chkIsCorrected = New System.Windows.Forms.CheckBox With {.Name = "chkIsCorrected"}
+        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
         Me.txtAmtOriginalIssue = New System.Windows.Forms.TextBox With {.Name = "txtAmtOriginalIssue"}
         Me.txtAmtPeriodicInterest = New System.Windows.Forms.TextBox With {.Name = "txtAmtPeriodicInterest"}
-        Me.txtAmtUsTreasury = New System.Windows.Forms.TextBox With {.Name = "txtAmtUsTreasury"}
-        Me.chkIsVoid = New System.Windows.Forms.CheckBox With {.Name = "chkIsVoid"}
-        Me.txtAccountNumber = New System.Windows.Forms.TextBox With {.Name = "txtAccountNumber"}
         Me.txtAmtPenalty = New System.Windows.Forms.TextBox With {.Name = "txtAmtPenalty"}
         Me.txtAmtFederalTax = New System.Windows.Forms.TextBox With {.Name = "txtAmtFederalTax"}
         Me.txtAmtMaketDiscount = New System.Windows.Forms.TextBox With {.Name = "txtAmtMaketDiscount"}
         Me.txtAmtAcquisition = New System.Windows.Forms.TextBox With {.Name = "txtAmtAcquisition"}
         Me.txtDescription1 = New System.Windows.Forms.TextBox With {.Name = "txtDescription1"}
         Me.txtDescription2 = New System.Windows.Forms.TextBox With {.Name = "txtDescription2"}
+        Me.txtAmtUsTreasury = New System.Windows.Forms.TextBox With {.Name = "txtAmtUsTreasury"}
         Me.txtAmtExpenses = New System.Windows.Forms.TextBox With {.Name = "txtAmtExpenses"}
         Me.txtAmtBondPremium = New System.Windows.Forms.TextBox With {.Name = "txtAmtBondPremium"}
         Me.txtAmtExemptOID = New System.Windows.Forms.TextBox With {.Name = "txtAmtExemptOID"}
@@ -57,18 +57,18 @@ Partial Class IrsForm1099oidUC
             Me.txtRecipientAddressLine1, "Recipient Address Line1", _
             Me.txtRecipientAddressLine2, "Recipient Address Line2", _
             Me.txtRecipientAddressCityStateZip, "Recipient Address City State Zip", _
+            Me.chkIsVoid, "Is Void", _
             Me.chkIsCorrected, "Is Corrected", _
+            Me.txtAccountNumber, "Account Number", _
             Me.txtAmtOriginalIssue, "Amt Original Issue", _
             Me.txtAmtPeriodicInterest, "Amt Periodic Interest", _
-            Me.txtAmtUsTreasury, "Amt Us Treasury", _
-            Me.chkIsVoid, "Is Void", _
-            Me.txtAccountNumber, "Account Number", _
             Me.txtAmtPenalty, "Amt Penalty", _
             Me.txtAmtFederalTax, "Amt Federal Tax", _
             Me.txtAmtMaketDiscount, "Amt Maket Discount", _
             Me.txtAmtAcquisition, "Amt Acquisition", _
             Me.txtDescription1, "Description1", _
             Me.txtDescription2, "Description2", _
+            Me.txtAmtUsTreasury, "Amt Us Treasury", _
             Me.txtAmtExpenses, "Amt Expenses", _
             Me.txtAmtBondPremium, "Amt Bond Premium", _
             Me.txtAmtExemptOID, "Amt Exempt OID", _
