@@ -75,7 +75,7 @@ Namespace ViewModel
                 row("TIN") = DataEncryption.Decrypt(row("R_SSN").ToString())
                 row("ListText") = String.Format("{0,-12}{1,-40}{2}", row("TIN"), row("R_NAME"), row("TransId"))
             Next
-            Dim search = If(searchText = New PrintTaxForms().SearchRecipient, "", searchText)
+            Dim search = If(searchText.StartsWith("Search for "), "", searchText)
             Dim sort = If(sortText = "First Name", "R_FNAME", If(sortText = "Last Name", "R_LNAME", If(sortText = "Company Name", "R_NAME", "TIN")))
             Dim rows = dt.AsEnumerable().Where(Function(r) search = "" OrElse r("ListText").ToString().IndexOf(search, StringComparison.OrdinalIgnoreCase) >= 0).
                 OrderBy(Function(r) r(sort).ToString()).ToList()
