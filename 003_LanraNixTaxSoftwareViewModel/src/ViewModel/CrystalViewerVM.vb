@@ -51,6 +51,8 @@ Namespace ViewModel
                 Case Else
                     Dt = PrintTaxBase.TakePrepared()
             End Select
+            Dt.TableName = "Dt"
+            Dt2.TableName = "Dt2"
         End Sub
 
         Private Const RecipientSql As String = "SELECT fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, r.Id AS PERSID, rb.TaxId AS R_SSN, " &
