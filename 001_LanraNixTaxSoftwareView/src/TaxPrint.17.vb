@@ -370,7 +370,7 @@ Partial Friend Class TaxPrint
                 End If
             End If
 
-            If chkC.CheckState = CheckState.Checked AndAlso (Not optW2.Checked) AndAlso (Not opt99R.Checked) AndAlso (Not opt3921.Checked) AndAlso (Not optW2G.Checked) Then
+            If chkC.CheckState = CheckState.Checked AndAlso (Not optW2.Checked) AndAlso (Not opt99R.Checked) AndAlso (Not opt3921.Checked) AndAlso (Not optW2G.Checked) AndAlso (Not opt99LTC.Checked) AndAlso _intCount > 0 AndAlso chkBB.CheckState = CheckState.Unchecked AndAlso chkB2.CheckState = CheckState.Unchecked Then
                 chkTotal.Visible = True
             End If
 

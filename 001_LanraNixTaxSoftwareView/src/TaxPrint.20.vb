@@ -438,10 +438,10 @@ Partial Friend Class TaxPrint
                         End If
 
                     ElseIf _
-                        _intTotal >= 3 AndAlso _intTotal Mod 3 = 0 Then 'if divisible by 3 then just add one blank entry for total
+                        _intTotal >= 3 AndAlso _intTotal Mod 3 = 0 AndAlso chkTotal.CheckState = CheckState.Checked Then 'if divisible by 3 then just add one blank entry for total
                         lstSSN.Items.Add("99999" & strEmpty & objForms.ValueOfTransIdForTotals)
 
-                    ElseIf (_intTotal = 2 OrElse (_intTotal > 3 AndAlso _intTotal Mod 3 = 2)) Then
+                    ElseIf (_intTotal = 2 OrElse (_intTotal > 3 AndAlso _intTotal Mod 3 = 2)) AndAlso chkTotal.CheckState = CheckState.Checked Then
                         lstSSN.Items.Add("99999" & strEmpty & objForms.ValueOfTransIdForTotals)
 
                     End If
@@ -474,10 +474,10 @@ Partial Friend Class TaxPrint
                         End If
 
                     ElseIf _
-                        _intTotal >= 3 AndAlso _intTotal Mod 3 = 0 Then 'if divisible by 3 then just add one blank entry for total
+                        _intTotal >= 3 AndAlso _intTotal Mod 3 = 0 AndAlso chkTotal.CheckState = CheckState.Checked Then 'if divisible by 3 then just add one blank entry for total
                         lstSSN.Items.Add("99999" & strEmpty & objForms.ValueOfTransIdForTotals)
 
-                    ElseIf (_intTotal = 2 OrElse (_intTotal > 3 AndAlso _intTotal Mod 3 = 2)) Then
+                    ElseIf (_intTotal = 2 OrElse (_intTotal > 3 AndAlso _intTotal Mod 3 = 2)) AndAlso chkTotal.CheckState = CheckState.Checked Then
                         lstSSN.Items.Add("99999" & strEmpty & objForms.ValueOfTransIdForTotals)
 
                     End If
