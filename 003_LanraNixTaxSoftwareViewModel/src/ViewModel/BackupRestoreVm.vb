@@ -3,8 +3,9 @@ Imports MySqlConnector
 
 Namespace ViewModel
     ''' <summary>
-    ''' Backs the database up to a file of SQL (MariaDB's mysqldump) and restores it from one (mysql
-    ''' client). The database, server and user come from the connection string.
+    ''' Backs the database's tables (structure and data) up to a file of SQL with MariaDB's mysqldump
+    ''' and restores them from one with the mysql client; views and procedures ship with the program
+    ''' and stay. The database, server and user come from the connection string.
     ''' </summary>
     Public Class BackupRestoreVm
         Inherits _BaseVM
@@ -23,7 +24,8 @@ Namespace ViewModel
 
         Public Function BackupLocalDb(ByVal fileName As String) As String
             Dim db As New MySqlConnectionStringBuilder(ConnectionString)
-            Dim result = RunClient("mysqldump", "--single-transaction --routines --triggers --add-drop-table --result-file=""" & fileName & """ " & db.Database, Nothing)
+            Dim tables = GetTable("SELECT TABLE_NAME FROM information_schema.TABLES WHERE TABLE_SCHEMA = DATABASE() AND TABLE_TYPE = 'BASE TABLE'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)
+            Dim result = RunClient("mysqldump", "--single-transaction --skip-triggers --no-tablespaces --add-drop-table --result-file=""" & fileName & """ " & db.Database & " " & String.Join(" ", tables), Nothing)
             If result <> String.Empty Then Return "Backup failed: " & result
             Return "The database was backed up to " & fileName & "."
         End Function

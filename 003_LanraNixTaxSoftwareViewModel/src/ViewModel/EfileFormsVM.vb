@@ -113,8 +113,8 @@ Namespace ViewModel
                 Dim forms = payer.CopyToDataTable()
                 forms.TableName = "Forms"
                 data.Tables.Add(forms)
-                data.Tables.Add(PayerTable(payer.Key))
-                If SelectedItem = "1095-C" Then data.Tables.Add(Form1094C(payer.Key))
+                data.Tables.Add(PayerTable(payer.Key).Copy())
+                If SelectedItem = "1095-C" Then data.Tables.Add(Form1094C(payer.Key).Copy())
                 client.SubmitForms(preparer("UserId").ToString, preparer("InstallGuid").ToString, CdSoftware, SelectedItem, data)
                 SetEfiled(New List(Of DataTable) From {forms}, SelectedItem, True)
                 sent += forms.Rows.Count

@@ -5,8 +5,8 @@ Namespace ViewModel
     ''' <summary>
     ''' Prior-year import: reads the payers (table PAYER), recipients (PAYEE) and e-file account
     ''' (EFILE) of last year's Access file (w2016.mdb) through ODBC (MDBTools driver) and copies
-    ''' them into the current database. Copied entities carry "PY:" and their prior-year id in
-    ''' Description until ResetBusinessEntityDescription clears it.
+    ''' them into the current database. While copying, the new entities carry "PY:" and their
+    ''' prior-year id in Description (recipients find their payer by it); UpdateStateOrProvince clears it.
     ''' </summary>
     Partial Public Class RolloverDataVM
         Inherits BaseFormPopup
@@ -99,8 +99,8 @@ Namespace ViewModel
             Return If(row.Table.Columns.Contains(column), row(column), DBNull.Value)
         End Function
 
-        Private Shared Function NewEntity(ByVal description As String, ByVal taxId As Object, ByVal name1 As Object, ByVal name2 As Object, ByVal row As DataRow, ByVal prefix As String, ParamArray more() As Object) As Integer
-            Dim values As New List(Of Object) From {"@Description", description, "@TaxId", Utilities.DataEncryption.Encrypt(taxId.ToString), "@EntityName1", name1, "@EntityName2", name2,
+        Private Shared Function NewEntity(ByVal description As String, ByVal taxId As String, ByVal name1 As Object, ByVal name2 As Object, ByVal row As DataRow, ByVal prefix As String, ParamArray more() As Object) As Integer
+            Dim values As New List(Of Object) From {"@Description", description, "@TaxId", Utilities.DataEncryption.Encrypt(taxId), "@EntityName1", name1, "@EntityName2", name2,
                 "@AddressStreetLine1", Cell(row, prefix & "ADDRLN1"), "@AddressStreetLine2", Cell(row, prefix & "ADDRLN2"), "@AddressCity", Cell(row, prefix & "CITY"),
                 "@AddressStateOrProvince", Cell(row, prefix & "STATE"), "@AddressPostalCode", Cell(row, prefix & "ZIP"), "@Phone", Cell(row, "PHONE"), "@EMail", Cell(row, "EMAIL")}
             values.AddRange(more)
@@ -109,7 +109,8 @@ Namespace ViewModel
         End Function
 
         Private Sub CreatePayer(ByVal row As DataRow)
-            Dim entityId = NewEntity("PY:" & row("COMPFEDID").ToString, row("FEDERALID"), row("P_NAME"), Cell(row, "P_NAME2"), row, "P_", "@IsTaxIdSSN", False)
+            Dim entityId = NewEntity("PY:" & row("COMPFEDID").ToString, StringUtil.GetFormattedTaxId(row("FEDERALID").ToString, False), row("P_NAME"), Cell(row, "P_NAME2"), row, "P_",
+                                 "@IsTaxIdSSN", False, "@EntityType", "Filer")
             Exec("INSERT INTO Filer (FilerEntityId) VALUES (@EntityId)", "@EntityId", entityId)
         End Sub
 
@@ -117,8 +118,8 @@ Namespace ViewModel
             Dim filerId = Scalar("SELECT f.Id FROM Filer f JOIN BusinessEntity b ON b.Id = f.FilerEntityId WHERE b.Description = @Description", "@Description", "PY:" & row("COMPFEDID").ToString)
             If filerId Is Nothing Then Return
             Dim name = (row("R_FNAME").ToString & " " & row("R_LNAME").ToString).Trim
-            Dim entityId = NewEntity("PY:R" & row("PERSID").ToString, row("R_SSN"), name, Cell(row, "R_NAME2"), row, "R_", "@PersNameFirst", row("R_FNAME"), "@PersNameMiddle", Cell(row, "R_MNAME"),
-                                     "@PersNameLast", row("R_LNAME"), "@PersNameSuffix", Cell(row, "R_SUFFIX"), "@IsTaxIdSSN", True)
+            Dim entityId = NewEntity("PY:R" & row("PERSID").ToString, StringUtil.GetFormattedTaxId(row("R_SSN").ToString, True), name, Cell(row, "R_NAME2"), row, "R_", "@PersNameFirst", row("R_FNAME"), "@PersNameMiddle", Cell(row, "R_MNAME"),
+                                     "@PersNameLast", row("R_LNAME"), "@PersNameSuffix", Cell(row, "R_SUFFIX"), "@IsTaxIdSSN", True, "@EntityType", "Recipient")
             Exec("INSERT INTO Recipient (RecipientEntityId, FilerId) VALUES (@EntityId, @FilerId)", "@EntityId", entityId, "@FilerId", filerId)
         End Sub
 
@@ -131,8 +132,12 @@ Namespace ViewModel
             Exec("UPDATE Preparer SET UserId = @UserId, PreparerEmail = @Email, IsUsed = 1 WHERE IsUsed IS NULL", "@UserId", row("USERID").ToString, "@Email", Cell(row, "EMAIL").ToString)
         End Sub
 
+        ''' <summary>
+        ''' Upper-cases the state codes of the entities just copied and clears their marks.
+        ''' </summary>
         Public Overrides Sub UpdateStateOrProvince()
             Exec("UPDATE BusinessEntity SET AddressStateOrProvince = UPPER(TRIM(AddressStateOrProvince)) WHERE Description LIKE 'PY:%'")
+            ResetBusinessEntityDescription()
         End Sub
 
         Public Overrides Sub ListOfRecipientsPerPayer(ByVal payerId As String, ByRef dt As DataTable)
@@ -154,7 +159,7 @@ Namespace ViewModel
             If prior.Length = 0 Then Return False
             Dim tin = prior(0)("FEDERALID").ToString
             Return _BaseVM.GetTable("SELECT b.TaxId FROM Filer f JOIN BusinessEntity b ON b.Id = f.FilerEntityId").Rows.Cast(Of DataRow).
-                Any(Function(r) Utilities.DataEncryption.Decrypt(r("TaxId").ToString) = tin)
+                Any(Function(r) StringUtil.GetFormattedTaxId(Utilities.DataEncryption.Decrypt(r("TaxId").ToString), False) = StringUtil.GetFormattedTaxId(tin, False))
         End Function
 
         ''' <summary>

@@ -133,13 +133,14 @@ Namespace ViewModel
                 Return
             End If
             Dim formColumns = _columns.Skip(RecipientColumnCount).ToList
-            Dim names = New List(Of String) From {"RecipientId", "IsEFile"}
+            Dim names = New List(Of String) From {"RecipientId", "IsEFile", "ClientId"}
             names.AddRange(formColumns.Select(Function(c) c(1)))
             If HasTaxYear Then names.Add("TaxYear")
             If _formName = "W-2C" Then names.Add("YearCorrected")
             Dim sql = "INSERT INTO " & FormTable(_formName) & " (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", names.Select(Function(n) "@" & n)) & ")"
             For Each row As DataRow In dt.Rows
-                Dim values As New List(Of Object) From {"@RecipientId", _recipientIds(Digits(Text(row, "Recipient TIN"))), "@IsEFile", False}
+                Dim values As New List(Of Object) From {"@RecipientId", _recipientIds(Digits(Text(row, "Recipient TIN"))), "@IsEFile", False,
+                                                                "@ClientId", Guid.NewGuid().ToString("N").Substring(0, 12).ToUpper()}
                 For Each c In formColumns
                     Dim value = TypedValue(Text(row, c(0)), c(2))
                     values.Add("@" & c(1))
@@ -169,13 +170,14 @@ Namespace ViewModel
             Dim entityColumns = _columns.Take(RecipientColumnCount).ToList
             For Each row As DataRow In dt.Rows
                 Dim tin = Digits(Text(row, "Recipient TIN"))
+                Dim isSsn = Text(row, "Company Name") = String.Empty
                 Dim values As New List(Of Object)
                 For Each c In entityColumns
                     values.Add("@" & c(1))
-                    values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(tin), If(c(1) = "EntityName1", RowName(row), Text(row, c(0)))))
+                    values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(StringUtil.GetFormattedTaxId(tin, isSsn)), If(c(1) = "EntityName1", RowName(row), Text(row, c(0)))))
                 Next
-                values.AddRange({"@IsTaxIdSSN", Text(row, "Company Name") = String.Empty})
-                Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN"}).ToList
+                values.AddRange({"@IsTaxIdSSN", isSsn, "@EntityType", "Recipient"})
+                Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN", "EntityType"}).ToList
                 If _recipientIds.ContainsKey(tin) Then
                     If overwrite Then
                         Exec("UPDATE BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id SET " & String.Join(", ", names.Select(Function(n) "b." & n & " = @" & n)) & " WHERE r.Id = @RecipientId",
