@@ -12,14 +12,17 @@ Namespace ViewModel
         Inherits BaseFormPopup
 
         Public Const PriorYearFile As String = "w2016.mdb"
-        Public Shared Property OdbcDriver As String = "MDBTools"
+        ''' <summary>
+        ''' ODBC connection string of the prior-year file, {0} standing for its path.
+        ''' </summary>
+        Public Shared Property OdbcConnectionString As String = "Driver={{MDBTools}};DBQ={0};"
         Private _payers As New DataTable
         Private _recipients As New DataTable
         Private _efile As New DataTable
 
         Private Shared Function ReadTable(ByVal path As String, ByVal table As String) As DataTable
             Dim dt As New DataTable(table)
-            Using conn As New OdbcConnection("Driver={" & OdbcDriver & "};DBQ=" & path & ";"), da As New OdbcDataAdapter("SELECT * FROM " & table, conn)
+            Using conn As New OdbcConnection(String.Format(OdbcConnectionString, path)), da As New OdbcDataAdapter("SELECT * FROM " & table, conn)
                 da.Fill(dt)
             End Using
             Return dt
