@@ -10,7 +10,9 @@ Namespace Utilities.View.WinForms
         End Function
 
         Public Shared Function SaveFileDialogExcel(ByVal formName As String, ByVal title As String, ByVal initialDir As String) As String
-            Return ShowDialog(New SaveFileDialog(), title, initialDir, "Excel files (*.xlsx)|*.xlsx", formName)
+            Dim path = ShowDialog(New SaveFileDialog(), title, initialDir, "Excel files (*.xlsx)|*.xlsx", formName)
+            If path <> "" Then ExcelUtil.WriteTemplate(path, formName)
+            Return path
         End Function
 
         Public Shared Function OpenFileDialogBackupDb(ByVal title As String, ByVal initialDir As String) As String
