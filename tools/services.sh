@@ -7,9 +7,8 @@ db=${1:-TaxSoftware}
 "$root/tools/db-setup.sh" "$db" ${DB_FRESH:+--fresh} || { echo "database setup failed"; return 1; }
 [ -x "$root/tools/cups-setup.sh" ] && "$root/tools/cups-setup.sh"
 [ -x "$root/tools/server-setup.sh" ] && "$root/tools/server-setup.sh"
-if [ -z "${DISPLAY:-}" ] || ! xdpyinfo >/dev/null 2>&1; then
+if ! { [ -n "${DISPLAY:-}" ] && xdpyinfo >/dev/null 2>&1; }; then
   export DISPLAY=:99
-  pgrep -x Xvfb >/dev/null || (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
-  sleep 1
+  [ -e /tmp/.X11-unix/X99 ] || { (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &); sleep 2; }
 fi
 export MONO_IOMAP=all
