@@ -12,3 +12,4 @@ if ! { [ -n "${DISPLAY:-}" ] && xdpyinfo >/dev/null 2>&1; }; then
   [ -e /tmp/.X11-unix/X99 ] || { (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &); sleep 2; }
 fi
 export MONO_IOMAP=all
+export PATH="$root/stubs/msiexec:$PATH"

@@ -18,6 +18,9 @@ Partial Class FteCalculator
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.dgvHours = New System.Windows.Forms.DataGridView()
+        Me.colEmployee = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colHours = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lblResult = New System.Windows.Forms.Label()
         Me.cmdCalculate = New System.Windows.Forms.Button()
         Me.cmdClose = New System.Windows.Forms.Button()
         Me.SuspendLayout()
@@ -25,8 +28,28 @@ Partial Class FteCalculator
         'dgvHours
         '
         Me.dgvHours.Location = New System.Drawing.Point(12, 12)
-        Me.dgvHours.Size = New System.Drawing.Size(396, 290)
+        Me.dgvHours.Size = New System.Drawing.Size(396, 240)
+        Me.dgvHours.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colEmployee, Me.colHours})
         Me.dgvHours.Name = "dgvHours"
+        '
+        'colEmployee
+        '
+        Me.colEmployee.HeaderText = "Employee"
+        Me.colEmployee.Width = 200
+        Me.colEmployee.Name = "colEmployee"
+        '
+        'colHours
+        '
+        Me.colHours.HeaderText = "Hours in the month"
+        Me.colHours.Width = 140
+        Me.colHours.Name = "colHours"
+        '
+        'lblResult
+        '
+        Me.lblResult.Location = New System.Drawing.Point(12, 258)
+        Me.lblResult.Size = New System.Drawing.Size(396, 54)
+        Me.lblResult.Text = "Enter each employee's hours of service in the month, then click Calculate."
+        Me.lblResult.Name = "lblResult"
         '
         'cmdCalculate
         '
@@ -46,6 +69,7 @@ Partial Class FteCalculator
         '
         Me.ClientSize = New System.Drawing.Size(420, 360)
         Me.Controls.Add(Me.dgvHours)
+        Me.Controls.Add(Me.lblResult)
         Me.Controls.Add(Me.cmdCalculate)
         Me.Controls.Add(Me.cmdClose)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -60,6 +84,9 @@ Partial Class FteCalculator
     End Sub
 
     Friend WithEvents dgvHours As System.Windows.Forms.DataGridView
+    Friend WithEvents colEmployee As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colHours As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblResult As System.Windows.Forms.Label
     Friend WithEvents cmdCalculate As System.Windows.Forms.Button
     Friend WithEvents cmdClose As System.Windows.Forms.Button
 End Class

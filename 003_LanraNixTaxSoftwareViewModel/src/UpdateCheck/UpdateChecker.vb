@@ -26,8 +26,7 @@ Namespace UpdateCheck
         End Sub
 
         Private Function ServerUrl() As String
-            Dim dt = _BaseVM.GetTable("SELECT PartnerSite FROM Preparer ORDER BY Id LIMIT 1")
-            Return "https://" & dt.Rows(0)(0).ToString() & "/update/"
+            Return _BaseVM.VendorSite() & "update/"
         End Function
 
         Public Sub CheckNewVersion()

@@ -1,5 +1,5 @@
 Imports System.IO
-Imports System.Net.NetworkInformation
+Imports System.Net
 
 Namespace ViewModel
 
@@ -12,14 +12,25 @@ Namespace ViewModel
         Public Property BTutorial As Boolean
         Public Property Filers As New List(Of FilerVm)
 
-        Public ReadOnly Property QuickHelp As String = "QuickHelp.pdf"
+        Public ReadOnly Property QuickHelp As String = Path.Combine("Help", "QuickHelp.pdf")
         Public ReadOnly Property VideoFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help", "HowToVideo.html")
         Public ReadOnly Property VideoFileACA As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help", "HowToVideoACA.html")
         Public ReadOnly Property ExtensionRequest As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Instructions", "f8809.pdf")
 
+        ''' <summary>
+        ''' True when the vendor's server answers (any status) within 10 seconds.
+        ''' </summary>
         Public ReadOnly Property HaveInternetConnection As Boolean
             Get
-                Return NetworkInterface.GetIsNetworkAvailable()
+                Try
+                    Dim request = WebRequest.Create(VendorSite())
+                    request.Timeout = 10000
+                    request.GetResponse().Close()
+                Catch ex As WebException When ex.Response IsNot Nothing
+                Catch
+                    Return False
+                End Try
+                Return True
             End Get
         End Property
 

@@ -1,4 +1,5 @@
 Imports System.Configuration
+Imports System.IO
 Imports System.Data.SqlClient
 Imports LanraNix.TaxSoftware.Enums
 
@@ -21,8 +22,8 @@ Namespace ViewModel
             End Get
         End Property
 
-        Public ReadOnly Property Helpfile As String = "UserGuide.chm"
-        Public ReadOnly Property HelpFileACA As String = "UserGuideACA.chm"
+        Public ReadOnly Property Helpfile As String = Path.Combine("Help", "UserGuide.chm")
+        Public ReadOnly Property HelpFileACA As String = Path.Combine("Help", "UserGuideACA.chm")
         Public ReadOnly Property PayerHelpTopic As String = "Payer.htm"
         Public ReadOnly Property RecipientHelpTopic As String = "Recipient.htm"
         Public ReadOnly Property PrintHelpTopic As String = "Print.htm"
@@ -44,6 +45,13 @@ Namespace ViewModel
                 params.Add(New SqlParameter(CStr(nameValues(i)), If(nameValues(i + 1), DBNull.Value)))
             Next
             Return DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, sql, params.ToArray()).Tables(0)
+        End Function
+
+        ''' <summary>
+        ''' The vendor's server (update, registration, purchase): https://&lt;Preparer.PartnerSite&gt;/.
+        ''' </summary>
+        Public Shared Function VendorSite() As String
+            Return "https://" & GetTable("SELECT PartnerSite FROM Preparer ORDER BY Id LIMIT 1").Rows(0)(0).ToString() & "/"
         End Function
 
         ''' <summary>
