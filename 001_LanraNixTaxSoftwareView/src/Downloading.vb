@@ -31,9 +31,12 @@ Public Class Downloading
     Private Sub DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
         If e.UserState Is Nothing Then
             ByUser = False
-            ' Must be set before Close, otherwise FormClosing cancels the close.
             _finished = True
-            Me.Close()
+            ' Close raises no FormClosed on a form never shown, nor under Mono on a disabled one or
+            ' while a modal dialog is open; the install prompt hangs on FormClosed.
+            Hide()
+            OnFormClosed(New FormClosedEventArgs(CloseReason.None))
+            Dispose()
         End If
 
     End Sub
