@@ -41,6 +41,26 @@ Namespace ViewModel
         End Property
 
         ''' <summary>
+        ''' The screens read the recipient's id from the "Id" column (CurrRecipientVm.Id).
+        ''' </summary>
+        Public Overrides Sub RetrieveRecipientData(ByVal recipientId As Integer, ByVal filerId As Integer)
+            MyBase.RetrieveRecipientData(recipientId, filerId)
+            RecipientIdAsId()
+        End Sub
+
+        Public Overrides Sub RetrieveTaxData(ByVal recipientId As Integer, ByVal filerId As Integer, ByVal transId As String)
+            MyBase.RetrieveTaxData(recipientId, filerId, transId)
+            RecipientIdAsId()
+        End Sub
+
+        Private Shared Sub RecipientIdAsId()
+            DtTax.Columns("Id").ReadOnly = False
+            For Each row As DataRow In DtTax.Rows
+                row("Id") = row("RecipientId")
+            Next
+        End Sub
+
+        ''' <summary>
         ''' Writes the form: a new row when TransId is empty, else the row with that ClientId.
         ''' Returns the errors, none when saved.
         ''' </summary>
