@@ -498,6 +498,8 @@ Friend Class Filer
 
     Private Sub btnCancel_Click(eventSender As Object, eventArgs As EventArgs) Handles btnCancel.Click
 
+        ' Closed before it is disposed: under Mono only closing a modal dialog enables its owner again.
+        Me.Close()
         Me.Dispose()
 
     End Sub
@@ -771,6 +773,7 @@ Friend Class Filer
             _vm.Delete()
             _vm.reload = 1
         End If
+        Me.Close()
         Me.Dispose()
 
     End Sub

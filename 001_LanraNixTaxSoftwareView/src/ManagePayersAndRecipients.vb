@@ -32,13 +32,14 @@ Public Class ManagePayersAndRecipients
     End Property
 
     ''' <summary>
-    ''' Reloads the payers, keeping the chosen one chosen.
+    ''' Reloads the payers, keeping the chosen one chosen (the first at the start).
     ''' </summary>
     Private Sub LoadPayers()
         Dim id = If(SelectedPayer Is Nothing, 0, SelectedPayer.Id)
         _currMdiHostVm.GetFilers()
-        lstPayers.DataSource = FilerVm.GetFilers(_currMdiHostVm)
-        lstPayers.SelectedItem = CType(lstPayers.DataSource, List(Of FilerVm)).FirstOrDefault(Function(f) f.Id = id)
+        Dim payers = FilerVm.GetFilers(_currMdiHostVm)
+        lstPayers.DataSource = payers
+        If id <> 0 Then lstPayers.SelectedItem = payers.FirstOrDefault(Function(f) f.Id = id)
         LoadRecipients()
     End Sub
 

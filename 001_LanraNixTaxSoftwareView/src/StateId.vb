@@ -40,6 +40,8 @@ Public Class StateId
     End Sub
 
     Private Sub btClose_Click(sender As Object, e As EventArgs) Handles btClose.Click
+        ' Closed before it is disposed: under Mono only closing a modal dialog enables its owner again.
+        MyBase.Close()
         MyBase.Dispose()
     End Sub
 
