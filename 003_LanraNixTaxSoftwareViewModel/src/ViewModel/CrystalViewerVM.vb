@@ -39,9 +39,9 @@ Namespace ViewModel
                     Dt = _BaseVM.GetTable("SELECT fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, pb.AddressStreetLine1 AS P_ADDRLN1, " &
                         "pb.AddressCity AS FilerCity, pb.AddressStateOrProvince AS FilerState, pb.AddressPostalCode AS FilerZip, pb.Phone, " &
                         "(SELECT COUNT(*) FROM Recipient x WHERE x.FilerId = fl.Id) AS Recipients FROM Filer fl JOIN BusinessEntity pb ON pb.Id = fl.FilerEntityId ORDER BY pb.EntityName1")
-                    Dt2 = _BaseVM.GetTable(RecipientSql & " ORDER BY pb.EntityName1, rb.EntityName1")
+                    Dt2 = _BaseVM.GetTable(RecipientSql & " ORDER BY pb.EntityName1, R_NAME")
                 Case "Payer/Recipient Report", "Company/Employee Report"
-                    Dt = _BaseVM.GetTable(RecipientSql & " WHERE 1 = 1" & payer & " ORDER BY pb.EntityName1, rb.EntityName1", "@c", payerId)
+                    Dt = _BaseVM.GetTable(RecipientSql & " WHERE 1 = 1" & payer & " ORDER BY pb.EntityName1, R_NAME", "@c", payerId)
                 Case "Summary Report"
                     Dt = PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE 1 = 1" & payer, "@c", payerId)
                 Case "Totals Report"
@@ -56,7 +56,7 @@ Namespace ViewModel
         End Sub
 
         Private Const RecipientSql As String = "SELECT fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, r.Id AS PERSID, rb.TaxId AS R_SSN, " &
-            "rb.EntityName1 AS R_NAME, rb.EntityName2 AS R_NAME2, rb.AddressStreetLine1 AS RecAddress1, rb.AddressCity AS RecCity, rb.AddressStateOrProvince AS RecState, " &
+            "COALESCE(NULLIF(rb.EntityName1, ''), CONCAT_WS(' ', rb.PersNameFirst, rb.PersNameLast)) AS R_NAME, rb.EntityName2 AS R_NAME2, rb.AddressStreetLine1 AS RecAddress1, rb.AddressCity AS RecCity, rb.AddressStateOrProvince AS RecState, " &
             "rb.AddressPostalCode AS RecZip FROM Recipient r JOIN BusinessEntity rb ON rb.Id = r.RecipientEntityId JOIN Filer fl ON fl.Id = r.FilerId " &
             "JOIN BusinessEntity pb ON pb.Id = fl.FilerEntityId"
 

@@ -26,7 +26,7 @@ Namespace ViewModel
         Friend Shared Function FormSql(table As String) As String
             Return "SELECT r.Id AS PERSID, '' AS TransId, fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, " &
                 "pb.AddressStreetLine1 AS P_ADDRLN1, pb.AddressStreetLine2 AS P_ADDRLN2, pb.AddressCity AS FilerCity, pb.AddressStateOrProvince AS FilerState, " &
-                "pb.AddressPostalCode AS FilerZip, pb.Phone, rb.TaxId AS R_SSN, rb.EntityName1 AS R_NAME, rb.EntityName2 AS R_NAME2, rb.PersNameFirst AS R_FNAME, " &
+                "pb.AddressPostalCode AS FilerZip, pb.Phone, rb.TaxId AS R_SSN, COALESCE(NULLIF(rb.EntityName1, ''), CONCAT_WS(' ', rb.PersNameFirst, rb.PersNameLast)) AS R_NAME, rb.EntityName2 AS R_NAME2, rb.PersNameFirst AS R_FNAME, " &
                 "rb.PersNameMiddle AS R_MNAME, rb.PersNameLast AS R_LNAME, rb.PersNameSuffix AS R_SUFFIX, rb.AddressStreetLine1 AS RecAddress1, " &
                 "rb.AddressStreetLine2 AS RecAddress2, rb.AddressCity AS RecCity, rb.AddressStateOrProvince AS RecState, rb.AddressPostalCode AS RecZip, f.* " &
                 "FROM " & CheckTable(table) & " f JOIN Recipient r ON r.Id = f.RecipientId JOIN BusinessEntity rb ON rb.Id = r.RecipientEntityId " &
