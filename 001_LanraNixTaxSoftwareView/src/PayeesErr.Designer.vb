@@ -19,12 +19,28 @@ Partial Class PayeesErr
     Private Sub InitializeComponent()
         Me.dgvErrors = New System.Windows.Forms.DataGridView()
         Me.cmdClose = New System.Windows.Forms.Button()
+        Me.cboList = New System.Windows.Forms.ComboBox()
+        Me.cmdPrint = New System.Windows.Forms.Button()
         Me.SuspendLayout()
+        '
+        'cboList
+        '
+        Me.cboList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboList.Location = New System.Drawing.Point(12, 12)
+        Me.cboList.Size = New System.Drawing.Size(400, 21)
+        Me.cboList.Name = "cboList"
+        '
+        'cmdPrint
+        '
+        Me.cmdPrint.Location = New System.Drawing.Point(498, 362)
+        Me.cmdPrint.Size = New System.Drawing.Size(90, 26)
+        Me.cmdPrint.Text = "View/Print"
+        Me.cmdPrint.Name = "cmdPrint"
         '
         'dgvErrors
         '
-        Me.dgvErrors.Location = New System.Drawing.Point(12, 12)
-        Me.dgvErrors.Size = New System.Drawing.Size(676, 340)
+        Me.dgvErrors.Location = New System.Drawing.Point(12, 42)
+        Me.dgvErrors.Size = New System.Drawing.Size(676, 310)
         Me.dgvErrors.ReadOnly = True
         Me.dgvErrors.AllowUserToAddRows = False
         Me.dgvErrors.Name = "dgvErrors"
@@ -41,6 +57,8 @@ Partial Class PayeesErr
         Me.ClientSize = New System.Drawing.Size(700, 400)
         Me.Controls.Add(Me.dgvErrors)
         Me.Controls.Add(Me.cmdClose)
+        Me.Controls.Add(Me.cboList)
+        Me.Controls.Add(Me.cmdPrint)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -54,4 +72,6 @@ Partial Class PayeesErr
 
     Friend WithEvents dgvErrors As System.Windows.Forms.DataGridView
     Friend WithEvents cmdClose As System.Windows.Forms.Button
+    Friend WithEvents cboList As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdPrint As System.Windows.Forms.Button
 End Class

@@ -190,6 +190,34 @@ Namespace ViewModel
             Next
         End Sub
 
+        ''' <summary>
+        ''' The error lists to choose from: all payers (FilerId 0), then each payer with recorded errors.
+        ''' </summary>
+        Public Shared Function GetErrorLists() As DataTable
+            Dim dt = _BaseVM.GetTable("SELECT DISTINCT FilerId, P_NAME AS Name FROM vwExcelError ORDER BY P_NAME")
+            Dim lists As New DataTable("Lists")
+            lists.Columns.Add("FilerId", GetType(Integer))
+            lists.Columns.Add("Name")
+            lists.Rows.Add(0, "Error List - All Payers")
+            For Each row As DataRow In dt.Rows
+                lists.Rows.Add(row("FilerId"), "Error List - " & row("Name").ToString)
+            Next
+            Return lists
+        End Function
+
+        ''' <summary>
+        ''' The recorded import errors of a payer (0: all), tax ids shown in clear.
+        ''' </summary>
+        Public Shared Function GetErrorList(ByVal filerId As Integer) As DataTable
+            Dim dt = _BaseVM.GetTable("SELECT P_NAME AS Payer, TaxForm AS Form, RowNumber AS `Row`, RecipientTaxId AS `Recipient TIN`, RecipientName AS Recipient, ErrorMessage AS Error, ImportDate AS Imported" &
+                                      " FROM vwExcelError WHERE @FilerId = 0 OR FilerId = @FilerId ORDER BY P_NAME, TaxForm, RowNumber", "@FilerId", filerId)
+            For Each row As DataRow In dt.Rows
+                row("Recipient TIN") = Utilities.DataEncryption.Decrypt(row("Recipient TIN").ToString)
+            Next
+            dt.TableName = "Dt"
+            Return dt
+        End Function
+
         Private Shared Function Text(ByVal row As DataRow, ByVal column As String) As String
             Return If(row.Table.Columns.Contains(column), row(column).ToString.Trim, String.Empty)
         End Function
