@@ -47,6 +47,58 @@ Public Class EfileTests
     End Sub
 
     <Fact>
+    Public Sub TheWizardCreatesAnAccountAndSignInRefusesAWrongPasswordThenOpensEfileMyForms()
+        Dim email = "wiz" & Guid.NewGuid.ToString("N").Substring(0, 8) & "@example.com"
+        Dim result As String = Nothing
+        Dim dialogs = UiThread.Run(Sub(closed)
+                                       Dim wizard As New CreateAcount(New MdiHostVM())
+                                       wizard.Show()
+                                       wizard.CreateAccountStep11.txtEmail.Text = email
+                                       wizard.CreateAccountStep11.txtPassword.Text = Password
+                                       wizard.CreateAccountStep11.txtConfirmPass.Text = Password
+                                       wizard.btnNextStep.PerformClick()
+                                       With wizard.CreateAccountStep21
+                                           .txtName1.Text = "Ann"
+                                           .txtName2.Text = "Lee"
+                                           .txtAddress1.Text = "1 Main St"
+                                           .txtCity.Text = "Albany"
+                                           .cbbState.SelectedIndex = 1
+                                           .txtZip.Text = "12207"
+                                           .txtPhone.Text = "5185550100"
+                                       End With
+                                       wizard.btnNextStep.PerformClick()
+                                       wizard.btnNextStep.PerformClick()
+                                       result = wizard.getLoginin
+                                       wizard.Dispose()
+                                   End Sub)
+        Assert.Equal("getchange", result)
+        Assert.Contains("Create E-file Account", dialogs)
+        Assert.True(SignIn(email, Password).CorrectPassword)
+
+        Dim errorText As String = Nothing
+        Dim opened As String = Nothing
+        UiThread.Run(Sub(closed)
+                         Dim host As New Form With {.IsMdiContainer = True}
+                         host.Show()
+                         Dim login As New LoginIn(New MdiHostVM(), host, "ElectronicFiling")
+                         login.Show()
+                         login.txtEmail.Text = email
+                         login.txtPassword.Text = "wrong123!"
+                         login.Button1.PerformClick()
+                         errorText = login.txtError.Text
+                         login.txtPassword.Text = Password
+                         login.Button1.PerformClick()
+                         Application.DoEvents()
+                         opened = String.Join("|", host.MdiChildren.Select(Function(f) f.GetType.Name))
+                         host.Dispose()
+                     End Sub)
+        Assert.StartsWith("Invalid password entered.", errorText)
+        Assert.Contains("EfileForms", opened)
+        Assert.Contains("EFIleOnScreen", opened)
+        Assert.Contains("EfileNote", opened)
+    End Sub
+
+    <Fact>
     Public Sub FormsOfTwoKindsAreEfiledSeenAtTheSiteListedAsEfiledAndReset()
         Dim userId = NewAccount("forms" & Guid.NewGuid.ToString("N").Substring(0, 8) & "@example.com")
         Dim payer = PayersTests.NewPayer("Efile Payer")
