@@ -151,7 +151,7 @@ Public Class EfileTests
                                            Loop
                                            host.Dispose()
                                        End Sub)
-            Assert.Contains("Connection Error", dialogs)
+            Assert.True(dialogs.Contains("Connection Error"), "dialogs: " & String.Join(" | ", dialogs))
         Finally
             _BaseVM.GetTable("UPDATE Preparer SET PartnerSite = @S; SELECT 1", "@S", site)
         End Try

@@ -1,0 +1,109 @@
+Imports System.Data.Odbc
+Imports System.IO
+Imports LanraNix.TaxSoftware.ViewModel.Forms.Popups
+
+''' <summary>
+''' Backup and restore, the database update at start and the prior-year import (issue 14).
+''' </summary>
+Public Class BackupRolloverTests
+
+    <Fact>
+    Public Sub ARestoredBackupUndoesALaterChange()
+        Dim payer = PayersTests.NewPayer("Backed Up Payer")
+        Dim vm As New BackupRestoreVm
+        Dim file = Path.Combine(Path.GetTempPath(), "TaxSoftware_" & Guid.NewGuid.ToString("N") & ".bak")
+        Assert.StartsWith("The database was backed up", vm.BackupLocalDb(file))
+        Assert.Contains("insert into `businessentity`", IO.File.ReadAllText(file).ToLowerInvariant)
+        _BaseVM.GetTable("UPDATE BusinessEntity b JOIN Filer f ON f.FilerEntityId = b.Id SET b.EntityName1 = 'Changed' WHERE f.Id = @F; SELECT 1", "@F", payer.Id)
+        Assert.NotEqual("", vm.RestoreLocalDb(file))
+        Assert.Equal("Backed Up Payer", New FilerVm(New MdiHostVM(), payer.Id).EntityName1)
+        Assert.Equal("", vm.RestoreLocalDb(file & ".missing"))
+    End Sub
+
+    <Fact>
+    Public Sub AnUpdateScriptIsRunAtStartWithProgressAndRemoved()
+        Dim script = ConstantString.UpdateScriptFilePath & ConstantString.UpdateScriptFileName
+        Directory.CreateDirectory(ConstantString.UpdateScriptFilePath)
+        IO.File.WriteAllText(script, "CREATE TABLE IF NOT EXISTS DbUpdateCheck (Id INT)" & vbLf & "GO" & vbLf & "INSERT INTO DbUpdateCheck VALUES (7)" & vbLf & "GO" & vbLf)
+        Try
+            UiThread.Run(Sub(closed)
+                             Using form As New DbUpdate()
+                                 form.ShowDialog()
+                             End Using
+                         End Sub)
+            Assert.False(IO.File.Exists(script))
+            Assert.Equal(7, CInt(_BaseVM.GetTable("SELECT Id FROM DbUpdateCheck").Rows(0)(0)))
+        Finally
+            _BaseVM.GetTable("DROP TABLE IF EXISTS DbUpdateCheck; SELECT 1")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' No Access file can be written on this machine, so the prior-year tables are read through
+    ''' the same ODBC code from a SQLite file (Debian's libsqliteodbc driver).
+    ''' </summary>
+    <Fact>
+    Public Sub PriorYearPayersAndRecipientsAreImportedOnceThroughOdbc()
+        Dim file = Path.Combine(Path.GetTempPath(), "prior" & Guid.NewGuid.ToString("N") & ".sqlite")
+        Dim saved = RolloverDataVM.OdbcConnectionString
+        RolloverDataVM.OdbcConnectionString = "Driver={{SQLite3}};Database={0};"
+        Try
+            Using conn As New OdbcConnection(String.Format(RolloverDataVM.OdbcConnectionString, file))
+                conn.Open()
+                For Each statement As String In {"CREATE TABLE PAYER (COMPFEDID INTEGER, P_NAME TEXT, P_NAME2 TEXT, FEDERALID TEXT, P_ADDRLN1 TEXT, P_ADDRLN2 TEXT, P_CITY TEXT, P_STATE TEXT, P_ZIP TEXT, PHONE TEXT, EMAIL TEXT)",
+                                 "INSERT INTO PAYER VALUES (71, 'Prior Payer', '', '717171717', '1 Old St', '', 'Albany', 'ny', '12207', '', '')",
+                                 "CREATE TABLE PAYEE (PERSID INTEGER, COMPFEDID INTEGER, R_SSN TEXT, R_FNAME TEXT, R_MNAME TEXT, R_LNAME TEXT, R_SUFFIX TEXT, R_NAME2 TEXT, R_ADDRLN1 TEXT, R_ADDRLN2 TEXT, R_CITY TEXT, R_STATE TEXT, R_ZIP TEXT)",
+                                 "INSERT INTO PAYEE VALUES (1, 71, '313-13-1313', 'Rollo', '', 'Over', '', '', '2 Old St', '', 'Troy', 'ny', '12180')",
+                                 "CREATE TABLE EFILE (USERID TEXT, EMAIL TEXT)"}
+                    Using cmd As New OdbcCommand(statement, conn)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
+            End Using
+            Dim vm As New RolloverDataVM
+            Dim payers, recipients, efile As DataTable
+            Assert.NotEqual("", vm.LinkPreviousPayers(file, payers))
+            vm.LinkPreviousRecipients(file, recipients)
+            vm.LinkPreviousEfile(file, efile)
+            vm.ArrangeColumns()
+            Assert.Equal("71", payers.Rows(0)("CompanyId"))
+            Dim ofPayer As DataTable = Nothing
+            vm.ListOfRecipientsPerPayer("71", ofPayer)
+            Assert.Equal(1, ofPayer.Rows.Count)
+            Assert.False(vm.PayerExist("71"))
+            vm.ResetBusinessEntityDescription()
+            vm.CreateBusinessEntitySinglePayer("71")
+            vm.CreateBusinessEntityRecipientsOfOnePayer("71")
+            vm.CreateEfileAccountforPreparer()
+            vm.UpdateStateOrProvince()
+            Assert.True(vm.PayerExist("71"))
+            Dim payer = FilerVm.GetFilers(New MdiHostVM()).Single(Function(f) f.EntityName1 = "Prior Payer")
+            Assert.Equal("71-7171717", payer.TaxId)
+            Dim recipient = RecipientVM.GetRecipients(New MdiHostVM(), payer).Single()
+            Assert.Equal("Over", recipient.PersonNameLast)
+            Assert.Equal("NY", recipient.EntityAddress.StateOrProvince)
+            Assert.Equal("", recipient.Description)
+            Assert.Equal("", vm.LinkPreviousPayers(file & ".none", payers))
+        Finally
+            RolloverDataVM.OdbcConnectionString = saved
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ThePriorYearFileIsOfferedAtStartUntilTheImportIsClosed()
+        Dim folder = Path.Combine(Path.GetTempPath(), "prior" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(Path.Combine(folder, RolloverDataVM.PriorYearFile), "")
+        Dim saved = _BaseVM.GetTable("SELECT PriorVersion_DirectoryName, Status FROM Setting LIMIT 1").Rows(0)
+        Try
+            _BaseVM.GetTable("UPDATE Setting SET PriorVersion_DirectoryName = @D, Status = NULL; SELECT 1", "@D", folder)
+            Dim vm As New RolloverDataVM
+            Assert.Equal(Path.Combine(folder, RolloverDataVM.PriorYearFile), vm.DisplayPriorYearLocation())
+            Assert.Equal(Path.Combine(folder, RolloverDataVM.PriorYearFile), vm.CheckLastYearDataImport())
+            vm.UpdatePriorYearImportWhenExit(Path.Combine(folder, RolloverDataVM.PriorYearFile))
+            Assert.Equal("NoAction", vm.CheckLastYearDataImport())
+        Finally
+            _BaseVM.GetTable("UPDATE Setting SET PriorVersion_DirectoryName = @D, Status = @S; SELECT 1", "@D", saved(0), "@S", saved(1))
+        End Try
+    End Sub
+End Class
