@@ -243,7 +243,8 @@ Friend Class ExcelImport
                         cboTaxForm.SelectedValue = 0
                         cboTaxForm.Text = String.Empty
                         cboTaxForm.SelectedIndex = -1
-
+                        _vm = Nothing
+                        Exit Sub
                     End If
                 End If
                 _vm = New ExcelImportw2cvm(_currFilerVm)
@@ -280,7 +281,7 @@ Friend Class ExcelImport
             Exit Sub
         End If
 
-        If txtExcelRecordCount.Text = String.Empty Then
+        If Not IsNumeric(txtExcelRecordCount.Text) Then
             MsgBox("Please enter number of records to import.", MsgBoxStyle.Information, "Import Data")
             txtExcelRecordCount.Focus()
             Exit Sub
@@ -354,7 +355,7 @@ Friend Class ExcelImport
 
 
         If Not _vm Is Nothing Then
-            ' txtExcelRecordCount must hold an integer, or CInt throws. Its MaxLength of 5 caps
+            ' txtExcelRecordCount was checked as a number above. Its MaxLength of 5 caps
             ' the value at 99999. dt must be assigned by GetExcelData, because it is read below.
             msgError = _vm.GetExcelData(storedFile, CInt(txtExcelRecordCount.Text), dt)
         Else
