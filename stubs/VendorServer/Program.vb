@@ -169,8 +169,8 @@ Module Program
     End Function
 
     ''' <summary>
-    ''' The newest file in the updates folder named Product_Version_Md5.ext whose version is above
-    ''' the caller's, or nothing.
+    ''' The newest file in the updates folder named Product_Version_Md5.ext (version with "-" for
+    ''' "." since the program reads the MD5 before the first dot) above the caller's version, or nothing.
     ''' </summary>
     Private Function LatestUpdate(ByVal version As String) As String
         If Not Directory.Exists(_updates) Then Return ""
@@ -181,7 +181,7 @@ Module Program
         For Each f In Directory.GetFiles(_updates).Select(Function(p) Path.GetFileName(p))
             Dim parts = f.Split("_"c)
             Dim v As Version = Nothing
-            If parts.Length >= 3 AndAlso System.Version.TryParse(parts(1), v) AndAlso v > bestVersion Then
+            If parts.Length >= 3 AndAlso System.Version.TryParse(parts(1).Replace("-", "."), v) AndAlso v > bestVersion Then
                 best = f
                 bestVersion = v
             End If
