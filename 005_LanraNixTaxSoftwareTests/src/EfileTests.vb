@@ -130,6 +130,34 @@ Public Class EfileTests
     End Sub
 
     <Fact>
+    Public Sub TheEfileWindowSendsTheChosenRecipientsAndMovesThemToTheEfiledList()
+        NewAccount("window" & Guid.NewGuid.ToString("N").Substring(0, 8) & "@example.com")
+        Dim payer = PayersTests.NewPayer("Window Payer")
+        Form1099MiscTests.SaveMisc(PayersTests.NewRecipient(payer, "Window"), "75")
+        Dim counts As String = Nothing
+        Dim dialogs = UiThread.Run(Sub(closed)
+                                       Dim host As New Form With {.IsMdiContainer = True}
+                                       host.Show()
+                                       Dim window As New EfileForms(New MdiHostVM(), host) With {.MdiParent = host}
+                                       window.Show()
+                                       window.SinglePayer.Checked = True
+                                       window.cboForm.SelectedItem = "1099-MISC"
+                                       window.cboPayer.SelectedValue = payer.Id
+                                       window.RecipientsToEfile.SetSelected(0, True)
+                                       window.btnEfile.PerformClick()
+                                       Dim until = Date.Now.AddSeconds(20)
+                                       Do While Not host.Enabled AndAlso Date.Now < until
+                                           Application.DoEvents()
+                                       Loop
+                                       Application.DoEvents()
+                                       counts = window.RecipientsToEfile.Items.Count & "/" & window.RecipientsEfiled.Items.Count
+                                       host.Dispose()
+                                   End Sub)
+        Assert.True(dialogs.Contains("E-file My Forms"), "dialogs: " & String.Join(" | ", dialogs))
+        Assert.Equal("0/1", counts)
+    End Sub
+
+    <Fact>
     Public Sub AStoppedServiceGivesTheConnectionMessage()
         Assert.Throws(Of ServiceModel.EndpointNotFoundException)(Function() New EfileServiceClient("https://localhost:8449/WebService/TaxFormImportService.svc").
                                                                    GetCreateOrGetAccountResponse("", "", "", "a@b.cd", "x", "", "", "", "", "", "", "", "", "", "", ""))
