@@ -112,7 +112,7 @@ Namespace Enums
         <Description("1099-S")> Irs1099S = 16
         <Description("1099-S")> IrsForm1099S = 16
         <Description("1099-S")> S1099 = 16
-        <Description("W-2")> Form_W2 = 17
+        <Description("W-2")> Form_W2 = 42
         <Description("W-2")> FormW2 = 17
         <Description("W-2")> IrsFormW2 = 17
         <Description("W-2")> IrsW2 = 17
@@ -130,7 +130,7 @@ Namespace Enums
         <Description("1095-B")> Form1095_B_UC = 19
         <Description("1095-B")> Form1095b = 19
         <Description("1095-B")> Form1095BUC = 19
-        <Description("1095-B")> Form_1095B = 19
+        <Description("1095-B")> Form_1095B = 43
         <Description("1095-B")> Irs1095B = 19
         <Description("1095-B")> IrsForm1095B = 19
         <Description("1095-B")> WForms1095B = 19
@@ -139,7 +139,7 @@ Namespace Enums
         <Description("1095-C")> Form1095_C_UC = 20
         <Description("1095-C")> Form1095c = 20
         <Description("1095-C")> Form1095CUC = 20
-        <Description("1095-C")> Form_1095C = 20
+        <Description("1095-C")> Form_1095C = 44
         <Description("1095-C")> Irs1095C = 20
         <Description("1095-C")> IrsForm1095C = 20
         <Description("1095-C")> WForms1095C = 20
@@ -182,7 +182,7 @@ Namespace Enums
         <Description("5498")> f5498 = 26
         <Description("5498")> Form5498 = 26
         <Description("5498")> Form5498UC = 26
-        <Description("5498")> Form_5498 = 26
+        <Description("5498")> Form_5498 = 45
         <Description("5498")> Irs5498 = 26
         <Description("5498")> IrsForm5498 = 26
         <Description("W-2G")> FormW2G = 27
