@@ -83,4 +83,24 @@ Public Class ExcelImportTests
         Assert.Equal(1, Count("IrsFormDataW2", payer))
         Assert.Empty(_BaseExcelImport.GetErrorList(payer.Id).Rows.Cast(Of DataRow).Where(Function(r) r("Form").ToString = "1099-MISC"))
     End Sub
+
+    <Fact>
+    Public Sub TheDialogAsksForARecordCountAndResetsThePayersData()
+        Dim payer = PayersTests.NewPayer("Reset Payer")
+        Form1099MiscTests.SaveMisc(PayersTests.NewRecipient(payer, "Reset"), "20")
+        Dim host As New MdiHostVM()
+        host.GetFilers()
+        Dim dialogs = UiThread.Run(Sub(closed)
+                                       Using dialog As New ExcelImport(host, host.Filers.Single(Function(f) f.Id = payer.Id))
+                                           dialog.Show()
+                                           dialog.cboTaxForm.SelectedItem = "1099-MISC"
+                                           dialog.txtExcelRecordCount.Text = "ten"
+                                           dialog.cmdImport.PerformClick()
+                                           dialog.cmdDBReset.PerformClick()
+                                       End Using
+                                   End Sub)
+        Assert.Equal({"Import Data", "Delete Data"}, dialogs)
+        Assert.Equal(0, Count("IrsFormData1099Misc", payer))
+        Assert.Empty(RecipientVM.GetRecipients(New MdiHostVM(), payer))
+    End Sub
 End Class
