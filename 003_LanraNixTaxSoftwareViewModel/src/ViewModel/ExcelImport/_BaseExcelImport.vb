@@ -135,7 +135,8 @@ Namespace ViewModel
             Dim formColumns = _columns.Skip(RecipientColumnCount).ToList
             Dim names = New List(Of String) From {"RecipientId", "IsEFile", "ClientId"}
             names.AddRange(formColumns.Select(Function(c) c(1)))
-            If HasTaxYear Then names.Add("TaxYear")
+            Dim hasTaxYear = _BaseVM.GetTable("SHOW COLUMNS FROM " & FormTable(_formName) & " LIKE 'TaxYear'").Rows.Count > 0
+            If hasTaxYear Then names.Add("TaxYear")
             If _formName = "W-2C" Then names.Add("YearCorrected")
             Dim sql = "INSERT INTO " & FormTable(_formName) & " (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", names.Select(Function(n) "@" & n)) & ")"
             For Each row As DataRow In dt.Rows
@@ -146,18 +147,12 @@ Namespace ViewModel
                     values.Add("@" & c(1))
                     values.Add(If(value Is Nothing AndAlso c(2) = "b", False, value))
                 Next
-                If HasTaxYear Then values.AddRange({"@TaxYear", 2017})
+                If hasTaxYear Then values.AddRange({"@TaxYear", CInt(_BaseVM.SoftwareTaxYear)})
                 If _formName = "W-2C" Then values.AddRange({"@YearCorrected", CInt(Val(CorrectedYear))})
                 Exec(sql, values.ToArray)
             Next
             message = dt.Rows.Count & " " & _formName & " forms imported."
         End Sub
-
-        Private ReadOnly Property HasTaxYear As Boolean
-            Get
-                Return _BaseVM.GetTable("SHOW COLUMNS FROM " & FormTable(_formName) & " LIKE 'TaxYear'").Rows.Count > 0
-            End Get
-        End Property
 
         Private ReadOnly Property RecipientColumnCount As Integer
             Get
