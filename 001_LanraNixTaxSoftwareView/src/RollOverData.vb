@@ -76,6 +76,7 @@ L0:
             ' Browse.
             errorMsg = _vm.LinkPreviousPayers(txtPath.Text, dtPayers)
             If Not errorMsg = String.Empty Then
+                _lastYearDb = IO.Path.GetFileName(txtPath.Text)
                 dgvPayers.DataSource = dtPayers
                 dgvPayers.Refresh()
 

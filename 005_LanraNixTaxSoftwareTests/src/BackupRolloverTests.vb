@@ -44,22 +44,12 @@ Public Class BackupRolloverTests
     ''' </summary>
     <Fact>
     Public Sub PriorYearPayersAndRecipientsAreImportedOnceThroughOdbc()
-        Dim file = Path.Combine(Path.GetTempPath(), "prior" & Guid.NewGuid.ToString("N") & ".sqlite")
+        Dim name = "Prior " & Guid.NewGuid.ToString("N")
+        Dim tin = NewTin()
+        Dim file = PriorYearFile(name, 71, tin)
         Dim saved = RolloverDataVM.OdbcConnectionString
         RolloverDataVM.OdbcConnectionString = "Driver={{SQLite3}};Database={0};"
         Try
-            Using conn As New OdbcConnection(String.Format(RolloverDataVM.OdbcConnectionString, file))
-                conn.Open()
-                For Each statement As String In {"CREATE TABLE PAYER (COMPFEDID INTEGER, P_NAME TEXT, P_NAME2 TEXT, FEDERALID TEXT, P_ADDRLN1 TEXT, P_ADDRLN2 TEXT, P_CITY TEXT, P_STATE TEXT, P_ZIP TEXT, PHONE TEXT, EMAIL TEXT)",
-                                 "INSERT INTO PAYER VALUES (71, 'Prior Payer', '', '717171717', '1 Old St', '', 'Albany', 'ny', '12207', '', '')",
-                                 "CREATE TABLE PAYEE (PERSID INTEGER, COMPFEDID INTEGER, R_SSN TEXT, R_FNAME TEXT, R_MNAME TEXT, R_LNAME TEXT, R_SUFFIX TEXT, R_NAME2 TEXT, R_ADDRLN1 TEXT, R_ADDRLN2 TEXT, R_CITY TEXT, R_STATE TEXT, R_ZIP TEXT)",
-                                 "INSERT INTO PAYEE VALUES (1, 71, '313-13-1313', 'Rollo', '', 'Over', '', '', '2 Old St', '', 'Troy', 'ny', '12180')",
-                                 "CREATE TABLE EFILE (USERID TEXT, EMAIL TEXT)"}
-                    Using cmd As New OdbcCommand(statement, conn)
-                        cmd.ExecuteNonQuery()
-                    End Using
-                Next
-            End Using
             Dim vm As New RolloverDataVM
             Dim payers, recipients, efile As DataTable
             Assert.NotEqual("", vm.LinkPreviousPayers(file, payers))
@@ -77,8 +67,8 @@ Public Class BackupRolloverTests
             vm.CreateEfileAccountforPreparer()
             vm.UpdateStateOrProvince()
             Assert.True(vm.PayerExist("71"))
-            Dim payer = FilerVm.GetFilers(New MdiHostVM()).Single(Function(f) f.EntityName1 = "Prior Payer")
-            Assert.Equal("71-7171717", payer.TaxId)
+            Dim payer = FilerVm.GetFilers(New MdiHostVM()).Single(Function(f) f.EntityName1 = name)
+            Assert.Equal(tin.Substring(0, 2) & "-" & tin.Substring(2), payer.TaxId)
             Dim recipient = RecipientVM.GetRecipients(New MdiHostVM(), payer).Single()
             Assert.Equal("Over", recipient.PersonNameLast)
             Assert.Equal("NY", recipient.EntityAddress.StateOrProvince)
@@ -88,6 +78,59 @@ Public Class BackupRolloverTests
             RolloverDataVM.OdbcConnectionString = saved
         End Try
     End Sub
+
+    <Fact>
+    Public Sub TheImportWindowRollsOverAChosenPayerOnceAndRefusesItAfterwards()
+        Dim name = "Window Prior " & Guid.NewGuid.ToString("N")
+        Dim file = PriorYearFile(name, 72, NewTin())
+        Dim saved = RolloverDataVM.OdbcConnectionString
+        RolloverDataVM.OdbcConnectionString = "Driver={{SQLite3}};Database={0};"
+        Dim messages As New List(Of String)
+        Try
+            Dim dialogs = UiThread.Run(Sub(closed)
+                                           Using dialog As New RollOverData()
+                                               dialog.txtPath.Text = file
+                                               dialog.Show()
+                                               Dim click = GetType(RollOverData).GetMethod("lstCompany_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                               dialog.lstCompany.SelectedValue = "72"
+                                               click.Invoke(dialog, {dialog, EventArgs.Empty})
+                                               messages.Add(dialog.cmdImport.Enabled.ToString)
+                                               dialog.cmdImport.PerformClick()
+                                               messages.Add(dialog.lblMessage.Text)
+                                               dialog.lstCompany.SelectedValue = "72"
+                                               click.Invoke(dialog, {dialog, EventArgs.Empty})
+                                               messages.Add(dialog.cmdImport.Enabled.ToString)
+                                           End Using
+                                       End Sub)
+            Assert.Equal({"Roll Over Data", "Import Prior Year Data"}, dialogs)
+        Finally
+            RolloverDataVM.OdbcConnectionString = saved
+        End Try
+        Assert.Equal({"True", "Total Payers:  1", "False"}, messages)
+        Assert.Single(FilerVm.GetFilers(New MdiHostVM()), Function(f) f.EntityName1 = name)
+    End Sub
+
+    Private Shared Function NewTin() As String
+        Return "9" & (Date.Now.Ticks Mod 100000000).ToString("00000000")
+    End Function
+
+    ''' <summary>A prior-year file (SQLite through ODBC) with one payer and one recipient.</summary>
+    Private Shared Function PriorYearFile(payer As String, id As Integer, tin As String) As String
+        Dim file = Path.Combine(Path.GetTempPath(), "prior" & Guid.NewGuid.ToString("N") & ".sqlite")
+        Using conn As New OdbcConnection("Driver={SQLite3};Database=" & file & ";")
+            conn.Open()
+            For Each statement As String In {"CREATE TABLE PAYER (COMPFEDID INTEGER, P_NAME TEXT, P_NAME2 TEXT, FEDERALID TEXT, P_ADDRLN1 TEXT, P_ADDRLN2 TEXT, P_CITY TEXT, P_STATE TEXT, P_ZIP TEXT, PHONE TEXT, EMAIL TEXT)",
+                                             "INSERT INTO PAYER VALUES (" & id & ", '" & payer & "', '', '" & tin & "', '1 Old St', '', 'Albany', 'ny', '12207', '', '')",
+                                             "CREATE TABLE PAYEE (PERSID INTEGER, COMPFEDID INTEGER, R_SSN TEXT, R_FNAME TEXT, R_MNAME TEXT, R_LNAME TEXT, R_SUFFIX TEXT, R_NAME2 TEXT, R_ADDRLN1 TEXT, R_ADDRLN2 TEXT, R_CITY TEXT, R_STATE TEXT, R_ZIP TEXT)",
+                                             "INSERT INTO PAYEE VALUES (1, " & id & ", '313-13-1313', 'Rollo', '', 'Over', '', '', '2 Old St', '', 'Troy', 'ny', '12180')",
+                                             "CREATE TABLE EFILE (USERID TEXT, EMAIL TEXT)"}
+                Using cmd As New OdbcCommand(statement, conn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Return file
+    End Function
 
     <Fact>
     Public Sub ThePriorYearFileIsOfferedAtStartUntilTheImportIsClosed()
