@@ -152,9 +152,16 @@ Public Class EfileTests
                                        Application.DoEvents()
                                        counts = window.RecipientsToEfile.Items.Count & "/" & window.RecipientsEfiled.Items.Count
                                        host.Dispose()
+                                       Using report As New EfileReport("1099-MISC")
+                                           report.Show()
+                                           report.cboPayer.SelectedValue = payer.Id
+                                           counts &= "/" & report.dgvEfile.Rows.Count
+                                           report.cmdPrint.PerformClick()
+                                       End Using
                                    End Sub)
         Assert.True(dialogs.Contains("E-file My Forms"), "dialogs: " & String.Join(" | ", dialogs))
-        Assert.Equal("0/1", counts)
+        Assert.Contains("Import Efile List", dialogs)
+        Assert.Equal("0/1/1", counts)
     End Sub
 
     <Fact>

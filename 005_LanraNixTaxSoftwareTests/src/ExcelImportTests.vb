@@ -76,6 +76,17 @@ Public Class ExcelImportTests
         Assert.Equal({"3", "4"}, errors.Rows.Cast(Of DataRow).Select(Function(r) r("Row").ToString))
         Assert.Contains("Amt Royalties is not a valid amount", errors.Rows(1)("Error").ToString)
         Assert.Contains(_BaseExcelImport.GetErrorLists().Rows.Cast(Of DataRow), Function(r) CInt(r("FilerId")) = payer.Id)
+        Dim shown As Integer
+        Dim dialogs = UiThread.Run(Sub(closed)
+                                       Using window As New PayeesErr(New MdiHostVM())
+                                           window.Show()
+                                           window.cboList.SelectedValue = payer.Id
+                                           shown = window.dgvErrors.Rows.Count
+                                           window.cmdPrint.PerformClick()
+                                       End Using
+                                   End Sub)
+        Assert.Equal(2, shown)
+        Assert.Contains("Import Error List", dialogs)
 
         Assert.Equal({0, 1}, Import(New ExcelImport1099miscVM(payer), Workbook("1099-MISC", Person("311-22-3333", "Listed", "Amt Rent", "9")), True))
         Assert.Equal(1, Count("IrsFormData1099Misc", payer))
