@@ -11,7 +11,7 @@ Public Class CorrectionFormNotice
     ''' Opens the correction-form instructions in the default browser through the shell.
     ''' </summary>
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("https://support.example/hc/en-us/articles/210239426")
+        Process.Start("https://support.example/hc/en-us/articles/210239426")
     End Sub
 
 

@@ -92,9 +92,9 @@ Public Class EfileForms
 
     Private Sub cmdTestPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdTestPrint.Click
         If _currMdiHostVm.SoftwareVersion = ApplicationPermissionEnum.AcaPreparer Then
-            System.Diagnostics.Process.Start(strUrlACA)
+            Process.Start(strUrlACA)
         Else
-            System.Diagnostics.Process.Start(strUrl)
+            Process.Start(strUrl)
         End If
 
     End Sub

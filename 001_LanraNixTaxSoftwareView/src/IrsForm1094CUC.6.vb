@@ -68,7 +68,7 @@ Partial Public Class IrsForm1094CUC
       ' The instructions path is the application directory plus the view model's folder and file
       ' name. Process.Start opens it with whatever program the system associates with that file
       ' type.
-      System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1095CInstuction)
+      Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1095CInstuction)
       Cursor = Cursors.Default
    End Sub
 

@@ -89,7 +89,7 @@ Partial Class IrsForm1095CUC
     End Function
 
     Private Sub lblInstruction_Click(sender As Object, e As EventArgs) Handles lblInstruction.Click
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath + "\" + _VM.StrFolder + "\" + _VM.InstructionFile)
+        Process.Start(My.Application.Info.DirectoryPath + "\" + _VM.StrFolder + "\" + _VM.InstructionFile)
     End Sub
 
 End Class

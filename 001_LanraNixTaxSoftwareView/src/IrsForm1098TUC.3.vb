@@ -197,7 +197,7 @@ Partial Public Class IrsForm1098TUC
         ' The path is the application folder, then StrFolder, then the instruction file name.
         ' Process.Start opens it with the shell's default program and throws if the file cannot be
         ' opened.
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath + "\" + _VM.StrFolder + "\" + _VM.F1098TInstruction)
+        Process.Start(My.Application.Info.DirectoryPath + "\" + _VM.StrFolder + "\" + _VM.F1098TInstruction)
         Cursor = Cursors.Default
     End Sub
 

@@ -230,7 +230,7 @@ Partial Public Class IrsForm1099BUC
     Private Sub lbInstruction_Click(sender As System.Object, e As System.EventArgs) Handles lblInstruction.Click
         ' The instruction file is resolved relative to the application directory and opened
         ' through the shell with its associated program.
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1099BInstruction)
+        Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1099BInstruction)
         ' The cursor is restored after the instruction file has been started.
         Me.Cursor = Cursors.Default
     End Sub

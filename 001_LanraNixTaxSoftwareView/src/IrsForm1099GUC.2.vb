@@ -238,7 +238,7 @@ Partial Public Class IrsForm1099GUC
     Private Sub lbInstruction_Click(sender As System.Object, e As System.EventArgs) Handles lblInstruction.Click
         ' The instructions file path is the application folder, then StrFolder, then the file
         ' name; Process.Start opens it with its associated program.
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath + "\" & _VM.StrFolder & "\" & _VM.F1099GInstruction)
+        Process.Start(My.Application.Info.DirectoryPath + "\" & _VM.StrFolder & "\" & _VM.F1099GInstruction)
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -177,7 +177,7 @@ Partial Public Class IrsForm1099PATRUC
 	Private Sub lbInstruction_Click(sender As Object, e As EventArgs) Handles lblInstruction.Click
 		' The instruction file is resolved under the application's folder and opened by the
 		' program Windows associates with it. Process.Start throws if the file is missing.
-		Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\" & Me._VM.StrFolder & "\" & Me._VM.F1099PATRInstruction)
+		Process.Start(My.Application.Info.DirectoryPath & "\" & Me._VM.StrFolder & "\" & Me._VM.F1099PATRInstruction)
 		Me.Cursor = System.Windows.Forms.Cursors.Default
 	End Sub
 	Private Sub TextBox_TextChanged(sender As Object, e As EventArgs)

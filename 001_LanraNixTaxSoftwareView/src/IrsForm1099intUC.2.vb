@@ -225,7 +225,7 @@ Partial Public Class IrsForm1099intUC
     Private Sub lbInstruction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblInstruction.Click
         ' The path is the application directory, then StrFolder, then the instruction file name.
         ' Process.Start opens it with the program associated with that file type.
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath + "\" + _VM.StrFolder + "\" + _VM.F1099IntInstruction)
+        Process.Start(My.Application.Info.DirectoryPath + "\" + _VM.StrFolder + "\" + _VM.F1099IntInstruction)
         ' The cursor is restored after the document is launched.
         Me.Cursor = Cursors.Default
 

@@ -114,7 +114,7 @@ Partial Public Class IrsForm1099miscUC
         ' The path is the application folder, then StrFolder, then the instruction file name.
         ' Process.Start opens it with the program associated with that file type and throws if the
         ' file cannot be found.
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1099MiscInstruction)
+        Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1099MiscInstruction)
         ' The cursor is restored only after Process.Start returns without throwing.
         Me.Cursor = Cursors.Default
     End Sub

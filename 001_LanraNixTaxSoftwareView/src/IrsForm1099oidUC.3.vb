@@ -66,7 +66,7 @@ Partial Public Class IrsForm1099oidUC
         ' The path is the application folder, then StrFolder, then the instruction file name.
         ' Process.Start opens it with the program associated with its file type, and throws if
         ' the file cannot be found.
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1099OidInstruction)
+        Process.Start(My.Application.Info.DirectoryPath & "\" & _VM.StrFolder & "\" & _VM.F1099OidInstruction)
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -218,7 +218,7 @@ Partial Public Class IrsFormw3UC
     Private Sub lblInstruction_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblInstruction.Click
         ' The instruction file path is built relative to the application directory and opened with
         ' its associated program. The cursor is reset afterwards.
-        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath + "\" + Vm.StrFolder + "\" + Vm.Fw2Instruction)
+        Process.Start(My.Application.Info.DirectoryPath + "\" + Vm.StrFolder + "\" + Vm.Fw2Instruction)
         Cursor = Cursors.Default
 
     End Sub

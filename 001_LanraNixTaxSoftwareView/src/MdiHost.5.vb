@@ -394,7 +394,7 @@ Partial Class MdiHost
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub mnuRequest_Click(sender As Object, e As EventArgs) Handles mnuRequest.Click
-        System.Diagnostics.Process.Start(CurrMdiHostVm.ExtensionRequest)
+        Process.Start(CurrMdiHostVm.ExtensionRequest)
     End Sub
 
     Private Sub mnuPrint_Click(sender As Object, e As EventArgs) Handles mnuPrint.Click

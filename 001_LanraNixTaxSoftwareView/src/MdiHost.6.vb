@@ -256,7 +256,7 @@ Partial Class MdiHost
         ' QuickHelp is a path relative to the application directory. Process.Start opens it with
         ' whatever program is associated with the file.
         Dim helpPDF As String = My.Application.Info.DirectoryPath + "\" + CurrMdiHostVm.QuickHelp
-        System.Diagnostics.Process.Start(helpPDF)
+        Process.Start(helpPDF)
         ' Restores the cursor that the MouseHover handler set to Hand.
         Me.Cursor = Cursors.Default
     End Sub
