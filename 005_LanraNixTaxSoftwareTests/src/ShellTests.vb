@@ -63,7 +63,7 @@ Public Class ShellTests
         File.WriteAllBytes(Path.Combine(data, "updates", updateName), content)
         Dim server = Path.GetFullPath(Path.Combine(ExeDir, "..", "..", "..", "..", "stubs", "VendorServer", "bin", "Debug", "VendorServer.exe"))
         Dim site = PartnerSite()
-        Using p = Process.Start(New ProcessStartInfo("mono", """" & server & """ https://localhost:8463/ """ & data & """") With {.UseShellExecute = False})
+        Using p = System.Diagnostics.Process.Start(New ProcessStartInfo("mono", """" & server & """ https://localhost:8463/ """ & data & """") With {.UseShellExecute = False})
             Try
                 Threading.Thread.Sleep(1500)
                 Exec("UPDATE Preparer SET PartnerSite = 'localhost:8463'")
