@@ -227,6 +227,8 @@ Partial Friend Class DataList
         cmdDelete.Visible = False
         CmdCancel.Enabled = True
         CmdCancel.Visible = True
+        ' Mono does not move a hidden anchored button with the form, so Cancel takes Delete's place.
+        CmdCancel.Location = cmdDelete.Location
         btnSave.Enabled = True
         cmdNew.Enabled = True
 
@@ -358,6 +360,17 @@ Partial Friend Class DataList
         End If
         Return CStr(dgv.SelectedRows(0).Cells(5).Value)
     End Function
+
+    ''' <summary>
+    ''' Selects the row under the mouse before CellClick reads SelectedRows: under Mono the first
+    ''' click on a grid that has no focus moves the current row but selects nothing.
+    ''' </summary>
+    Private Sub dgvRecipForms_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgvRecipFormsNotReadyForFiling.CellMouseDown, dgvRecipFormsReadyForFiling.CellMouseDown
+        If e.RowIndex < 0 Then Return
+        Dim dgv = DirectCast(sender, DataGridView)
+        dgv.ClearSelection()
+        dgv.Rows(e.RowIndex).Selected = True
+    End Sub
 
     ''' <summary>
     ''' Declared without As, so the result is an Object. It stays -1 when the active form control
