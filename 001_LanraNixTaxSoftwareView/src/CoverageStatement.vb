@@ -74,18 +74,18 @@ Friend Module CoverageStatement
     ''' A click on a covered individual's name box (lines 17 to 34) edits the name in the
     ''' CoveredIndividual dialog; the name parts are kept in the line's hidden labels.
     ''' </summary>
-    Public Sub JoinCoveredIndividuals(ByVal uc As Control, ByVal formType As String)
+    Public Sub JoinCoveredIndividuals(ByVal uc As Control, ByVal formType As String, ByVal firstLine As Integer)
         For line As Integer = 17 To 34
             Dim n As Integer = line
             For Each box In uc.Controls.Find("txtL" & n & "_Name", True)
-                AddHandler box.Click, Sub() EditCoveredIndividual(uc, n, formType)
+                AddHandler box.Click, Sub() EditCoveredIndividual(uc, n, formType, n - 17 + firstLine)
             Next
         Next
     End Sub
 
-    Private Sub EditCoveredIndividual(ByVal uc As Control, ByVal line As Integer, ByVal formType As String)
+    Private Sub EditCoveredIndividual(ByVal uc As Control, ByVal line As Integer, ByVal formType As String, ByVal shownLine As Integer)
         Dim labels As Control() = NameLabels(uc, line)
-        Using dialog As New CoveredIndividual(CType(CallByName(uc, "CurrentMdiHostVM", CallType.Get), MdiHostVM), CStr(line), formType)
+        Using dialog As New CoveredIndividual(CType(CallByName(uc, "CurrentMdiHostVM", CallType.Get), MdiHostVM), CStr(shownLine), formType)
             Dim boxes As TextBox() = {dialog.txtFirstName, dialog.txtMiName, dialog.txtLastName, dialog.txtSuffix}
             For i As Integer = 0 To 3
                 boxes(i).Text = labels(i).Text
@@ -101,11 +101,22 @@ Friend Module CoverageStatement
         ShowCoveredNames(uc)
     End Sub
 
+    ''' <summary>
+    ''' Shows each line's name; a line's TIN, birth date and months open only once it has a name.
+    ''' </summary>
     Public Sub ShowCoveredNames(ByVal uc As Control)
         For line As Integer = 17 To 34
             Dim names As String = String.Join(" ", NameLabels(uc, line).Where(Function(l) l IsNot Nothing AndAlso l.Text <> String.Empty).Select(Function(l) l.Text))
             For Each box In uc.Controls.Find("txtL" & line & "_Name", True)
                 box.Text = names
+            Next
+            For Each box In uc.Controls.Find("txtL" & line & "_TIN", True).Concat(uc.Controls.Find("DtpL" & line & "_Dob", True))
+                CType(box, TextBox).ReadOnly = names = String.Empty
+            Next
+            For Each coverMonth In {"AllMonths", "Jan", "Feb", "Mar", "April", "May", "June", "July", "Aug", "Sep", "Oct", "Nov", "Dec"}
+                For Each box In uc.Controls.Find("chkIs" & line & coverMonth, True)
+                    box.Enabled = names <> String.Empty
+                Next
             Next
         Next
     End Sub

@@ -19,7 +19,7 @@ Partial Class IrsForm1095BUC
 
     Public Sub New()
         InitializeComponent()
-        CoverageStatement.JoinCoveredIndividuals(Me, "1095-B")
+        CoverageStatement.JoinCoveredIndividuals(Me, "1095-B", 23)
     End Sub
 
     Private Sub IrsForm1095BUC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -49,6 +49,7 @@ Partial Class IrsForm1095BUC
     Public Sub ResetWithoutRecipient()
         Me.Enabled = False
         CoverageStatement.Reset(Me)
+        CoverageStatement.ShowCoveredNames(Me)
         lblFormYear.Text = _BaseVM.SoftwareTaxYear
         _VM.TransId = String.Empty
         bChange = False

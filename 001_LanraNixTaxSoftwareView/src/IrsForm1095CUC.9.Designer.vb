@@ -936,11 +936,15 @@ Partial Class IrsForm1095CUC
             Me.txtRecipientAddressCity, Me.txtRecipientAddressState, Me.txtRecipientAddressZip})
         Me.txtTaxpayerNo.Name = "txtTaxpayerNo"
         Me.txtTaxpayerNo.MaxLength = 11
-        Me.txtTaxpayerNo.Location = New System.Drawing.Point(300, 30)
+        Me.txtTaxpayerNo.Location = New System.Drawing.Point(200, 250)
         Me.txtStartMonth.Name = "txtStartMonth"
         Me.txtStartMonth.MaxLength = 2
-        Me.txtStartMonth.Location = New System.Drawing.Point(300, 290)
+        Me.txtStartMonth.Location = New System.Drawing.Point(560, 250)
         Me.TabPage1.Controls.Add(Me.txtTaxpayerNo)
+        For Each caption In {"Employee|5,36", "Employer|5,149", "Employee's SSN|74,253", "Plan Start Month (Enter 2-digit number):|330,253", "14|30,339", "15|30,363", "16|30,387"}
+            Dim part As String() = caption.Split("|"c)
+            Me.TabPage1.Controls.Add(New System.Windows.Forms.Label With {.Text = part(0), .AutoSize = True, .Location = New System.Drawing.Point(CInt(part(1).Split(","c)(0)), CInt(part(1).Split(","c)(1)))})
+        Next
         Me.TabPage1.Controls.Add(Me.txtStartMonth)
         Dim months As String() = {"AllMonths", "Jan", "Feb", "Mar", "April", "May", "June", "July", "Aug", "Sep", "Oct", "Nov", "Dec"}
         Dim grid As System.Windows.Forms.Control(,) = {{Me.cbbCoverageAllMonths, Me.txtContributionAllMonths, Me.cbbSection4980hAllMonths},

@@ -19,7 +19,7 @@ Partial Class IrsForm1095CUC
 
     Public Sub New()
         InitializeComponent()
-        CoverageStatement.JoinCoveredIndividuals(Me, "1095-C")
+        CoverageStatement.JoinCoveredIndividuals(Me, "1095-C", 17)
     End Sub
 
     Private Sub IrsForm1095CUC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -57,6 +57,7 @@ Partial Class IrsForm1095CUC
     Public Sub ResetWithoutRecipient()
         Me.Enabled = False
         CoverageStatement.Reset(Me)
+        CoverageStatement.ShowCoveredNames(Me)
         lblFormYear.Text = _BaseVM.SoftwareTaxYear
         _VM.TransId = String.Empty
         bChange = False

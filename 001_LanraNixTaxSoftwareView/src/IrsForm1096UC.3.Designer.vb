@@ -23,7 +23,7 @@ Partial Public Class IrsForm1096UC
             txtFilerAddressCityStateZip, "City, state, country and ZIP", txtFilerPhone, "Filer's telephone", txtPersonName, "Name of person to contact",
             txtPhone, "Telephone number", txtEmailAddress, "Email address", txtFoxNum, "Fax number", txtTaxpayerNo, "1 Employer identification number",
             txtSSN, "2 Social security number", txtTotalForm, "3 Total number of forms", txtFederal, "4 Federal income tax withheld",
-            txtTotalAmout, "5 Total amount reported", chkIsFatcaFilingRequirement, "Nonemployee compensation (1099-MISC)"}
+            txtTotalAmout, "5 Total amount reported", chkIsFatcaFilingRequirement, "NEC (1099-MISC)"}
         For Each box In Me.GetType().GetProperties(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly).Where(Function(p) p.Name.StartsWith("IrsFormData"))
             items.Add(box.GetValue(Me))
             items.Add(box.Name.Substring(11))

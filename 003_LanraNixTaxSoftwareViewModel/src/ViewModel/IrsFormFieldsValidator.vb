@@ -12,6 +12,21 @@ Namespace ViewModel
             End Get
         End Property
 
+        ''' <summary>
+        ''' The first covered-individual line of the form: its columns L17_ onwards are shown as
+        ''' the form's own line numbers.
+        ''' </summary>
+        Protected Overridable ReadOnly Property FirstCoveredLine As Integer
+            Get
+                Return 17
+            End Get
+        End Property
+
+        Private Function Caption(ByVal column As String) As String
+            Dim line = System.Text.RegularExpressions.Regex.Match(column, "^L(\d+)_(\w+)$")
+            Return If(line.Success, "Line " & (CInt(line.Groups(1).Value) - 17 + FirstCoveredLine) & " " & line.Groups(2).Value, column)
+        End Function
+
         Public Function Valid(ByVal vm As IrsFormFieldsVM) As Dictionary(Of String, String)
             Errors.Clear()
             Dim hasAmount As Boolean = False
@@ -19,9 +34,9 @@ Namespace ViewModel
             For Each field In vm.Fields
                 Dim value As Object = Nothing
                 If Not vm.TryColumnValue(field, value) Then
-                    AddError(field.Name, field.Name & " is not valid.")
+                    AddError(field.Name, Caption(field.Name) & " is not valid.")
                 ElseIf TypeOf value Is Decimal Then
-                    If CDec(value) < 0 Then AddError(field.Name, field.Name & " cannot be negative.")
+                    If CDec(value) < 0 Then AddError(field.Name, Caption(field.Name) & " cannot be negative.")
                     If CDec(value) <> 0 Then hasAmount = True
                 End If
                 If Nullable.GetUnderlyingType(field.PropertyType) Is GetType(Decimal) Then amountFields += 1

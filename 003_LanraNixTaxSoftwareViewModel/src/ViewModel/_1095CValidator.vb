@@ -1,6 +1,6 @@
 Namespace ViewModel
     ''' <summary>
-    ''' A statement of coverage need report no amount.
+    ''' A statement of coverage reports no amount.
     ''' </summary>
     Public Class _1095CValidator
         Inherits IrsFormFieldsValidator
