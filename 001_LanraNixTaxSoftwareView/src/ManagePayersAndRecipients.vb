@@ -32,18 +32,19 @@ Public Class ManagePayersAndRecipients
     End Property
 
     ''' <summary>
-    ''' Reloads the payers, keeping the chosen one chosen.
+    ''' Reloads the payers, keeping the chosen one chosen (the first at the start).
     ''' </summary>
     Private Sub LoadPayers()
         Dim id = If(SelectedPayer Is Nothing, 0, SelectedPayer.Id)
         _currMdiHostVm.GetFilers()
-        lstPayers.DataSource = FilerVm.GetFilers(_currMdiHostVm)
-        lstPayers.SelectedItem = CType(lstPayers.DataSource, List(Of FilerVm)).FirstOrDefault(Function(f) f.Id = id)
+        Dim payers = FilerVm.GetFilers(_currMdiHostVm)
+        lstPayers.DataSource = payers
+        If id <> 0 Then lstPayers.SelectedItem = payers.FirstOrDefault(Function(f) f.Id = id)
         LoadRecipients()
     End Sub
 
     Private Sub LoadRecipients()
-        lstRecipients.DataSource = If(SelectedPayer Is Nothing, Nothing, RecipientVM.GetRecipients(_currMdiHostVm, SelectedPayer))
+        lstRecipients.DataSource = If(SelectedPayer Is Nothing, New List(Of RecipientVM), RecipientVM.GetRecipients(_currMdiHostVm, SelectedPayer))
         btnEditPayer.Enabled = SelectedPayer IsNot Nothing
         btnDeletePayer.Enabled = SelectedPayer IsNot Nothing
         btnNewRecipient.Enabled = SelectedPayer IsNot Nothing

@@ -370,7 +370,7 @@ Partial Friend Class TaxPrint
                 End If
             End If
 
-            If chkC.CheckState = CheckState.Checked AndAlso (Not optW2.Checked) AndAlso (Not opt99R.Checked) AndAlso (Not opt3921.Checked) AndAlso (Not optW2G.Checked) Then
+            If chkC.CheckState = CheckState.Checked AndAlso (Not optW2.Checked) AndAlso (Not opt99R.Checked) AndAlso (Not opt3921.Checked) AndAlso (Not optW2G.Checked) AndAlso (Not opt99LTC.Checked) AndAlso _intCount > 0 AndAlso chkBB.CheckState = CheckState.Unchecked AndAlso chkB2.CheckState = CheckState.Unchecked Then
                 chkTotal.Visible = True
             End If
 
@@ -769,8 +769,8 @@ Partial Friend Class TaxPrint
         Me.Text = "ACA Form Printing"
         cmdSelectAll.Text = "Select All Employees"
         lbPayer.Text = "Company:"
-        cboPayer.Text = "Select Company"
-        txtCompList.Text = "Select Company"
+        If cboPayer.SelectedIndex <= 0 Then cboPayer.Text = "Select Company"
+        If cboPayer.SelectedIndex <= 0 Then txtCompList.Text = "Select Company"
         txtSearch.Text = "Search for Employee"
         lbSort.Text = "Sort Employees:"
         lblTopList.Text = "Employees available to print "
@@ -783,8 +783,8 @@ Partial Friend Class TaxPrint
     Private Sub LabelPrintTfp()
         Me.Text = "Tax Form Printing"
         lbPayer.Text = "Payer/Company:"
-        cboPayer.Text = "Select Payer"
-        txtCompList.Text = "Select Payer"
+        If cboPayer.SelectedIndex <= 0 Then cboPayer.Text = "Select Payer"
+        If cboPayer.SelectedIndex <= 0 Then txtCompList.Text = "Select Payer"
         txtSearch.Text = "Search for Recipient"
         lbSort.Text = "Sort Recipients:"
         lblTopList.Text = "Recipients/Payees without Forms Printed "

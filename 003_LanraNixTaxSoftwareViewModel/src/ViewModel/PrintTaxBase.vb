@@ -26,7 +26,7 @@ Namespace ViewModel
         Friend Shared Function FormSql(table As String) As String
             Return "SELECT r.Id AS PERSID, '' AS TransId, fl.Id AS COMPFEDID, pb.TaxId AS FEDERALID, pb.EntityName1 AS P_NAME, pb.EntityName2 AS P_NAME2, " &
                 "pb.AddressStreetLine1 AS P_ADDRLN1, pb.AddressStreetLine2 AS P_ADDRLN2, pb.AddressCity AS FilerCity, pb.AddressStateOrProvince AS FilerState, " &
-                "pb.AddressPostalCode AS FilerZip, pb.Phone, rb.TaxId AS R_SSN, rb.EntityName1 AS R_NAME, rb.EntityName2 AS R_NAME2, rb.PersNameFirst AS R_FNAME, " &
+                "pb.AddressPostalCode AS FilerZip, pb.Phone, rb.TaxId AS R_SSN, COALESCE(NULLIF(rb.EntityName1, ''), CONCAT_WS(' ', rb.PersNameFirst, rb.PersNameLast)) AS R_NAME, rb.EntityName2 AS R_NAME2, rb.PersNameFirst AS R_FNAME, " &
                 "rb.PersNameMiddle AS R_MNAME, rb.PersNameLast AS R_LNAME, rb.PersNameSuffix AS R_SUFFIX, rb.AddressStreetLine1 AS RecAddress1, " &
                 "rb.AddressStreetLine2 AS RecAddress2, rb.AddressCity AS RecCity, rb.AddressStateOrProvince AS RecState, rb.AddressPostalCode AS RecZip, f.* " &
                 "FROM " & CheckTable(table) & " f JOIN Recipient r ON r.Id = f.RecipientId JOIN BusinessEntity rb ON rb.Id = r.RecipientEntityId " &
@@ -75,7 +75,7 @@ Namespace ViewModel
                 row("TIN") = DataEncryption.Decrypt(row("R_SSN").ToString())
                 row("ListText") = String.Format("{0,-12}{1,-40}{2}", row("TIN"), row("R_NAME"), row("TransId"))
             Next
-            Dim search = If(searchText = New PrintTaxForms().SearchRecipient, "", searchText)
+            Dim search = If(searchText.StartsWith("Search for "), "", searchText)
             Dim sort = If(sortText = "First Name", "R_FNAME", If(sortText = "Last Name", "R_LNAME", If(sortText = "Company Name", "R_NAME", "TIN")))
             Dim rows = dt.AsEnumerable().Where(Function(r) search = "" OrElse r("ListText").ToString().IndexOf(search, StringComparison.OrdinalIgnoreCase) >= 0).
                 OrderBy(Function(r) r(sort).ToString()).ToList()

@@ -133,13 +133,14 @@ Namespace ViewModel
                 Return
             End If
             Dim formColumns = _columns.Skip(RecipientColumnCount).ToList
-            Dim names = New List(Of String) From {"RecipientId", "IsEFile"}
+            Dim names = New List(Of String) From {"RecipientId", "IsEFile", "ClientId"}
             names.AddRange(formColumns.Select(Function(c) c(1)))
             If HasTaxYear Then names.Add("TaxYear")
             If _formName = "W-2C" Then names.Add("YearCorrected")
             Dim sql = "INSERT INTO " & FormTable(_formName) & " (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", names.Select(Function(n) "@" & n)) & ")"
             For Each row As DataRow In dt.Rows
-                Dim values As New List(Of Object) From {"@RecipientId", _recipientIds(Digits(Text(row, "Recipient TIN"))), "@IsEFile", False}
+                Dim values As New List(Of Object) From {"@RecipientId", _recipientIds(Digits(Text(row, "Recipient TIN"))), "@IsEFile", False,
+                                                                "@ClientId", Guid.NewGuid().ToString("N").Substring(0, 12).ToUpper()}
                 For Each c In formColumns
                     Dim value = TypedValue(Text(row, c(0)), c(2))
                     values.Add("@" & c(1))
@@ -169,13 +170,14 @@ Namespace ViewModel
             Dim entityColumns = _columns.Take(RecipientColumnCount).ToList
             For Each row As DataRow In dt.Rows
                 Dim tin = Digits(Text(row, "Recipient TIN"))
+                Dim isSsn = Text(row, "Company Name") = String.Empty
                 Dim values As New List(Of Object)
                 For Each c In entityColumns
                     values.Add("@" & c(1))
-                    values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(tin), If(c(1) = "EntityName1", RowName(row), Text(row, c(0)))))
+                    values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(StringUtil.GetFormattedTaxId(tin, isSsn)), If(c(1) = "EntityName1", RowName(row), Text(row, c(0)))))
                 Next
-                values.AddRange({"@IsTaxIdSSN", Text(row, "Company Name") = String.Empty})
-                Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN"}).ToList
+                values.AddRange({"@IsTaxIdSSN", isSsn, "@EntityType", "Recipient"})
+                Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN", "EntityType"}).ToList
                 If _recipientIds.ContainsKey(tin) Then
                     If overwrite Then
                         Exec("UPDATE BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id SET " & String.Join(", ", names.Select(Function(n) "b." & n & " = @" & n)) & " WHERE r.Id = @RecipientId",
@@ -187,6 +189,34 @@ Namespace ViewModel
                 End If
             Next
         End Sub
+
+        ''' <summary>
+        ''' The error lists to choose from: all payers (FilerId 0), then each payer with recorded errors.
+        ''' </summary>
+        Public Shared Function GetErrorLists() As DataTable
+            Dim dt = _BaseVM.GetTable("SELECT DISTINCT FilerId, P_NAME AS Name FROM vwExcelError ORDER BY P_NAME")
+            Dim lists As New DataTable("Lists")
+            lists.Columns.Add("FilerId", GetType(Integer))
+            lists.Columns.Add("Name")
+            lists.Rows.Add(0, "Error List - All Payers")
+            For Each row As DataRow In dt.Rows
+                lists.Rows.Add(row("FilerId"), "Error List - " & row("Name").ToString)
+            Next
+            Return lists
+        End Function
+
+        ''' <summary>
+        ''' The recorded import errors of a payer (0: all), tax ids shown in clear.
+        ''' </summary>
+        Public Shared Function GetErrorList(ByVal filerId As Integer) As DataTable
+            Dim dt = _BaseVM.GetTable("SELECT P_NAME AS Payer, TaxForm AS Form, RowNumber AS `Row`, RecipientTaxId AS `Recipient TIN`, RecipientName AS Recipient, ErrorMessage AS Error, ImportDate AS Imported" &
+                                      " FROM vwExcelError WHERE @FilerId = 0 OR FilerId = @FilerId ORDER BY P_NAME, TaxForm, RowNumber", "@FilerId", filerId)
+            For Each row As DataRow In dt.Rows
+                row("Recipient TIN") = Utilities.DataEncryption.Decrypt(row("Recipient TIN").ToString)
+            Next
+            dt.TableName = "Dt"
+            Return dt
+        End Function
 
         Private Shared Function Text(ByVal row As DataRow, ByVal column As String) As String
             Return If(row.Table.Columns.Contains(column), row(column).ToString.Trim, String.Empty)
