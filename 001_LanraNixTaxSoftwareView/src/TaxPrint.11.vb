@@ -296,6 +296,7 @@ Partial Friend Class TaxPrint
             cboTaxForm.Text = _formType
         End If
 
+        cboSort.Items.Clear()
         cboSort.Items.Add("TIN")
         cboSort.Items.Add("First Name")
         cboSort.Items.Add("Last Name")

@@ -643,9 +643,9 @@ Partial Friend Class TaxPrint
                 strReleaseType = "TFP"
             End If
 
+            ' Cleared first, so a second Load does not list each form twice.
+            cboTaxForm.Items.Clear()
             If strReleaseType = "LaserLink" Then
-                ' Items are appended without clearing the list, so a second call lists each form
-                ' twice.
                 cboTaxForm.Items.Add("W-2")
                 cboTaxForm.Items.Add("W-3")
                 cboTaxForm.Items.Add("W-2C")
