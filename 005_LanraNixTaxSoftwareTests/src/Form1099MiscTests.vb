@@ -85,4 +85,24 @@ Public Class Form1099MiscTests
         Assert.Empty(saved)
         Assert.Equal(0, CInt(_BaseVM.GetTable("SELECT COUNT(*) FROM IrsFormData1099Misc WHERE RecipientId = @R", "@R", recipient.Id).Rows(0)(0)))
     End Sub
+    <Fact>
+    Public Sub CancelOnAnotherFormsScreenResetsThatFormNotTheMisc()
+        Dim payer = PayersTests.NewPayer("Cancel Payer")
+        Dim shown As New List(Of String)
+        UiThread.Run(Sub(closed)
+                         Dim host As New MdiHost()
+                         host.Show()
+                         Application.DoEvents()
+                         Dim screen As New DataList(host.CurrMdiHostVm, IrsFormType.Irs1099Interest) With {.MdiParent = host}
+                         screen.Show()
+                         screen.cboCompany.SelectedItem = screen.cboCompany.Items.Cast(Of FilerVm).First(Function(f) f.Id = payer.Id)
+                         screen.cmdNew.PerformClick()
+                         screen.IrsForm1099intUC1.txtFilerName.Text = "changed"
+                         screen.CmdCancel.PerformClick()
+                         shown.AddRange({screen.IrsForm1099intUC1.txtFilerName.Text.Trim(), screen.ucIrsForm1099misc.txtFilerEntityName1.Text, screen.cmdDelete.Visible.ToString()})
+                         screen.Dispose()
+                         host.Dispose()
+                     End Sub)
+        Assert.Equal({"Cancel Payer", "", "True"}, shown)
+    End Sub
 End Class
