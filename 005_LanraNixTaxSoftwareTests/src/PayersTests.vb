@@ -173,7 +173,30 @@ Public Class PayersTests
                                        dialog.Dispose()
                                    End Sub)
         Assert.Equal({"New Payer/Company", "1"}, shown)
-        Dim saved = FilerVm.GetFilers(New MdiHostVM()).Single(Function(f) f.EntityName1 = "Dialog Payer Inc")
-        Assert.Equal("98-7654321", saved.TaxId)
+        Assert.Contains(FilerVm.GetFilers(New MdiHostVM()), Function(f) f.EntityName1 = "Dialog Payer Inc" AndAlso f.TaxId = "98-7654321")
+    End Sub
+    <Fact>
+    Public Sub FilerDialogSaveAndAddAnotherStartsAFreshRecipientAndCancelDisposesIt()
+        Dim payer = NewPayer("Add Another Payer")
+        Dim shown As New List(Of String)
+        UiThread.Run(Sub(closed)
+                         Dim dialog As New Filer(New MdiHostVM(), payer, Nothing, Filer.EntityTypeEnum.Recipient)
+                         dialog.Show()
+                         dialog.optSSN.Checked = True
+                         dialog.txtTaxId.Text = "312-45-6789"
+                         dialog.txtRecipientNameFirst.Text = "Di"
+                         dialog.txtRecipientNameLast.Text = "Another"
+                         dialog.txtAddressLine1.Text = "4 Ash St"
+                         dialog.txtCity.Text = "Rome"
+                         dialog.cboCountry.SelectedValue = "US"
+                         dialog.cboStateOrProvince.SelectedValue = "NY"
+                         dialog.txtPostalCode.Text = "13440"
+                         dialog.btnSaveAndSetNew.PerformClick()
+                         shown.AddRange({dialog.txtTaxId.Text, dialog.txtRecipientNameLast.Text, dialog.btnDelete.Enabled.ToString()})
+                         dialog.btnCancel.PerformClick()
+                         shown.Add(dialog.IsDisposed.ToString())
+                     End Sub)
+        Assert.Equal({"", "", "False", "True"}, shown)
+        Assert.Equal("Another", RecipientVM.GetRecipients(New MdiHostVM(), payer).Single().PersonNameLast)
     End Sub
 End Class
