@@ -105,4 +105,21 @@ Public Class Form1099MiscTests
                      End Sub)
         Assert.Equal({"Cancel Payer", "", "True"}, shown)
     End Sub
+    <Fact>
+    Public Sub CapEsaAndW3cMenuItemsOpenTheirEntryScreens()
+        PayersTests.NewPayer("Menu Payer")
+        Dim opened As New List(Of String)
+        UiThread.Run(Sub(closed)
+                         Dim host As New MdiHost()
+                         host.Show()
+                         Application.DoEvents()
+                         For Each item In {host.mnu1099Cap, host.mnu5498Esa, host.mnuW3C}
+                             item.PerformClick()
+                             Application.DoEvents()
+                             opened.Add(EnumUtil.GetEnumDescription(host.MdiChildren.OfType(Of DataList)().Single().SelectedIrsForm))
+                         Next
+                         host.Dispose()
+                     End Sub)
+        Assert.Equal({"1099-CAP", "5498-ESA", "W-3C"}, opened)
+    End Sub
 End Class
