@@ -85,4 +85,41 @@ Public Class Form1099MiscTests
         Assert.Empty(saved)
         Assert.Equal(0, CInt(_BaseVM.GetTable("SELECT COUNT(*) FROM IrsFormData1099Misc WHERE RecipientId = @R", "@R", recipient.Id).Rows(0)(0)))
     End Sub
+    <Fact>
+    Public Sub CancelOnAnotherFormsScreenResetsThatFormNotTheMisc()
+        Dim payer = PayersTests.NewPayer("Cancel Payer")
+        Dim shown As New List(Of String)
+        UiThread.Run(Sub(closed)
+                         Dim host As New MdiHost()
+                         host.Show()
+                         Application.DoEvents()
+                         Dim screen As New DataList(host.CurrMdiHostVm, IrsFormType.Irs1099Interest) With {.MdiParent = host}
+                         screen.Show()
+                         screen.cboCompany.SelectedItem = screen.cboCompany.Items.Cast(Of FilerVm).First(Function(f) f.Id = payer.Id)
+                         screen.cmdNew.PerformClick()
+                         screen.IrsForm1099intUC1.txtFilerName.Text = "changed"
+                         screen.CmdCancel.PerformClick()
+                         shown.AddRange({screen.IrsForm1099intUC1.txtFilerName.Text.Trim(), screen.ucIrsForm1099misc.txtFilerEntityName1.Text, screen.cmdDelete.Visible.ToString()})
+                         screen.Dispose()
+                         host.Dispose()
+                     End Sub)
+        Assert.Equal({"Cancel Payer", "", "True"}, shown)
+    End Sub
+    <Fact>
+    Public Sub CapEsaAndW3cMenuItemsOpenTheirEntryScreens()
+        PayersTests.NewPayer("Menu Payer")
+        Dim opened As New List(Of String)
+        UiThread.Run(Sub(closed)
+                         Dim host As New MdiHost()
+                         host.Show()
+                         Application.DoEvents()
+                         For Each item In {host.mnu1099Cap, host.mnu5498Esa, host.mnuW3C}
+                             item.PerformClick()
+                             Application.DoEvents()
+                             opened.Add(EnumUtil.GetEnumDescription(host.MdiChildren.OfType(Of DataList)().Single().SelectedIrsForm))
+                         Next
+                         host.Dispose()
+                     End Sub)
+        Assert.Equal({"1099-CAP", "5498-ESA", "W-3C"}, opened)
+    End Sub
 End Class
