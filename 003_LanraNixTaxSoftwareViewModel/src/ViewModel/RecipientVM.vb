@@ -83,7 +83,7 @@ Namespace ViewModel
             Dim values = EntityValues()
             values.Add("EntityType", "Recipient")
             values.Add("PersNameFirst", PersonNameFirst)
-            values.Add("PersNameMiddle", PersonNameMiddle)
+            values.Add("PersNameMiddle", If(PersonNameMiddle, ""))
             values.Add("PersNameLast", PersonNameLast)
             values.Add("PersNameSuffix", PersonNameSuffix)
             values.Add("ControlId", ControlId)

@@ -121,7 +121,7 @@ Namespace ViewModel
             Dim filerId = Scalar("SELECT f.Id FROM Filer f JOIN BusinessEntity b ON b.Id = f.FilerEntityId WHERE b.Description = @Description", "@Description", "PY:" & row("COMPFEDID").ToString)
             If filerId Is Nothing Then Return
             Dim name = (row("R_FNAME").ToString & " " & row("R_LNAME").ToString).Trim
-            Dim entityId = NewEntity("PY:R" & row("PERSID").ToString, StringUtil.GetFormattedTaxId(row("R_SSN").ToString, True), name, Cell(row, "R_NAME2"), row, "R_", "@PersNameFirst", row("R_FNAME"), "@PersNameMiddle", Cell(row, "R_MNAME"),
+            Dim entityId = NewEntity("PY:R" & row("PERSID").ToString, StringUtil.GetFormattedTaxId(row("R_SSN").ToString, True), name, Cell(row, "R_NAME2"), row, "R_", "@PersNameFirst", row("R_FNAME"), "@PersNameMiddle", Cell(row, "R_MNAME").ToString(),
                                      "@PersNameLast", row("R_LNAME"), "@PersNameSuffix", Cell(row, "R_SUFFIX"), "@IsTaxIdSSN", True, "@EntityType", "Recipient")
             Exec("INSERT INTO Recipient (RecipientEntityId, FilerId) VALUES (@EntityId, @FilerId)", "@EntityId", entityId, "@FilerId", filerId)
         End Sub
