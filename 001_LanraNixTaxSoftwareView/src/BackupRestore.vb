@@ -85,6 +85,8 @@ Friend Class BackupRestore
             ' Reached only when BackupLocalDb returned text; a cancelled dialog or refused path
             ' leaves bRet empty and the form open.
             MsgBox(bRet, MsgBoxStyle.Information, "Backup Database")
+            ' Closed before it is disposed: under Mono only closing a modal dialog enables its owner again.
+            Close()
             Dispose()
             If vm.BExit Then
                 Application.Exit()
@@ -94,6 +96,7 @@ Friend Class BackupRestore
     End Sub
 
     Private Sub cmdClose_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmdClose.Click
+        Close()
         Dispose()
     End Sub
 
@@ -124,6 +127,7 @@ Friend Class BackupRestore
                 ' An empty result from RestoreLocalDb keeps the form open and shows nothing.
                 If bRet <> String.Empty Then
                     MsgBox("Database of " & vm.SoftwareName & " has been restored.", MsgBoxStyle.Information, sTitle)
+                    Close()
                     Dispose()
                 End If
             End If

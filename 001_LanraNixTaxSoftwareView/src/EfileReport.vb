@@ -45,6 +45,8 @@ Public Class EfileReport
     End Sub
 
     Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
+        ' Closed before it is disposed: under Mono only closing a modal dialog enables its owner again.
+        MyBase.Close()
         MyBase.Dispose()
     End Sub
 End Class

@@ -639,6 +639,8 @@ Friend Class ExcelImport
     ''' imported records appear there.
     ''' </summary>
     Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
+        ' Closed before it is disposed: under Mono only closing a modal dialog enables its owner again.
+        Me.Close()
         Me.Dispose()
         _currMdiHostVm.GetData() 'refresh form data on main form
     End Sub

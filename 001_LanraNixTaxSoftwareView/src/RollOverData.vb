@@ -45,6 +45,8 @@ L0:
         Dim roll As New ViewModel.RolloverDataVM
         ' The chosen path is passed on when the dialog is closed with Close.
         roll.UpdatePriorYearImportWhenExit(txtPath.Text)
+        ' Closed before it is disposed: under Mono only closing a modal dialog enables its owner again.
+        Me.Close()
         Me.Dispose()
     End Sub
 
