@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 Namespace ViewModel
     ''' <summary>
     ''' Writing SQL of the payer, recipient and form view models, beside _BaseVM.GetTable; values
@@ -7,11 +5,7 @@ Namespace ViewModel
     ''' </summary>
     Friend Module SqlText
         Friend Sub Exec(sql As String, ParamArray nameValues() As Object)
-            Dim params As New List(Of SqlParameter)
-            For i = 0 To nameValues.Length - 2 Step 2
-                params.Add(New SqlParameter(CStr(nameValues(i)), If(nameValues(i + 1), DBNull.Value)))
-            Next
-            DBUtils.ExecuteNonQuery(_BaseVM.ConnectionString, CommandType.Text, sql, params.ToArray())
+            DBUtils.ExecuteNonQuery(_BaseVM.ConnectionString, CommandType.Text, sql, _BaseVM.ToParameters(nameValues))
         End Sub
 
         ''' <summary>

@@ -40,11 +40,15 @@ Namespace ViewModel
         ''' Runs SQL text; values go in as parameters (pairs of name and value).
         ''' </summary>
         Public Shared Function GetTable(ByVal sql As String, ParamArray nameValues() As Object) As DataTable
+            Return DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, sql, ToParameters(nameValues)).Tables(0)
+        End Function
+
+        Friend Shared Function ToParameters(ByVal nameValues() As Object) As SqlParameter()
             Dim params As New List(Of SqlParameter)
             For i = 0 To nameValues.Length - 2 Step 2
                 params.Add(New SqlParameter(CStr(nameValues(i)), If(nameValues(i + 1), DBNull.Value)))
             Next
-            Return DBUtils.ExecuteDataset(ConnectionString, CommandType.Text, sql, params.ToArray()).Tables(0)
+            Return params.ToArray()
         End Function
 
         ''' <summary>
