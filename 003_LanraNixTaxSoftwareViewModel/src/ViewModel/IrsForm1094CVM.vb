@@ -18,7 +18,7 @@ Namespace ViewModel
         Public Property ALENameList As List(Of String)
         Public Property ALEEINList As List(Of String)
 
-        Public ReadOnly Property F1095CInstuction As String = "i109495c.pdf"
+        Public ReadOnly Property F1095CInstuction As String = "1095c.pdf"
 
         Public Sub New(ByVal recipient As RecipientVM)
             MyBase.New(recipient, GetType(IrsFormData1094C))

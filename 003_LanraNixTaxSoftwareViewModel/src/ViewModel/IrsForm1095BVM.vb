@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1095B), "i1095b.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1095B), "1095b.pdf")
         End Sub
     End Class
 End Namespace

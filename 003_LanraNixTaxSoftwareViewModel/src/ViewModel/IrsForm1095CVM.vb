@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1095C), "i1095c.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1095C), "1095c.pdf")
         End Sub
     End Class
 End Namespace

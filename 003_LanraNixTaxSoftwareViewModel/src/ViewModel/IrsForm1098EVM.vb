@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1098E), "i1098e.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1098E), "i1098et.pdf")
         End Sub
     End Class
 End Namespace

@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1099A), "i1099a.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1099A), "1099a.pdf")
         End Sub
     End Class
 End Namespace

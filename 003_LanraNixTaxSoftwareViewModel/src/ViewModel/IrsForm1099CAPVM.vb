@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1099Cap), "i1099cap.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1099Cap), "1099cap.pdf")
         End Sub
     End Class
 End Namespace

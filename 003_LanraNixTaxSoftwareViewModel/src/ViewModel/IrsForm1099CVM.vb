@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1099c), "i1099c.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1099c), "1099c.pdf")
         End Sub
     End Class
 End Namespace

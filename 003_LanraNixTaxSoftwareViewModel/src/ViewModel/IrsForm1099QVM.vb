@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1099Q), "i1099q.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1099Q), "1099q.pdf")
         End Sub
     End Class
 End Namespace

@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1099S), "i1099s.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1099S), "1099s.pdf")
         End Sub
     End Class
 End Namespace

@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData1099Sa), "i1099sa.pdf")
+            MyBase.New(recipient, GetType(IrsFormData1099Sa), "1099sa.pdf")
         End Sub
     End Class
 End Namespace

@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData3921), "i3921.pdf")
+            MyBase.New(recipient, GetType(IrsFormData3921), "3921.pdf")
         End Sub
     End Class
 End Namespace

@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData3922), "i3922.pdf")
+            MyBase.New(recipient, GetType(IrsFormData3922), "3922.pdf")
         End Sub
     End Class
 End Namespace

@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData5498Esa), "i5498esa.pdf")
+            MyBase.New(recipient, GetType(IrsFormData5498Esa), "5498esa.pdf")
         End Sub
     End Class
 End Namespace

@@ -3,7 +3,7 @@ Namespace ViewModel
         Inherits IrsFormFieldsVM
 
         Public Sub New(ByVal recipient As RecipientVM)
-            MyBase.New(recipient, GetType(IrsFormData5498Sa), "i5498sa.pdf")
+            MyBase.New(recipient, GetType(IrsFormData5498Sa), "5498sa.pdf")
         End Sub
     End Class
 End Namespace
