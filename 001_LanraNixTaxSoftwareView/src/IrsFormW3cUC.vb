@@ -15,7 +15,7 @@ Public Class IrsFormW3cUC
     Public Overloads Sub SetViewModel(ByRef filer As Integer, ByVal fillingMethod As Integer)
         MyBase.SetViewModel(filer)
         Boxes("FILING").Text = If(fillingMethod = 0, "E-File", If(fillingMethod = 1, "Paper", "All"))
-        If _BaseIrsFormVM.DtTax.Rows.Count = 0 Then SumW2c()
+        SumW2c()
     End Sub
 
     Private Sub SumW2c()
