@@ -34,7 +34,7 @@ Public Class IrsFilerFormUC
             box.Name = field.Name
             AddHandler box.TextChanged, Sub() bChange = True
             Boxes.Add(field.Name, box)
-            items.AddRange({box, field.Name})
+            items.AddRange({box, IrsFormFieldsVM.Caption(field.Name)})
         Next
         PlainLayout.Arrange(Me, items.ToArray())
         lblFormYear.Text = _BaseVM.SoftwareTaxYear

@@ -59,7 +59,7 @@ Public Class IrsFormFieldsUC
             box.Name = field.Name
             Boxes.Add(field.Name, box)
             items.Add(box)
-            items.Add(field.Name)
+            items.Add(IrsFormFieldsVM.Caption(field.Name))
         Next
         PlainLayout.Arrange(Me, items.ToArray())
     End Sub

@@ -9,7 +9,7 @@ Namespace ViewModel
             Errors.Clear()
             For Each column In vm.Values.Keys
                 Dim value As Object = Nothing
-                If Not vm.TryColumnValue(column, value) Then AddError(column, column & " is not valid.")
+                If Not vm.TryColumnValue(column, value) Then AddError(column, IrsFormFieldsVM.Caption(column) & " is not valid.")
             Next
             Return Errors
         End Function

@@ -71,6 +71,13 @@ Namespace ViewModel
             Return errors
         End Function
 
+        ''' <summary>
+        ''' A column name as words: "AmtFairMarket" gives "Amt Fair Market".
+        ''' </summary>
+        Public Shared Function Caption(ByVal column As String) As String
+            Return System.Text.RegularExpressions.Regex.Replace(column, "(?<=[a-z0-9])(?=[A-Z])", " ")
+        End Function
+
         Public Function TryColumnValue(ByVal field As PropertyInfo, ByRef value As Object) As Boolean
             Dim raw As Object = Nothing
             Values.TryGetValue(field.Name, raw)

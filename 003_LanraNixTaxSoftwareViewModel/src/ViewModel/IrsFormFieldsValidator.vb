@@ -24,7 +24,7 @@ Namespace ViewModel
 
         Private Function Caption(ByVal column As String) As String
             Dim line = System.Text.RegularExpressions.Regex.Match(column, "^L(\d+)_(\w+)$")
-            Return If(line.Success, "Line " & (CInt(line.Groups(1).Value) - 17 + FirstCoveredLine) & " " & line.Groups(2).Value, column)
+            Return If(line.Success, "Line " & (CInt(line.Groups(1).Value) - 17 + FirstCoveredLine) & " " & line.Groups(2).Value, IrsFormFieldsVM.Caption(column))
         End Function
 
         Public Function Valid(ByVal vm As IrsFormFieldsVM) As Dictionary(Of String, String)
