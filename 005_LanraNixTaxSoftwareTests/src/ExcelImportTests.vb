@@ -76,11 +76,42 @@ Public Class ExcelImportTests
         Assert.Equal({"3", "4"}, errors.Rows.Cast(Of DataRow).Select(Function(r) r("Row").ToString))
         Assert.Contains("Amt Royalties is not a valid amount", errors.Rows(1)("Error").ToString)
         Assert.Contains(_BaseExcelImport.GetErrorLists().Rows.Cast(Of DataRow), Function(r) CInt(r("FilerId")) = payer.Id)
+        Dim shown As Integer
+        Dim dialogs = UiThread.Run(Sub(closed)
+                                       Using window As New PayeesErr(New MdiHostVM())
+                                           window.Show()
+                                           window.cboList.SelectedValue = payer.Id
+                                           shown = window.dgvErrors.Rows.Count
+                                           window.cmdPrint.PerformClick()
+                                       End Using
+                                   End Sub)
+        Assert.Equal(2, shown)
+        Assert.Contains("Import Error List", dialogs)
 
         Assert.Equal({0, 1}, Import(New ExcelImport1099miscVM(payer), Workbook("1099-MISC", Person("311-22-3333", "Listed", "Amt Rent", "9")), True))
         Assert.Equal(1, Count("IrsFormData1099Misc", payer))
         Assert.Equal({0, 1}, Import(New ExcelImportW2Vm(payer), Workbook("W-2", Person("311-22-4444", "Also", "Amt Wages", "50000")), False))
         Assert.Equal(1, Count("IrsFormDataW2", payer))
         Assert.Empty(_BaseExcelImport.GetErrorList(payer.Id).Rows.Cast(Of DataRow).Where(Function(r) r("Form").ToString = "1099-MISC"))
+    End Sub
+
+    <Fact>
+    Public Sub TheDialogAsksForARecordCountAndResetsThePayersData()
+        Dim payer = PayersTests.NewPayer("Reset Payer")
+        Form1099MiscTests.SaveMisc(PayersTests.NewRecipient(payer, "Reset"), "20")
+        Dim host As New MdiHostVM()
+        host.GetFilers()
+        Dim dialogs = UiThread.Run(Sub(closed)
+                                       Using dialog As New ExcelImport(host, host.Filers.Single(Function(f) f.Id = payer.Id))
+                                           dialog.Show()
+                                           dialog.cboTaxForm.SelectedItem = "1099-MISC"
+                                           dialog.txtExcelRecordCount.Text = "ten"
+                                           dialog.cmdImport.PerformClick()
+                                           dialog.cmdDBReset.PerformClick()
+                                       End Using
+                                   End Sub)
+        Assert.Equal({"Import Data", "Delete Data"}, dialogs)
+        Assert.Equal(0, Count("IrsFormData1099Misc", payer))
+        Assert.Empty(RecipientVM.GetRecipients(New MdiHostVM(), payer))
     End Sub
 End Class
