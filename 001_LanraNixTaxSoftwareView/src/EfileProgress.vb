@@ -40,8 +40,10 @@ Public Class EfileProgress
         End Try
         _efileForms.SetOtherFormsEnable(True)
         Dim form = _efileForms.cboForm.SelectedIndex
+        Dim payer = _efileForms.cboPayer.SelectedValue
         _efileForms.cboForm.SelectedIndex = -1
         _efileForms.cboForm.SelectedIndex = form
+        If payer IsNot Nothing Then _efileForms.cboPayer.SelectedValue = payer
         Close()
     End Sub
 

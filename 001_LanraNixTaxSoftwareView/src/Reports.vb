@@ -35,8 +35,9 @@ Public Class Reports
         lblForm.Visible = perForm
         cboForm.Visible = perForm
         If cboReports.Text = "Totals Report" AndAlso cboForm.Text.StartsWith("1095") Then cboForm.SelectedIndex = -1
-        lblPayer.Visible = cboReports.Text <> "Master Database Report" AndAlso cboReports.Text <> ""
-        cboPayer.Visible = lblPayer.Visible
+        Dim perPayer = cboReports.Text <> "Master Database Report" AndAlso cboReports.Text <> ""
+        lblPayer.Visible = perPayer
+        cboPayer.Visible = perPayer
     End Sub
 
     Private Sub cmdView_Click(sender As Object, e As EventArgs) Handles cmdView.Click
