@@ -6,14 +6,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class AcaTests
 
-    Private Shared Function Box(uc As Control, name As String) As Control
-        Return uc.Controls.Find(name, True)(0)
-    End Function
-
-    Private Shared Function Count(table As String, column As String, id As Integer) As Integer
-        Return CInt(_BaseVM.GetTable("SELECT COUNT(*) FROM " & table & " WHERE " & column & " = @Id", "@Id", id).Rows(0)(0))
-    End Function
-
     <Theory>
     <InlineData("IrsForm1098EUC", "IrsFormData1098E", "AmtLoanInterest")>
     <InlineData("IrsForm1099AUC", "IrsFormData1099A", "AmtBalance")>
@@ -36,17 +28,17 @@ Public Class AcaTests
                              host.Show()
                              uc.SetNewViewModel(recipient.Id, payer.Id)
                              shown.Add(String.Join(",", uc.Save().Keys))
-                             Box(uc, amount).Text = "1,250"
+                             FormScreensTests.Box(uc, amount).Text = "1,250"
                              shown.Add(uc.Save().Count.ToString())
                              Dim trans = uc._VM.TransId
                              uc.ResetWithoutRecipient()
                              uc.SetViewModel(recipient.Id, payer.Id, trans)
-                             shown.AddRange({uc.txtRecipientName.Text, Box(uc, amount).Text})
+                             shown.AddRange({uc.txtRecipientName.Text, FormScreensTests.Box(uc, amount).Text})
                              uc.Delete()
                          End Using
                      End Sub)
         Assert.Equal({"[Amount]", "0", "Ann " & screen, "1,250.00"}, shown)
-        Assert.Equal(0, Count(table, "RecipientId", recipient.Id))
+        Assert.Equal(0, DatabaseTests.Count(table, "RecipientId", recipient.Id))
     End Sub
 
     <Fact>
@@ -85,7 +77,7 @@ Public Class AcaTests
                          End Using
                      End Sub)
         Assert.Equal({"L17_Dob", "0", "Kid Covered", "True", "ContributionAllMonths", "0", "1E", "99.50", "Covered"}, shown)
-        Assert.Equal(0, Count("IrsFormData1095B", "RecipientId", recipient.Id))
+        Assert.Equal(0, DatabaseTests.Count("IrsFormData1095B", "RecipientId", recipient.Id))
         Dim vm As New IrsForm1094CVM(Nothing)
         Assert.Equal("1", vm.Get1095CTotalNumber(payer.Id.ToString()).Rows(0)("CountTotal").ToString())
     End Sub
@@ -121,7 +113,7 @@ Public Class AcaTests
                                    End Sub)
         Assert.Equal({"1094C Payer", "refused", "(512) 555-0100", "0", "3", "(512) 555-0100", "True", "True"}, shown)
         Assert.Contains("1094-C", dialogs)
-        Assert.Equal(0, Count("IrsFormData1094C", "FilerId", payer.Id))
+        Assert.Equal(0, DatabaseTests.Count("IrsFormData1094C", "FilerId", payer.Id))
     End Sub
 
     <Fact>

@@ -24,7 +24,7 @@ Public Class DatabaseTests
                          "@R", recipientId, "@A", amount, "@V", isVoid, "@F", isFinished, "@E", isEFile)
     End Sub
 
-    Private Shared Function Count(table As String, column As String, id As Integer) As Integer
+    Friend Shared Function Count(table As String, column As String, id As Integer) As Integer
         Return CInt(_BaseVM.GetTable("SELECT COUNT(*) FROM " & table & " WHERE " & column & " = @Id", "@Id", id).Rows(0)(0))
     End Function
 

@@ -6,7 +6,7 @@ Imports System.Reflection
 ''' </summary>
 Public Class FormScreensTests
 
-    Private Shared Function Box(uc As Control, name As String) As Control
+    Friend Shared Function Box(uc As Control, name As String) As Control
         Return uc.Controls.Find(name, True)(0)
     End Function
 
