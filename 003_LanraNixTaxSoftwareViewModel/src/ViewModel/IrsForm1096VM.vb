@@ -70,6 +70,10 @@ Namespace ViewModel
         ''' <summary>
         ''' Keeps one 1096 row per payer, form type and filing method.
         ''' </summary>
+        Public Overloads Overrides Function UpdateTaxData() As Dictionary(Of String, String)
+            Return UpdateTaxData(FormType)
+        End Function
+
         Public Overloads Function UpdateTaxData(ByVal formType As String) As Dictionary(Of String, String)
             Dim errors As New Dictionary(Of String, String)
             If String.IsNullOrEmpty(formType) Then

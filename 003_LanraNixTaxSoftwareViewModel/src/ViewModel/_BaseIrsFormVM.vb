@@ -6,7 +6,7 @@ Namespace ViewModel
     ''' Base of every form view model. The Retrieve calls fill the Shared DtFiler and DtTax tables
     ''' that the form screens read by column name. A form sets TaxTable to its IrsFormData table.
     ''' </summary>
-    Public Class _BaseIrsFormVM
+    Public MustInherit Class _BaseIrsFormVM
         Inherits _BaseVM
 
         Public Shared Property DtFiler As DataTable
@@ -54,9 +54,7 @@ Namespace ViewModel
                              "@RecipientId", recipientId, "@FilerId", filerId, "@ClientId", transId)
         End Sub
 
-        Public Overridable Function UpdateTaxData() As Dictionary(Of String, String)
-            Throw New NotImplementedException("issue 5")
-        End Function
+        Public MustOverride Function UpdateTaxData() As Dictionary(Of String, String)
 
         Public Overridable Sub Delete()
             DBUtils.ExecuteNonQuery(ConnectionString, CommandType.Text, "DELETE FROM " & TaxTable & " WHERE RecipientId = @RecipientId AND ClientId = @ClientId",
