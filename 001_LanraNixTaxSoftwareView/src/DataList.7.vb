@@ -132,6 +132,7 @@ Partial Class DataList
 
                 End Select
 
+                printFrm.MdiParent = MdiHost
                 printFrm.Show()
 
             End If

@@ -20,6 +20,19 @@ Partial Class IrsForm1095BUC
     Public Sub New()
         InitializeComponent()
         CoverageStatement.JoinCoveredIndividuals(Me, "1095-B", 23)
+        cbbCodeA.Items.AddRange({"A", "B", "C", "D", "E", "F"})
+    End Sub
+
+    ''' <summary>
+    ''' The drawn form has the box named Zip under "State or province" and the one named State under "Country and ZIP".
+    ''' </summary>
+    Private Sub FillData()
+        CoverageStatement.FillData(Me, _VM)
+        For Each pair In {({txtRecipientAddressState, txtRecipientAddressZip}), ({txtFilerAddressState, txtFilerAddressZip})}
+            Dim state As String = pair(0).Text
+            pair(0).Text = pair(1).Text
+            pair(1).Text = state
+        Next
     End Sub
 
     Private Sub IrsForm1095BUC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -31,7 +44,7 @@ Partial Class IrsForm1095BUC
         _VM.RetrievePayerData(filer)
         _VM.RetrieveRecipientData(currentRecipient, filer)
         ResetWithoutRecipient()
-        CoverageStatement.FillData(Me, _VM)
+        FillData()
         bChange = False
         Me.Enabled = True
     End Sub
@@ -40,7 +53,7 @@ Partial Class IrsForm1095BUC
         _VM.RetrievePayerData(filer)
         _VM.RetrieveTaxData(currentRecipient, filer, trans)
         ResetWithoutRecipient()
-        CoverageStatement.FillData(Me, _VM)
+        FillData()
         If _BaseIrsFormVM.DtTax.Rows.Count > 0 Then CoverageStatement.FillTaxData(Me, _VM, Aliases)
         bChange = False
         Me.Enabled = True

@@ -967,6 +967,10 @@ Partial Class IrsForm1095CUC
                 grid(i, j).Name = {"cbbCoverage", "txtContribution", "cbbSection4980h"}(j) & months(i)
                 grid(i, j).Location = New System.Drawing.Point(column, 336 + j * 24)
                 grid(i, j).Size = New System.Drawing.Size(60, 21)
+                If j <> 1 Then
+                    CType(grid(i, j), System.Windows.Forms.ComboBox).MaxLength = 2
+                    CType(grid(i, j), System.Windows.Forms.ComboBox).Items.AddRange(If(j = 0, "1A 1B 1C 1D 1E 1F 1G 1H 1I 1J 1K", "2A 2B 2C 2D 2E 2F 2G 2H 2I").Split(" "c))
+                End If
                 Me.TabPage1.Controls.Add(grid(i, j))
             Next
         Next

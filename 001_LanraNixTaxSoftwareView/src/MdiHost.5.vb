@@ -106,6 +106,7 @@ Partial Class MdiHost
                         frm.Show()
                     Else
                         Dim taxForm As New TaxPrint(CurrMdiHostVm, Nothing, Nothing)
+                        taxForm.MdiParent = Me
                         taxForm.Show()
                         picQuickHelp.Visible = False
                     End If

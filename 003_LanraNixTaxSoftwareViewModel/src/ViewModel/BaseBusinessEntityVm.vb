@@ -14,7 +14,7 @@ Namespace ViewModel
         Public Property TaxId As String
         Public Property IsTaxIdSsn As Boolean
         Public Property OfficeLocationCode As String
-        Public Property EntityName1 As String
+        Public Property EntityName1 As String = String.Empty
         Public Property EntityName2 As String
         Public Property Email As String
         Public Property EntityAddress As AddressInfo = New AddressInfo()

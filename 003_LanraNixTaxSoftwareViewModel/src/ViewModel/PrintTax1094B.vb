@@ -22,11 +22,13 @@ Namespace ViewModel
             PrintPreprinted(rpt, top, bottom, left)
         End Sub
 
-        ''' <summary>The 1094-B has no printed mark of its own: the 1095-B forms keep theirs.</summary>
+        ''' <summary>The 1094-B has no printed mark of its own: it moves the 1095-B forms' mark, so Up returns them to the list a 1094-B prints from.</summary>
         Public Sub SetPrinted1094B(recipId As String, transId As String)
+            SetPrinted(recipId, transId)
         End Sub
 
         Public Sub SetNotPrinted1094B(recipId As String, transId As String)
+            SetNotPrinted(recipId, transId)
         End Sub
 
     End Class

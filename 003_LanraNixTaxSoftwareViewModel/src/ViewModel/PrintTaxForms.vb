@@ -14,8 +14,11 @@ Namespace ViewModel
         Public ReadOnly Property SelectPayer As String = "Select Payer"
         Public ReadOnly Property SelectTaxForm As String = "Select Tax Form"
         Public ReadOnly Property SelectSortOption As String = "Select Sort Option"
-        Public ReadOnly Property SelectAllRecipients As String = "Select All Recipients"
-        Public ReadOnly Property DeselectAllRecipients As String = "Deselect All Recipients"
+        ''' <summary>
+        ''' The ACA edition's printing window says "Employees" (TaxPrint.LabelPrintAca).
+        ''' </summary>
+        Public ReadOnly Property SelectAllRecipients As String = If(_BaseVM.SoftwareVersion = Enums.ApplicationPermissionEnum.ACA, "Select All Employees", "Select All Recipients")
+        Public ReadOnly Property DeselectAllRecipients As String = If(_BaseVM.SoftwareVersion = Enums.ApplicationPermissionEnum.ACA, "Deselect All Employees", "Deselect All Recipients")
         Public ReadOnly Property SelectAllPrintedRecipients As String = " printed recipient(s) selected"
         Public ReadOnly Property SelectAllPayeesToPrint As String = " payee(s) selected to print"
         Public ReadOnly Property SelectPayeesToPrint As String = " payee(s) selected to print"
