@@ -58,6 +58,7 @@ Public Class PrintTests
                                 Try
                                     check(window)
                                 Finally
+                                    window.Close()
                                     host.Dispose()
                                 End Try
                             End Sub)
@@ -243,6 +244,17 @@ Public Class PrintTests
         Assert.Contains("Ann Kemp", shown(0))
         Assert.DoesNotContain("Lowe", shown(0))
         Assert.Equal("2/0", shown(1))
+    End Sub
+
+    <Fact>
+    Public Sub Transmittal1094CUpReturnsThePrinted1095CToTheListItPrintsFrom()
+        Dim payer = NewPayerWithForms("1095-C", "Mills")
+        Dim recipId = RecipientVM.GetRecipients(New MdiHostVM(), payer).Single().Id
+        Dim printed = Function() _BaseVM.GetTable("SELECT IsPrinted FROM IrsFormData1095C WHERE RecipientId = @r", "@r", recipId).Rows(0)(0).ToString()
+        Call New PrintTax1095C(Nothing).SetPrinted1095C(recipId.ToString(), "01")
+        Assert.Equal("True", printed())
+        Call New PrintTax1094C(Nothing).SetNotPrinted1094C(recipId.ToString(), "01")
+        Assert.Equal("False", printed())
     End Sub
 
     <Fact>
