@@ -114,4 +114,11 @@ Public Class ExcelImportTests
         Assert.Equal(0, Count("IrsFormData1099Misc", payer))
         Assert.Empty(RecipientVM.GetRecipients(New MdiHostVM(), payer))
     End Sub
+
+    <Fact>
+    Public Sub ImportedFormsAreFinishedSoThe1096CountsThem()
+        Dim payer = PayersTests.NewPayer("Finished Import Payer")
+        Assert.Equal({0, 1}, Import(New ExcelImport1099IntVm(payer), Workbook("1099-INT", Person("311-22-7777", "Done", "Interest Income", "12")), False))
+        Assert.Equal(1, CInt(New IrsForm1096VM(Nothing).RetrieveTaxData("IrsFormData1099Int", payer.Id.ToString, 2).Rows(0)("TotalFormCount")))
+    End Sub
 End Class

@@ -32,7 +32,7 @@ Namespace Utilities
             End If
             Using frm As New Form With {.Text = title, .FormBorderStyle = FormBorderStyle.FixedDialog, .MaximizeBox = False,
                                         .MinimizeBox = False, .StartPosition = FormStartPosition.CenterParent, .ClientSize = New Size(420, 150)}
-                frm.Controls.Add(New Label With {.Text = prompt, .Location = New Point(12, 12), .Size = New Size(396, 90)})
+                frm.Controls.Add(New Label With {.Text = prompt, .UseMnemonic = False, .Location = New Point(12, 12), .Size = New Size(396, 90)})
                 Dim x As Integer = 330
                 For Each b In {Tuple.Create(btn3, DialogResult.Cancel), Tuple.Create(btn2, DialogResult.No), Tuple.Create(btn1, DialogResult.Yes)}
                     If Not String.IsNullOrEmpty(b.Item1) Then

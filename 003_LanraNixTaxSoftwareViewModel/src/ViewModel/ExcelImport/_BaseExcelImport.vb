@@ -133,7 +133,7 @@ Namespace ViewModel
                 Return
             End If
             Dim formColumns = _columns.Skip(RecipientColumnCount).ToList
-            Dim names = New List(Of String) From {"RecipientId", "IsEFile", "ClientId"}
+            Dim names = New List(Of String) From {"RecipientId", "IsEFile", "ClientId", "IsFinished"}
             names.AddRange(formColumns.Select(Function(c) c(1)))
             Dim hasTaxYear = _BaseVM.GetTable("SHOW COLUMNS FROM " & FormTable(_formName) & " LIKE 'TaxYear'").Rows.Count > 0
             If hasTaxYear Then names.Add("TaxYear")
@@ -141,7 +141,7 @@ Namespace ViewModel
             Dim sql = "INSERT INTO " & FormTable(_formName) & " (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", names.Select(Function(n) "@" & n)) & ")"
             For Each row As DataRow In dt.Rows
                 Dim values As New List(Of Object) From {"@RecipientId", _recipientIds(Digits(Text(row, "Recipient TIN"))), "@IsEFile", False,
-                                                                "@ClientId", Guid.NewGuid().ToString("N").Substring(0, 12).ToUpper()}
+                                                                "@ClientId", Guid.NewGuid().ToString("N").Substring(0, 12).ToUpper(), "@IsFinished", "True"}
                 For Each c In formColumns
                     Dim value = TypedValue(Text(row, c(0)), c(2))
                     values.Add("@" & c(1))
