@@ -53,6 +53,10 @@ Public Class ManagePayersAndRecipients
     End Sub
 
     Private Sub ShowFiler(filerVm As FilerVm, recipientVm As RecipientVM, entityType As Filer.EntityTypeEnum)
+        ' The ACA edition's variants give the dialog its Company/Employee wording and country list.
+        If _currMdiHostVm.SoftwareVersion = LanraNix.TaxSoftware.Enums.ApplicationPermissionEnum.ACA Then
+            entityType = If(entityType = Filer.EntityTypeEnum.Filer, Filer.EntityTypeEnum.FACAFiler, Filer.EntityTypeEnum.FACARecipient)
+        End If
         Dim dialog As New Filer(_currMdiHostVm, filerVm, recipientVm, entityType) With {.StartPosition = FormStartPosition.CenterParent}
         dialog.ShowDialog(Me)
         LoadPayers()

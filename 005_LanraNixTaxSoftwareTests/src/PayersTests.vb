@@ -107,6 +107,22 @@ Public Class PayersTests
         Assert.Equal(1, recipients)
     End Sub
     <Fact>
+    Public Sub ManageWindowOpensTheDialogAsCompanyInTheAcaEdition()
+        Dim edition = _BaseVM.SoftwareVersion
+        _BaseVM.SoftwareVersion = ApplicationPermissionEnum.ACA
+        Try
+            Dim dialogs = UiThread.Run(Sub(closed)
+                                           Using window As New ManagePayersAndRecipients(New MdiHostVM() With {.TaxSoftware = "2017 ACA Software by LanraNix"})
+                                               window.Show()
+                                               window.btnNewPayer.PerformClick()
+                                           End Using
+                                       End Sub)
+            Assert.Contains("New Company", dialogs)
+        Finally
+            _BaseVM.SoftwareVersion = edition
+        End Try
+    End Sub
+    <Fact>
     Public Sub StateIdDialogSavesUpdatesAndDeletesAStateId()
         Dim payer = NewPayer("Dialog State Payer")
         Dim rows As New List(Of Integer)
