@@ -35,6 +35,14 @@ Public Class PayersTests
     End Sub
 
     <Fact>
+    Public Sub PayerWithAnEinPrefixTheIrsDoesNotAssignIsRefused()
+        Dim payer As New FilerVm(New MdiHostVM(), 0) With {.EntityName1 = "Bad Ein", .TaxId = "00-1234567", .OfficeLocationCode = "0001", .ContactPerson = "Pat"}
+        payer.EntityAddress = New AddressInfo With {.AddressLine1 = "1 Main St", .City = "Albany", .StateOrProvince = "NY", .PostalCode = "12207", .CountryCode = "US"}
+        Assert.Contains("TaxId|invalid", payer.Update().Keys)
+        Assert.Equal(0, payer.Id)
+    End Sub
+
+    <Fact>
     Public Sub RecipientWithBadTaxIdIsRefusedAndFoundByTaxIdOnceSaved()
         Dim payer = NewPayer("Recipient Payer")
         Dim recipient As New RecipientVM(New MdiHostVM(), payer, 0) With {.TaxId = "666-12-3456", .IsTaxIdSsn = True, .PersonNameFirst = "Bo", .PersonNameLast = "Bad"}

@@ -40,6 +40,8 @@ Namespace ViewModel
                         "pb.AddressCity AS FilerCity, pb.AddressStateOrProvince AS FilerState, pb.AddressPostalCode AS FilerZip, pb.Phone, " &
                         "(SELECT COUNT(*) FROM Recipient x WHERE x.FilerId = fl.Id) AS Recipients FROM Filer fl JOIN BusinessEntity pb ON pb.Id = fl.FilerEntityId ORDER BY pb.EntityName1")
                     Dt2 = _BaseVM.GetTable(RecipientSql & " ORDER BY pb.EntityName1, R_NAME")
+                    ' The viewer decrypts only R_SSN of the recipient list.
+                    Dt2.Columns.Remove("FEDERALID")
                 Case "Payer/Recipient Report", "Company/Employee Report"
                     Dt = _BaseVM.GetTable(RecipientSql & " WHERE 1 = 1" & payer & " ORDER BY pb.EntityName1, R_NAME", "@c", payerId)
                 Case "Summary Report"

@@ -73,7 +73,7 @@ Namespace ViewModel
             dt.Columns.Add("TIN")
             For Each row As DataRow In dt.Rows
                 row("TIN") = DataEncryption.Decrypt(row("R_SSN").ToString())
-                row("ListText") = String.Format("{0,-12}{1,-40}{2}", row("TIN"), row("R_NAME"), row("TransId"))
+                row("ListText") = String.Format("{0,-12}{1,-40}{2}", row("TIN"), If(row("R_NAME").ToString().Trim() = "", row("R_NAME2"), row("R_NAME")), row("TransId"))
             Next
             Dim search = If(searchText.StartsWith("Search for "), "", searchText)
             Dim sort = If(sortText = "First Name", "R_FNAME", If(sortText = "Last Name", "R_LNAME", If(sortText = "Company Name", "R_NAME", "TIN")))

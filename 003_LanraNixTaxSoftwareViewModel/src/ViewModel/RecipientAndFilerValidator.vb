@@ -27,7 +27,8 @@ Namespace ViewModel
             If String.IsNullOrWhiteSpace(taxId) Then
                 lstError.Add("TaxId|required", "Tax Id is required.")
             ElseIf taxId <> "Applied For" AndAlso (taxId.Replace("-", "").Length <> 9 OrElse Not taxId.Replace("-", "").All(AddressOf Char.IsDigit) OrElse
-                    Not ValidationTaxId.isValidTaxId(taxId, vm.IsTaxIdSsn)) Then
+                    Not ValidationTaxId.isValidTaxId(taxId, vm.IsTaxIdSsn) OrElse
+                    (Not vm.IsTaxIdSsn AndAlso _BaseVM.GetTable("SELECT Id FROM lkupEinValidPrefix WHERE EinPrefix = @p", "@p", taxId.Substring(0, 2)).Rows.Count = 0)) Then
                 lstError.Add("TaxId|invalid", String.Format("{0} is not a valid {1}.", taxId, If(vm.IsTaxIdSsn, "SSN", "EIN")))
             End If
             If String.IsNullOrWhiteSpace(vm.EntityAddress.AddressLine1) Then lstError.Add("AddressLine1|required", "Address is required.")
