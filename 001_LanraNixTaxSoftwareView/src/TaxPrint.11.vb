@@ -411,6 +411,8 @@ Partial Friend Class TaxPrint
     End Sub
 
     Private Sub For_Terminate_Renamed()
+        ' Under Mono the payer reset would retitle the closing MDI child and end the program.
+        RemoveHandler cboPayer.SelectedIndexChanged, AddressOf cboPayer_SelectedIndexChanged
         cboPayer.Text = ""
     End Sub
 
