@@ -1,35 +1,16 @@
 Imports CrystalDecisions.CrystalReports.Engine
-Imports System.Windows.Forms
 
 Namespace ViewModel
 
     ''' <summary>The W-3C transmittal of one corrected year and state: the payer's W-3C with the sums of its W-2Cs.</summary>
     Public Class PrintTaxW3C
-        Inherits PrintTaxBase
+        Inherits PrintTaxW2C
 
         Public Shared DtTaxStates As New DataTable()
         Public Shared DtYear As New DataTable()
 
         Public Sub New(mdiHostVm As MdiHostVM)
-            MyBase.New(mdiHostVm, "IrsFormDataW2c")
-        End Sub
-
-        Protected Overrides ReadOnly Property HasCorrected As Boolean
-            Get
-                Return False
-            End Get
-        End Property
-
-        Protected Overrides ReadOnly Property ListFilter As String
-            Get
-                Return If(IsNumeric(FilterValue), " AND f.YearCorrected = @x", "")
-            End Get
-        End Property
-
-        Public Overloads Sub PopulateRecipientsForPrinting(filerId As Integer, lstPayees As ListBox, lstPrinted As ListBox, formText As String, sortText As String,
-                                                           searchText As String, year As String, filingMethod As Integer, topWindow As Boolean)
-            FilterValue = year
-            PopulateRecipientsForPrinting(filerId, lstPayees, lstPrinted, formText, sortText, searchText, False, filingMethod, topWindow)
+            MyBase.New(mdiHostVm)
         End Sub
 
         ''' <summary>DtYear {Id, YearCorrected}: the years of the payer's W-3Cs.</summary>
