@@ -67,4 +67,12 @@ Partial Public Class IrsForm1094CUC
         bChange = True
     End Sub
 
+    Private Sub Label118_Click(sender As Object, e As EventArgs) Handles Label118.Click
+
+    End Sub
+
+    Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles Panel13.Paint, Panel14.Paint
+
+    End Sub
+
 End Class

@@ -14,4 +14,8 @@ Partial Public Class IrsForm1099GUC
         End If
     End Sub
 
+    Private Sub Label16_Click(sender As Object, e As EventArgs) Handles Label16.Click
+
+    End Sub
+
 End Class
