@@ -88,9 +88,6 @@ Friend Class BackupRestore
             ' Closed before it is disposed: under Mono only closing a modal dialog enables its owner again.
             Close()
             Dispose()
-            If vm.BExit Then
-                Application.Exit()
-            End If
         End If
 
     End Sub
@@ -139,6 +136,8 @@ Friend Class BackupRestore
         Dim vm As ViewModel.BackupRestoreVm
         vm = New ViewModel.BackupRestoreVm
         Me.Text = "Backup/Restore " & vm.SoftwareName & " Database"
+        ' Mono leaves a FixedDialog without a control box too short for its buttons.
+        Me.ClientSize = New Size(ClientSize.Width, cmdHelp.Bottom + cmdHelp.Top)
     End Sub
 
     Private Sub cmdHelp_Click(sender As Object, e As EventArgs) Handles cmdHelp.Click
