@@ -193,9 +193,9 @@ Public Class EfileForms
             Dim tempData As DataTable = _VM.GetFilterByFormType(cboForm.SelectedItem.ToString, 2)
             ' Binding raises cboPayer_SelectedValueChanged, which loads the recipient lists for
             ' the first payer. With no payers nothing loads, so the lists are cleared below.
-            cboPayer.DataSource = tempData
             cboPayer.DisplayMember = "EntityName1"
             cboPayer.ValueMember = "Id"
+            cboPayer.DataSource = tempData
 
             If (tempData.Rows.Count = 0) Then
                 RecipientsToEfile.DataSource = Nothing 'filled with emplyees
@@ -212,9 +212,6 @@ Public Class EfileForms
         Dim tempId As Integer
         If (SinglePayer.Checked AndAlso Not cboForm.SelectedItem Is Nothing) Then
             If (cboPayer.Items.Count > 0) Then
-                ' While the payer combo is being bound, SelectedValue is still a DataRowView until
-                ' ValueMember is set. TryParse fails on that, so the lists load only once a
-                ' numeric Id arrives.
                 Dim bl As Boolean = Int32.TryParse(cboPayer.SelectedValue.ToString, tempId)
                 If (bl = True) Then
                     RemoveHandler RecipientsToEfile.SelectedIndexChanged, AddressOf RecipientsToEfile_SelectedIndexChanged

@@ -467,10 +467,7 @@ Friend Class Filer
             Dim recipientVm = TryCast(_vm, RecipientVM)
 
             If Not recipientVm Is Nothing Then
-                ' Only the ends are trimmed. With tax ID "123-45-6789", first "Ann", last "Lee"
-                ' and no alternate, this gives "123-45-6789 Ann Lee". An empty first name leaves a
-                ' double space inside: "123-45-6789  Lee".
-                recipientVm.Description = (txtTaxId.Text + " " + txtRecipientNameFirst.Text + " " + txtRecipientNameLast.Text + " " + txtRecipientNameAlternate.Text).Trim()
+                recipientVm.Description = RecipientVM.DescriptionOf(txtTaxId.Text, txtRecipientNameFirst.Text, txtRecipientNameLast.Text, txtRecipientNameAlternate.Text)
                 recipientVm.PersonNameFirst = txtRecipientNameFirst.Text
                 recipientVm.PersonNameMiddle = txtRecipientNameMiddle.Text
                 recipientVm.PersonNameLast = txtRecipientNameLast.Text

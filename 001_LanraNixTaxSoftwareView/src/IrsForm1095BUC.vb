@@ -55,6 +55,7 @@ Partial Class IrsForm1095BUC
         ResetWithoutRecipient()
         FillData()
         If _BaseIrsFormVM.DtTax.Rows.Count > 0 Then CoverageStatement.FillTaxData(Me, _VM, Aliases)
+        chkIsVoid.Enabled = _BaseIrsFormVM.DtTax.Rows.Count > 0
         bChange = False
         Me.Enabled = True
     End Sub
@@ -62,6 +63,7 @@ Partial Class IrsForm1095BUC
     Public Sub ResetWithoutRecipient()
         Me.Enabled = False
         CoverageStatement.Reset(Me)
+        chkIsVoid.Enabled = False
         CoverageStatement.ShowCoveredNames(Me)
         lblFormYear.Text = _BaseVM.SoftwareTaxYear
         _VM.TransId = String.Empty

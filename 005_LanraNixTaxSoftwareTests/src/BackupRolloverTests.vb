@@ -72,7 +72,7 @@ Public Class BackupRolloverTests
             Dim recipient = RecipientVM.GetRecipients(New MdiHostVM(), payer).Single()
             Assert.Equal("Over", recipient.PersonNameLast)
             Assert.Equal("NY", recipient.EntityAddress.StateOrProvince)
-            Assert.Equal("", recipient.Description)
+            Assert.Equal("313-13-1313 Rollo Over", recipient.Description)
             Assert.Equal("", vm.LinkPreviousPayers(file & ".none", payers))
         Finally
             RolloverDataVM.OdbcConnectionString = saved

@@ -135,6 +135,8 @@ Public Class EfileTests
         Dim payer = PayersTests.NewPayer("Window Payer")
         Form1099MiscTests.SaveMisc(PayersTests.NewRecipient(payer, "Window"), "75")
         Dim counts As String = Nothing
+        Dim firstListed As Integer
+        Dim printedIds As String = Nothing
         Dim dialogs = UiThread.Run(Sub(closed)
                                        Dim host As New Form With {.IsMdiContainer = True}
                                        host.Show()
@@ -142,6 +144,7 @@ Public Class EfileTests
                                        window.Show()
                                        window.SinglePayer.Checked = True
                                        window.cboForm.SelectedItem = "1099-MISC"
+                                       firstListed = window.RecipientsToEfile.Items.Count + window.RecipientsEfiled.Items.Count
                                        window.cboPayer.SelectedValue = payer.Id
                                        window.RecipientsToEfile.SetSelected(0, True)
                                        window.btnEfile.PerformClick()
@@ -157,11 +160,14 @@ Public Class EfileTests
                                            report.cboPayer.SelectedValue = payer.Id
                                            counts &= "/" & report.dgvEfile.Rows.Count
                                            report.cmdPrint.PerformClick()
+                                           printedIds = CrystalViewerVM.Dt.Rows(0)("FEDERALID") & " " & CrystalViewerVM.Dt.Rows(0)("R_SSN")
                                        End Using
                                    End Sub)
         Assert.True(dialogs.Contains("E-file My Forms"), "dialogs: " & String.Join(" | ", dialogs))
         Assert.Contains("Import Efile List", dialogs)
         Assert.Equal("0/1/1", counts)
+        Assert.True(firstListed > 0)
+        Assert.Equal("12-3456789 212-45-6789", printedIds)
     End Sub
 
     <Fact>

@@ -64,7 +64,7 @@ Public Class ExcelImportTests
     Public Sub AddAndOverwriteImportTheGoodRowsAndListTheBadOne()
         Dim payer = PayersTests.NewPayer("Import Payer")
         Assert.Equal({0, 2}, Import(New ExcelImportRecipient(payer), Workbook("Recipients List", Person("311-22-3333", "Listed"), Person("311-22-4444", "Also")), False))
-        Assert.Equal(2, RecipientVM.GetRecipients(New MdiHostVM(), payer).Count)
+        Assert.Equal({"311-22-4444 Pat Also", "311-22-3333 Pat Listed"}, RecipientVM.GetRecipients(New MdiHostVM(), payer).Select(Function(r) r.Description))
 
         Dim misc = Workbook("1099-MISC", Person("311-22-3333", "Listed", "Amt Rent", "100.50"), Person("12345", "Short", "Amt Rent", "5"),
                             Person("311-22-5555", "New", "Amt Royalties", "abc"), Person("311-22-6666", "Third", "Amt Rent", "7"))

@@ -50,6 +50,10 @@ Namespace ViewModel
                     Dt = Totals(PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE 1 = 1" & payer, "@c", payerId))
                 Case "Efile"
                     Dt = If(FormTables.ContainsKey(StrTaxForm), PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE f.IsEFile = 1" & payer, "@c", payerId), New DataTable())
+                    For Each row As DataRow In Dt.Rows
+                        row("FEDERALID") = DataEncryption.Decrypt(row("FEDERALID").ToString())
+                        row("R_SSN") = DataEncryption.Decrypt(row("R_SSN").ToString())
+                    Next
                 Case Else
                     Dt = PrintTaxBase.TakePrepared()
             End Select

@@ -35,6 +35,15 @@ Namespace ViewModel
             If id > 0 Then GetData(id)
         End Sub
 
+        ''' <summary>
+        ''' The line the recipient lists show. Only the ends are trimmed. With tax ID "123-45-6789",
+        ''' first "Ann", last "Lee" and no alternate, this gives "123-45-6789 Ann Lee". An empty first
+        ''' name leaves a double space inside: "123-45-6789  Lee".
+        ''' </summary>
+        Public Shared Function DescriptionOf(taxId As String, first As String, last As String, alternate As String) As String
+            Return (taxId + " " + first + " " + last + " " + alternate).Trim()
+        End Function
+
         Private Const SelectRecipient As String = "SELECT b.*, r.Id AS RecipientId, r.FilerId FROM Recipient r JOIN BusinessEntity b ON b.Id = r.RecipientEntityId"
 
         ''' <summary>

@@ -6,7 +6,8 @@ Namespace ViewModel
     ''' Prior-year import: reads the payers (table PAYER), recipients (PAYEE) and e-file account
     ''' (EFILE) of last year's Access file (w2016.mdb) through ODBC (MDBTools driver) and copies
     ''' them into the current database. While copying, the new entities carry "PY:" and their
-    ''' prior-year id in Description (recipients find their payer by it); UpdateStateOrProvince clears it.
+    ''' prior-year id in Description (recipients find their payer by it); UpdateStateOrProvince clears it,
+    ''' or for a recipient replaces it with the list line RecipientVM.DescriptionOf makes.
     ''' </summary>
     Partial Public Class RolloverDataVM
         Inherits BaseFormPopup
@@ -136,10 +137,14 @@ Namespace ViewModel
         End Sub
 
         ''' <summary>
-        ''' Upper-cases the state codes of the entities just copied and clears their marks.
+        ''' Upper-cases the state codes of the entities just copied, describes the recipients and clears the other marks.
         ''' </summary>
         Public Overrides Sub UpdateStateOrProvince()
             Exec("UPDATE BusinessEntity SET AddressStateOrProvince = UPPER(TRIM(AddressStateOrProvince)) WHERE Description LIKE 'PY:%'")
+            For Each row As DataRow In _BaseVM.GetTable("SELECT Id, TaxId, PersNameFirst, PersNameLast, EntityName2 FROM BusinessEntity WHERE Description LIKE 'PY:R%'").Rows
+                Exec("UPDATE BusinessEntity SET Description = @Description WHERE Id = @Id", "@Description", RecipientVM.DescriptionOf(Utilities.DataEncryption.Decrypt(row("TaxId").ToString),
+                     row("PersNameFirst").ToString, row("PersNameLast").ToString, row("EntityName2").ToString), "@Id", row("Id"))
+            Next
             ResetBusinessEntityDescription()
         End Sub
 

@@ -171,8 +171,8 @@ Namespace ViewModel
                     values.Add("@" & c(1))
                     values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(StringUtil.GetFormattedTaxId(tin, isSsn)), If(c(1) = "EntityName1", RowName(row), Text(row, c(0)))))
                 Next
-                values.AddRange({"@IsTaxIdSSN", isSsn, "@EntityType", "Recipient"})
-                Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN", "EntityType"}).ToList
+                values.AddRange({"@IsTaxIdSSN", isSsn, "@EntityType", "Recipient", "@Description", RecipientVM.DescriptionOf(StringUtil.GetFormattedTaxId(tin, isSsn), Text(row, "First Name"), Text(row, "Last Name"), Text(row, "Name Line 2"))})
+                Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN", "EntityType", "Description"}).ToList
                 If _recipientIds.ContainsKey(tin) Then
                     If overwrite Then
                         Exec("UPDATE BusinessEntity b JOIN Recipient r ON r.RecipientEntityId = b.Id SET " & String.Join(", ", names.Select(Function(n) "b." & n & " = @" & n)) & " WHERE r.Id = @RecipientId",
