@@ -113,6 +113,25 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub The1096AndTheTotalsReportOf1099IntCarryTheSumsOfItsAmounts()
+        Dim payer = PayersTests.NewPayer("1099-INT Totals " & Date.Now.Ticks.ToString().Substring(8))
+        For Each amounts In {({"1,000.10", "20", "300.25", "50", "7"}), ({"2000", "", "100", "25.50", ""}), ({"500.40", "10", "0.25", "4.50", ""})}
+            Dim form As New IrsForm1099intVM(Nothing) With {.RecipientId = PayersTests.NewRecipient(payer, "Int").Id, .InterestIncome = amounts(0), .EarlyWithdrawal = amounts(1),
+                .USSavingsAndTreas = amounts(2), .FederalIncome = amounts(3), .StateTaxWithheld1 = amounts(4), .State1 = "NY"}
+            Assert.Empty(form.UpdateTaxData())
+        Next
+        Dim transmittal As New PrintTax1096(New MdiHostVM())
+        transmittal.RetrieveTaxData("IrsFormData1099Int", payer.Id, False, 2)
+        Dim box = PrintTax1096.DtTax.Rows(0)
+        Assert.Equal(New Decimal() {3, 80D, 3931D}, {CDec(box("TotalFormCount")), CDec(box("FederalTaxWithheld")), CDec(box("TotalReportedAmount"))})
+        Dim report As New CrystalViewerVM With {.StrReport = "Totals Report", .StrTaxForm = "1099-INT", .StrWhere = payer.Id.ToString()}
+        report.LoadReport()
+        Dim total = CrystalViewerVM.Dt.Rows.Cast(Of DataRow)().Single()
+        Assert.Equal(New Decimal() {3, 3500.5D, 30D, 400.5D, 80D, 7D},
+                     {"CountOfCOMPFEDID", "InterestIncome", "EarlyWithdrawal", "USSavingsAndTreas", "FederalIncome", "StateTaxWithheld1"}.Select(Function(c) CDec(total(c))).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ReportWithoutDataShowsAnEmptyReportAndOneWithoutFormIsRefused()
         Dim payer = PrintTests.NewPayerWithForms("1099-MISC", "Zane")
         Assert.Equal({"View Summary Reports", "info99q"}, View("Summary Report", "1099-Q", payer))

@@ -68,7 +68,7 @@ Namespace ViewModel
             For Each name In {"COMPFEDID", "FEDERALID", "P_NAME", "CountOfCOMPFEDID"}
                 dt.Columns.Add(name)
             Next
-            Dim amounts = forms.Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName.StartsWith("Amt")).ToList()
+            Dim amounts = forms.Columns.Cast(Of DataColumn)().Where(AddressOf PrintTaxBase.IsAmount).ToList()
             For Each c In amounts
                 dt.Columns.Add(c.ColumnName, GetType(Decimal))
             Next

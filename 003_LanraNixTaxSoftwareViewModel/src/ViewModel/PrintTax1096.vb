@@ -26,9 +26,9 @@ Namespace ViewModel
             dt.Columns.Add("IsCorrected", GetType(Boolean))
             Dim withheld = 0D, reported = 0D
             For Each column As DataColumn In forms.Columns
-                If Not column.ColumnName.StartsWith("Amt") Then Continue For
+                If Not IsAmount(column) Then Continue For
                 Dim sum = forms.AsEnumerable().Sum(Function(r) If(r(column) Is DBNull.Value, 0D, CDec(r(column))))
-                If Regex.IsMatch(column.ColumnName, "Fed.*(Withheld|TWH)", RegexOptions.IgnoreCase) Then
+                If Regex.IsMatch(column.ColumnName, "^(Amt)?Fed", RegexOptions.IgnoreCase) Then
                     withheld += sum
                 ElseIf Not Regex.IsMatch(column.ColumnName, "Withheld|TWH|State|Local", RegexOptions.IgnoreCase) Then
                     reported += sum

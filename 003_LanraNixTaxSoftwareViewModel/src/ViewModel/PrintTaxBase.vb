@@ -141,13 +141,18 @@ Namespace ViewModel
             Return added
         End Function
 
+        ''' <summary>An amount box: a decimal column that is not a number of shares.</summary>
+        Friend Shared Function IsAmount(column As DataColumn) As Boolean
+            Return column.DataType Is GetType(Decimal) AndAlso Not column.ColumnName.StartsWith("Number")
+        End Function
+
         ''' <summary>Adds the record's amounts to the totals the totals form shows.</summary>
         Public Sub Combined(compId As String, recipId As String, transId As String)
             If recipId = "99999" Then Return
             Dim row = Record(recipId, transId)
             If row Is Nothing Then Return
             For Each column As DataColumn In row.Table.Columns
-                If column.ColumnName.StartsWith("Amt") AndAlso row(column) IsNot DBNull.Value Then
+                If IsAmount(column) AndAlso row(column) IsNot DBNull.Value Then
                     _sums(column.ColumnName) = If(_sums.ContainsKey(column.ColumnName), _sums(column.ColumnName), 0D) + CDec(row(column))
                 End If
             Next
