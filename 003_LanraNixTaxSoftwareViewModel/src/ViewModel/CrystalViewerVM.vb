@@ -51,8 +51,7 @@ Namespace ViewModel
                 Case "Efile"
                     Dt = If(FormTables.ContainsKey(StrTaxForm), PrintTaxBase.Records(FormTables(StrTaxForm), "WHERE f.IsEFile = 1" & payer, "@c", payerId), New DataTable())
                     For Each row As DataRow In Dt.Rows
-                        row("FEDERALID") = DataEncryption.Decrypt(row("FEDERALID").ToString())
-                        row("R_SSN") = DataEncryption.Decrypt(row("R_SSN").ToString())
+                        PrintTaxBase.DecryptTaxIds(row)
                     Next
                 Case Else
                     Dt = PrintTaxBase.TakePrepared()

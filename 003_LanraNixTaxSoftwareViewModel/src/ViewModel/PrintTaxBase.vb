@@ -117,10 +117,15 @@ Namespace ViewModel
             End If
             Dim row = Record(recipId, transId)
             If row Is Nothing Then Return
+            DecryptTaxIds(row)
+            AddPrepared(row)
+        End Sub
+
+        ''' <summary>Decrypts the recipient's and the payer's tax ids of a record.</summary>
+        Friend Shared Sub DecryptTaxIds(row As DataRow)
             For Each column In {"R_SSN", "FEDERALID"}
                 row(column) = DataEncryption.Decrypt(row(column).ToString())
             Next
-            AddPrepared(row)
         End Sub
 
         Friend Shared Function AddPrepared(row As DataRow) As DataRow
