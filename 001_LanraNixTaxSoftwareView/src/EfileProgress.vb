@@ -23,8 +23,12 @@ Public Class EfileProgress
                                                                   ProgressBar1.Value = Math.Min(n, ProgressBar1.Maximum)
                                                                   lblStatus.Text = n & " of " & _vm.FormCount & " forms e-filed."
                                                               End Sub)
+        Dim submission = Task.Run(Sub() _vm.Submit(report))
+        Await Task.WhenAny(submission)
+        ' Off top before the result's message, which would otherwise open under this window.
+        TopMost = False
         Try
-            Await Task.Run(Sub() _vm.Submit(report))
+            Await submission
             MsgBox(_vm.FormCount & " Form " & _vm.SelectedItem & " e-filed.", vbOKOnly, "E-file My Forms")
         Catch ex As TimeoutException
             MsgBox("Your forms are in import queue. Visit https://" & PartnerSite() & " to check their status.", vbOKOnly, "Time Out")

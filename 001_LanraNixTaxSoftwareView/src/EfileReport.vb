@@ -13,6 +13,11 @@ Public Class EfileReport
         CompanyList()
     End Sub
 
+    Private Sub EfileReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono draws the controls larger than the designer's fixed window size; the window takes their size.
+        MaximumSize = Size.Empty : ClientSize = New Size(cmdClose.Right + dgvEfile.Left, cmdClose.Bottom + dgvEfile.Left)
+    End Sub
+
     Private Sub CompanyList()
         cboPayer.DisplayMember = "EntityName1"
         cboPayer.ValueMember = "Id"

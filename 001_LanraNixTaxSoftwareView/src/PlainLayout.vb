@@ -22,6 +22,8 @@ Friend Module PlainLayout
             End If
             host.Controls.Add(ctl)
         Next
+        ' A form control is held at least as tall as its boxes, as the tab that hosts it scrolls over its size alone.
+        If TypeOf host Is UserControl Then host.MinimumSize = New Size(0, host.Controls.Cast(Of Control).Max(Function(c) c.Bottom) + 8)
         host.ResumeLayout(False)
     End Sub
 

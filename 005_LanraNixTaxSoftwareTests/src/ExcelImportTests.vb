@@ -63,14 +63,15 @@ Public Class ExcelImportTests
     <Fact>
     Public Sub AddAndOverwriteImportTheGoodRowsAndListTheBadOne()
         Dim payer = PayersTests.NewPayer("Import Payer")
-        Assert.Equal({0, 2}, Import(New ExcelImportRecipient(payer), Workbook("Recipients List", Person("311-22-3333", "Listed"), Person("311-22-4444", "Also")), False))
-        Assert.Equal({"311-22-4444 Pat Also", "311-22-3333 Pat Listed"}, RecipientVM.GetRecipients(New MdiHostVM(), payer).Select(Function(r) r.Description))
+        Dim company = {"Recipient TIN", "46-7654321", "Company Name", "Sail Makers Inc", "Address 1", "1 Elm St", "City", "Troy", "State", "NY", "Zip", "12180", "Country", "US"}
+        Assert.Equal({0, 3}, Import(New ExcelImportRecipient(payer), Workbook("Recipients List", Person("311-22-3333", "Listed"), Person("311-22-4444", "Also"), company), False))
+        Assert.Equal({"46-7654321 Sail Makers Inc", "311-22-4444 Pat Also", "311-22-3333 Pat Listed"}, RecipientVM.GetRecipients(New MdiHostVM(), payer).Select(Function(r) r.Description))
 
         Dim misc = Workbook("1099-MISC", Person("311-22-3333", "Listed", "Amt Rent", "100.50"), Person("12345", "Short", "Amt Rent", "5"),
                             Person("311-22-5555", "New", "Amt Royalties", "abc"), Person("311-22-6666", "Third", "Amt Rent", "7"))
         Assert.Equal({2, 2}, Import(New ExcelImport1099miscVM(payer), misc, False))
         Assert.Equal(2, Count("IrsFormData1099Misc", payer))
-        Assert.Equal(3, RecipientVM.GetRecipients(New MdiHostVM(), payer).Count)
+        Assert.Equal(4, RecipientVM.GetRecipients(New MdiHostVM(), payer).Count)
         Assert.Equal(100.5D, CDec(_BaseVM.GetTable("SELECT t.AmtRent FROM IrsFormData1099Misc t JOIN Recipient r ON r.Id = t.RecipientId JOIN BusinessEntity b ON b.Id = r.RecipientEntityId WHERE r.FilerId = @F AND b.PersNameLast = 'Listed'", "@F", payer.Id).Rows(0)(0)))
         Dim errors = _BaseExcelImport.GetErrorList(payer.Id)
         Assert.Equal({"3", "4"}, errors.Rows.Cast(Of DataRow).Select(Function(r) r("Row").ToString))

@@ -57,6 +57,17 @@ Public Class FormScreensTests
     End Sub
 
     <Fact>
+    Public Sub TheLastBoxOfTheW2ScreenLiesWhereItsTabScrolls()
+        Dim bottoms As Integer() = Nothing
+        UiThread.Run(Sub(closed)
+                         Using screen As New DataList(New MdiHostVM(), IrsFormType.IrsFormW2)
+                             bottoms = {screen.ucIrsFormw2.cbIsVoid.Bottom, screen.ucIrsFormw2.Height}
+                         End Using
+                     End Sub)
+        Assert.True(bottoms(0) <= bottoms(1), String.Join(" > ", bottoms))
+    End Sub
+
+    <Fact>
     Public Sub W3SumsThePayersW2sAndReadsBackWhatItSaves()
         Dim payer = PayersTests.NewPayer("W3 Payer")
         For Each wages In {"1000", "2500.50"}

@@ -171,7 +171,7 @@ Namespace ViewModel
                     values.Add("@" & c(1))
                     values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(StringUtil.GetFormattedTaxId(tin, isSsn)), If(c(1) = "EntityName1", RowName(row), Text(row, c(0)))))
                 Next
-                values.AddRange({"@IsTaxIdSSN", isSsn, "@EntityType", "Recipient", "@Description", RecipientVM.DescriptionOf(StringUtil.GetFormattedTaxId(tin, isSsn), Text(row, "First Name"), Text(row, "Last Name"), Text(row, "Name Line 2"))})
+                values.AddRange({"@IsTaxIdSSN", isSsn, "@EntityType", "Recipient", "@Description", RecipientVM.DescriptionOf(StringUtil.GetFormattedTaxId(tin, isSsn), If(isSsn, Text(row, "First Name"), Text(row, "Company Name")), Text(row, "Last Name"), Text(row, "Name Line 2"))})
                 Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN", "EntityType", "Description"}).ToList
                 If _recipientIds.ContainsKey(tin) Then
                     If overwrite Then
