@@ -127,6 +127,11 @@ Public Class EfileTests
         reset.GetTaxDataByFilter("W-2", payer.Id.ToString, 1)
         reset.Reset(reset.TableList, "W-2", "")
         Assert.Equal(1, reset.GetEmployeeByFormType("W-2", 0, payer.Id.ToString, "TIN").Rows.Count)
+
+        Dim company As New RecipientVM(New MdiHostVM(), payer, 0) With {.TaxId = "46-1112223", .IsTaxIdSsn = False, .EntityName2 = "Rope Works LLC", .EntityAddress = recipient.EntityAddress}
+        Assert.Empty(company.Update())
+        Form1099MiscTests.SaveMisc(company, "500")
+        Assert.Equal("46-1112223  Rope Works LLC", New EfileFormsVM().GetEmployeeByFormType("1099-MISC", 0, payer.Id.ToString, "TIN").Rows(0)("TaxIdAndEntityName"))
     End Sub
 
     <Fact>

@@ -66,6 +66,7 @@ Public Class ExcelImportTests
         Dim company = {"Recipient TIN", "46-7654321", "Company Name", "Sail Makers Inc", "Address 1", "1 Elm St", "City", "Troy", "State", "NY", "Zip", "12180", "Country", "US"}
         Assert.Equal({0, 3}, Import(New ExcelImportRecipient(payer), Workbook("Recipients List", Person("311-22-3333", "Listed"), Person("311-22-4444", "Also"), company), False))
         Assert.Equal({"46-7654321 Sail Makers Inc", "311-22-4444 Pat Also", "311-22-3333 Pat Listed"}, RecipientVM.GetRecipients(New MdiHostVM(), payer).Select(Function(r) r.Description))
+        Assert.Equal("Sail Makers Inc", RecipientVM.GetRecipients(New MdiHostVM(), payer)(0).EntityName2)
 
         Dim misc = Workbook("1099-MISC", Person("311-22-3333", "Listed", "Amt Rent", "100.50"), Person("12345", "Short", "Amt Rent", "5"),
                             Person("311-22-5555", "New", "Amt Royalties", "abc"), Person("311-22-6666", "Third", "Amt Rent", "7"))

@@ -68,6 +68,21 @@ Public Class FormScreensTests
     End Sub
 
     <Fact>
+    Public Sub AMistypedW2AmountIsLeftEmptyWithoutAnError()
+        Dim text As String = Nothing
+        UiThread.Run(Sub(closed)
+                         Using screen As New DataList(New MdiHostVM(), IrsFormType.IrsFormW2)
+                             screen.Show()
+                             Dim box = screen.ucIrsFormw2.txtSSTWH
+                             box.Text = "1,860.031860.03"
+                             GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+                             text = box.Text
+                         End Using
+                     End Sub)
+        Assert.Equal("", text)
+    End Sub
+
+    <Fact>
     Public Sub W3SumsThePayersW2sAndReadsBackWhatItSaves()
         Dim payer = PayersTests.NewPayer("W3 Payer")
         For Each wages In {"1000", "2500.50"}
@@ -84,6 +99,7 @@ Public Class FormScreensTests
         vm.KindOfPayer = "941"
         vm.KindOfEmployer = "None apply"
         Assert.Empty(New Validation.FormValidation.W3Validator().Valid(vm))
+        vm.StateIncome = "12.5.0"
         Assert.Empty(vm.UpdateTaxData())
         vm.RetrieveTaxData(payer.Id, 2, "", "")
         Assert.Equal("C-7", _BaseIrsFormVM.DtTax.Rows(0)("ControlNo").ToString())

@@ -132,6 +132,7 @@ Module Program
         For Each f As DataRow In sent.Tables("Forms").Rows
             Dim name = f("EntityName1").ToString
             If name.Trim = "" Then name = (f("PersNameFirst").ToString & " " & f("PersNameLast").ToString).Trim
+            If name = "" Then name = f("EntityName2").ToString.Trim
             _data.Tables("Form").Rows.Add(q("UserId"), submission, Date.Now.ToString("s"), q("FormType"), q("Software"), payer, f("RecipientTaxId"), name, "Received")
             count += 1
         Next

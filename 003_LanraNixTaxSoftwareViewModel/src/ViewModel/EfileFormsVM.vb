@@ -29,7 +29,7 @@ Namespace ViewModel
         ''' and form id (fid), sorted by "TIN", "First Name", "Last Name" or "Company Name".
         ''' </summary>
         Public Function GetEmployeeByFormType(ByVal formType As String, ByVal flag As Integer, ByVal payerId As String, ByVal sort As String) As DataTable
-            Dim dt = _BaseVM.GetTable("SELECT t.Id AS fid, b.TaxId, b.EntityName1, b.PersNameFirst, b.PersNameLast" & String.Format(FormJoin, FormTable(formType)) &
+            Dim dt = _BaseVM.GetTable("SELECT t.Id AS fid, b.TaxId, b.EntityName1, b.EntityName2, b.PersNameFirst, b.PersNameLast" & String.Format(FormJoin, FormTable(formType)) &
                            " WHERE r.FilerId = @FilerId AND t.IsEFile = @Flag", "@FilerId", payerId, "@Flag", flag)
             dt.Columns.Add("TaxIdAndEntityName")
             For Each row As DataRow In dt.Rows
@@ -37,13 +37,14 @@ Namespace ViewModel
                 row("TaxIdAndEntityName") = row("TaxId").ToString & "  " & RecipientName(row)
             Next
             Dim order = If(sort, "TIN")
-            dt.DefaultView.Sort = If(order = "First Name", "PersNameFirst", If(order = "Last Name", "PersNameLast", If(order = "Company Name", "EntityName1", "TaxId")))
+            dt.DefaultView.Sort = If(order = "First Name", "PersNameFirst", If(order = "Last Name", "PersNameLast", If(order = "Company Name", "EntityName2", "TaxId")))
             Return dt.DefaultView.ToTable
         End Function
 
         Friend Shared Function RecipientName(ByVal row As DataRow) As String
             Dim name = row("EntityName1").ToString
             If name.Trim = String.Empty Then name = (row("PersNameFirst").ToString & " " & row("PersNameLast").ToString).Trim
+            If name = String.Empty Then name = row("EntityName2").ToString.Trim
             Return name
         End Function
 
@@ -65,7 +66,7 @@ Namespace ViewModel
         ''' Adds the form rows with the recipient's name, address and decrypted TIN and the payer's id.
         ''' </summary>
         Private Sub AddTaxData(ByVal formType As String, ByVal where As String, ParamArray nameValues() As Object)
-            Dim dt = _BaseVM.GetTable("SELECT t.*, r.FilerId, b.TaxId AS RecipientTaxId, b.EntityName1, b.PersNameFirst, b.PersNameLast, b.AddressStreetLine1, b.AddressCity," &
+            Dim dt = _BaseVM.GetTable("SELECT t.*, r.FilerId, b.TaxId AS RecipientTaxId, b.EntityName1, b.EntityName2, b.PersNameFirst, b.PersNameLast, b.AddressStreetLine1, b.AddressCity," &
                            " b.AddressStateOrProvince, b.AddressPostalCode" & String.Format(FormJoin, FormTable(formType)) & " WHERE " & where, nameValues)
             For Each row As DataRow In dt.Rows
                 row("RecipientTaxId") = Utilities.DataEncryption.Decrypt(row("RecipientTaxId").ToString)

@@ -166,10 +166,12 @@ Namespace ViewModel
             For Each row As DataRow In dt.Rows
                 Dim tin = Digits(Text(row, "Recipient TIN"))
                 Dim isSsn = Text(row, "Company Name") = String.Empty
+                ' A company is kept as the Recipient dialog keeps it: its name is the alternate name (EntityName2).
+                Dim alternate = (Text(row, "Company Name") & " " & Text(row, "Name Line 2")).Trim
                 Dim values As New List(Of Object)
                 For Each c In entityColumns
                     values.Add("@" & c(1))
-                    values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(StringUtil.GetFormattedTaxId(tin, isSsn)), If(c(1) = "EntityName1", RowName(row), Text(row, c(0)))))
+                    values.Add(If(c(1) = "TaxId", Utilities.DataEncryption.Encrypt(StringUtil.GetFormattedTaxId(tin, isSsn)), If(c(1) = "EntityName1", If(isSsn, RowName(row), String.Empty), If(c(1) = "EntityName2", alternate, Text(row, c(0))))))
                 Next
                 values.AddRange({"@IsTaxIdSSN", isSsn, "@EntityType", "Recipient", "@Description", RecipientVM.DescriptionOf(StringUtil.GetFormattedTaxId(tin, isSsn), If(isSsn, Text(row, "First Name"), Text(row, "Company Name")), Text(row, "Last Name"), Text(row, "Name Line 2"))})
                 Dim names = entityColumns.Select(Function(c) c(1)).Concat({"IsTaxIdSSN", "EntityType", "Description"}).ToList

@@ -111,7 +111,7 @@ Namespace ViewModel
         ''' kind of payer and employer on the payer itself, where the screen reads them back.
         ''' </summary>
         Public Overrides Function UpdateTaxData() As Dictionary(Of String, String)
-            Dim amount = Function(text As String) If(String.IsNullOrEmpty(If(text, "").Replace(",", "").Trim()), CObj(DBNull.Value), CDec(text.Replace(",", "")))
+            Dim amount = Function(text As String) If(CObj(ValidationList.CheckAmtField(text)), DBNull.Value)
             Dim values As New Dictionary(Of String, Object) From {
                 {"ControlNo", ControlNo}, {"Establishment", Establishment}, {"IsSickPay", IsThirdPartySickPay}, {"ThirdPartySickPay", ThirdPartySickPay},
                 {"AmtThirdPartyIncomeTax", amount(IncomeBySickPay)}, {"OtherEIN", OtherEIN}, {"OfficeOnly", OfficeOnly}, {"StateCode", StateCode},
