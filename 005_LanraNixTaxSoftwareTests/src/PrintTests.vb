@@ -126,15 +126,25 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintWithNoRecipientSelectedIsRefused()
         Dim payer = NewPayerWithForms("1099-MISC", "Cole")
+        For Each name In {"Sail Makers Inc", "Rope Works LLC"}
+            Dim company As New RecipientVM(New MdiHostVM(), payer, 0) With {.TaxId = "46-7654321", .IsTaxIdSsn = False, .EntityName2 = name}
+            company.EntityAddress = New AddressInfo With {.AddressLine1 = "1 Elm St", .City = "Troy", .StateOrProvince = "NY", .PostalCode = "12180", .CountryCode = "US"}
+            Assert.Empty(company.Update())
+            Form1099MiscTests.SaveMisc(company, "500")
+        Next
         Dim lists = ""
+        Dim sorted As String() = Nothing
         Dim dialogs = WithWindow(payer, "1099-MISC", Sub(window)
+                                                         window.cboSort.SelectedIndex = window.cboSort.FindStringExact("Company Name")
+                                                         sorted = ListTexts(window.lstPayees).Where(Function(t) t.StartsWith("46-")).ToArray()
                                                          window.optLaser.Checked = True
                                                          window.chkB.Checked = True
                                                          window.cmdPrint.PerformClick()
                                                          lists = window.lstPayees.Items.Count & "/" & window.lstPrinted.Items.Count
                                                      End Sub)
         Assert.Equal({"Print Tax Form"}, dialogs)
-        Assert.Equal("1/0", lists)
+        Assert.Equal("3/0", lists)
+        Assert.Equal({"Rope Works LLC", "Sail Makers Inc"}, sorted.Select(Function(t) t.Substring(12, 40).Trim()))
     End Sub
 
     <Fact>

@@ -76,7 +76,7 @@ Namespace ViewModel
                 row("ListText") = String.Format("{0,-12}{1,-40}{2}", row("TIN"), If(row("R_NAME").ToString().Trim() = "", row("R_NAME2"), row("R_NAME")), row("TransId"))
             Next
             Dim search = If(searchText.StartsWith("Search for "), "", searchText)
-            Dim sort = If(sortText = "First Name", "R_FNAME", If(sortText = "Last Name", "R_LNAME", If(sortText = "Company Name", "R_NAME", "TIN")))
+            Dim sort = If(sortText = "First Name", "R_FNAME", If(sortText = "Last Name", "R_LNAME", If(sortText = "Company Name", "R_NAME2", "TIN")))
             Dim rows = dt.AsEnumerable().Where(Function(r) search = "" OrElse r("ListText").ToString().IndexOf(search, StringComparison.OrdinalIgnoreCase) >= 0).
                 OrderBy(Function(r) r(sort).ToString()).ToList()
             Bind(lstPayees, rows.Where(Function(r) Not IsTrue(r("IsPrinted"))))
