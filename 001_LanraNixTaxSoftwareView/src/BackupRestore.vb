@@ -108,7 +108,7 @@ Friend Class BackupRestore
         sTitle = "Restoring " & vm.SoftwareName & " Database"
 
         StringUtil.RetVar = MyMsg.xMsgBox(sb, sTitle, MyMsg.FlagType.mbYesNoCancel + MyMsg.FlagType.mbExclamation, MyMsg.DefaultButton.Button2)
-        If StringUtil.RetVar = vbNo Then Exit Sub
+        If StringUtil.RetVar = vbNo OrElse StringUtil.RetVar = vbCancel Then Exit Sub
 
         sDbLoc = OpenFileDialogUtil.OpenFileDialogBackupDb("", "")
         ' An empty path means no file was chosen, so the database is left untouched.
