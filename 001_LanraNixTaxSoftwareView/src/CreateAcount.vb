@@ -41,9 +41,9 @@ Public Class CreateAcount
         'http://www.qtptutorials.net/2011/03/28/regular-expressions-email-pattern-checking/
         'Regular expressions email pattern checking
         'Description : This regular expression is used to validate an email address.
-        'Regular expression : '^([0-9a-zA-Z]+[-._+&])*[0-9a-zA-Z]+@([-0-9a-zA-Z]+[.])+[a-zA-Z]{2,6}$'
+        'Regular expression : '^([0-9a-zA-Z]+[-._+&])*[0-9a-zA-Z]+@([-0-9a-zA-Z]+[.])+[a-zA-Z]{2,}$'
 
-        Dim strRegex As String = "^([0-9a-zA-Z]+[-._+&])*[0-9a-zA-Z]+@([-0-9a-zA-Z]+[.])+[a-zA-Z]{2,6}$"
+        Dim strRegex As String = "^([0-9a-zA-Z]+[-._+&])*[0-9a-zA-Z]+@([-0-9a-zA-Z]+[.])+[a-zA-Z]{2,}$"
 
         Try
             Dim re As New Regex(strRegex)
@@ -243,8 +243,8 @@ Public Class CreateAcount
                 ' The password is still read from the hidden step-1 control, which keeps its text
                 ' while the later steps are shown.
                 Dim createOrGetAccountResponse As LanraNix.TaxSoftware.EfileService.CreateOrGetAccountResponse = TaxFormImportServiceClient.GetCreateOrGetAccountResponse(dsPreparer.Tables(0).Rows(0)("ProductKey").ToString, dsPreparer.Tables(0).Rows(0)("ProductName").ToString, InstallGuid, CreateAccountStep31.lbEmail.Text, CreateAccountStep11.txtPassword.Text, CreateAccountStep31.lbName1.Text, CreateAccountStep31.lbName2.Text, CreateAccountStep31.lbCompany.Text, CreateAccountStep31.lbAddress1.Text, CreateAccountStep31.lbAddress2.Text, CreateAccountStep31.lbCity.Text, CreateAccountStep31.lbState.Text, CreateAccountStep31.lbZip.Text, CreateAccountStep31.lbPhone.Text, CreateAccountStep31.lbPhoneExt.Text, CreateAccountStep31.lbFax.Text)
-                ' When AccountCreated is False no branch runs, so the wizard stays on step 3
-                ' without a message.
+                ' When AccountCreated is False the wizard stays on step 3 and shows a
+                ' message.
                 If createOrGetAccountResponse.AccountCreated Then
                     ' Failures while storing the link are swallowed, so the success message and
                     ' the final step always follow a created account.
@@ -268,6 +268,8 @@ Public Class CreateAcount
                     CreateAccountStep31.lbCreateAcct.Visible = False
                     btnNextStep.Text = "E-file My Forms"
                     btnPreStep.Text = "Close"
+                Else
+                    MsgBox("Your account could not be created. Please try again.", MsgBoxStyle.Information, "Create E-file Account")
                 End If
             ElseIf btnPreStep.Text = "Close" AndAlso btnNextStep.Text = "E-file My Forms" Then
                 Me.Close()
