@@ -997,6 +997,7 @@ Public Class CrystalViewer
     Private Sub btReport_Click(sender As Object, e As EventArgs) Handles btReport.Click
         Dim payeeListStr As String = "View Payee List"
         Dim payerListStr As String = "View Payer List"
+        ReleaseReport()
 
         ' The button text holds the toggle state: "View Payee List" means the payer list is
         ' showing. These two literals must stay equal to the designer text. Otherwise the first
@@ -1017,6 +1018,7 @@ Public Class CrystalViewer
     End Sub
 
     Private Sub CrystalViewer_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        ReleaseReport()
         ' Always takes index 0, because Remove shifts the remaining tables down; Clear empties the
         ' rows first. Only this form's copies are affected.
         While _dataset1.Tables.Count > 0
@@ -1024,5 +1026,14 @@ Public Class CrystalViewer
             mydt.Clear()
             If _dataset1.Tables.CanRemove(mydt) Then _dataset1.Tables.Remove(mydt)
         End While
+    End Sub
+
+    Private Sub ReleaseReport()
+        Dim oldReport As ReportDocument = TryCast(CRviewer.ReportSource, ReportDocument)
+        CRviewer.ReportSource = Nothing
+        If oldReport IsNot Nothing Then
+            oldReport.Close()
+            oldReport.Dispose()
+        End If
     End Sub
 End Class

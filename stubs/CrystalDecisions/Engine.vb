@@ -26,6 +26,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _tables.AddRange(dataSet.Tables.Cast(Of DataTable)())
         End Sub
 
+        ''' <summary>Lets go of the data given to the report.</summary>
+        Public Sub Close()
+            _tables.Clear()
+        End Sub
+
         ''' <summary>Rows given as objects (such as entity lists) become a table of their public properties.</summary>
         Public Sub SetDataSource(enumerable As IEnumerable)
             Dim table As New DataTable()
