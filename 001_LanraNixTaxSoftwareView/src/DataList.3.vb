@@ -17,7 +17,8 @@ Partial Class DataList
         ' previous payer, because it is only reassigned further down.
         If UnsavedPopup() = 6 Then
 
-            If TryCast(cboCompany.SelectedItem, ViewModel.FilerVm).Id <> CurrentFilerId Then
+            Dim pickedFiler As ViewModel.FilerVm = TryCast(cboCompany.SelectedItem, ViewModel.FilerVm)
+            If pickedFiler Is Nothing OrElse pickedFiler.Id <> CurrentFilerId Then
                 ' The handler is detached while the old payer is reselected, so that putting it
                 ' back does not run this method again and prompt a second time.
                 RemoveHandler cboCompany.SelectedValueChanged, AddressOf cboCompany_SelectedIndexChanged
@@ -63,10 +64,12 @@ Partial Class DataList
                 ' The SSN check loads a separate FilerVm for the payer. A True result from
                 ' CheckFedId only shows a reminder: the form is still reset and the payer stays
                 ' selected.
-                Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
-                filerDetails.GetData(SelectedFiler.Id)
-                If CheckFedId(filerDetails) Then
-                    MsgBox("This Payer is setup with an SSN and Form W-2 cannot be filed with an SSN; a payer EIN is required to file Form W-2.", vbInformation, "Reminder")
+                If SelectedFiler IsNot Nothing Then
+                    Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
+                    filerDetails.GetData(SelectedFiler.Id)
+                    If CheckFedId(filerDetails) Then
+                        MsgBox("This Payer is setup with an SSN and Form W-2 cannot be filed with an SSN; a payer EIN is required to file Form W-2.", vbInformation, "Reminder")
+                    End If
                 End If
             Case Enums.IrsFormType.Irs1098
                 IrsForm1098UC1.ResetWithoutRecipient()
@@ -88,10 +91,12 @@ Partial Class DataList
                 IrsForm1099SaUC1.ResetWithoutRecipient()
             Case Enums.IrsFormType.Irs5498ESA
                 IrsForm5498ESAUC1.ResetWithoutRecipient()
-                Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
-                filerDetails.GetData(SelectedFiler.Id)
-                If CheckFedId(filerDetails) Then
-                    MsgBox("This Payer is setup with an SSN and Form 5498-ESA cannot be filed with an SSN; a payer EIN is required to file Form W-2.", vbInformation, "Reminder")
+                If SelectedFiler IsNot Nothing Then
+                    Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
+                    filerDetails.GetData(SelectedFiler.Id)
+                    If CheckFedId(filerDetails) Then
+                        MsgBox("This Payer is setup with an SSN and Form 5498-ESA cannot be filed with an SSN; a payer EIN is required to file Form W-2.", vbInformation, "Reminder")
+                    End If
                 End If
             Case Enums.IrsFormType.Irs1099C
                 IrsForm1099CUC1.ResetWithoutRecipient()
@@ -115,10 +120,12 @@ Partial Class DataList
                 IrsForm1099BUC1.ResetWithoutRecipient()
             Case Enums.IrsFormType.Form1095_B_UC
                 IrsForm1095BUC1.ResetWithoutRecipient()
-                Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
-                filerDetails.GetData(SelectedFiler.Id)
-                If CheckFedId(filerDetails) Then
-                    MsgBox("This Payer is setup with an SSN and Form W1095-B cannot be filed with an SSN; a payer EIN is required to file Form 1095-B.", vbInformation, "Reminder")
+                If SelectedFiler IsNot Nothing Then
+                    Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
+                    filerDetails.GetData(SelectedFiler.Id)
+                    If CheckFedId(filerDetails) Then
+                        MsgBox("This Payer is setup with an SSN and Form W1095-B cannot be filed with an SSN; a payer EIN is required to file Form 1095-B.", vbInformation, "Reminder")
+                    End If
                 End If
             Case Enums.IrsFormType.Irs1099Div
                 IrsForm1099divUC1.ResetWithoutRecipient()
@@ -155,10 +162,12 @@ Partial Class DataList
                 cbGetEfile.Visible = True
             Case Enums.IrsFormType.Form1095_C_UC
                 IrsForm1095CUC1.ResetWithoutRecipient()
-                Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
-                filerDetails.GetData(SelectedFiler.Id)
-                If CheckFedId(filerDetails) Then
-                    MsgBox("This Payer is setup with an SSN and Form 1095-C cannot be filed with an SSN; a payer EIN is required to file Form 1095-C.", vbInformation, "Reminder")
+                If SelectedFiler IsNot Nothing Then
+                    Dim filerDetails As New ViewModel.FilerVm(CurrentMdiHostVm, SelectedFiler.Id)
+                    filerDetails.GetData(SelectedFiler.Id)
+                    If CheckFedId(filerDetails) Then
+                        MsgBox("This Payer is setup with an SSN and Form 1095-C cannot be filed with an SSN; a payer EIN is required to file Form 1095-C.", vbInformation, "Reminder")
+                    End If
                 End If
         End Select
         Me.Cursor = Cursors.Default
@@ -224,7 +233,7 @@ Partial Class DataList
     Private Sub Set1094C()
 
         ' The tax form is set up before the payer checks, using the current filing method.
-        IrsForm1094CUC1.SetTaxForm(IrsForm1094CUC1.GetFormType, Me.SelectedFiler.Id, GetFillingMethod())
+        If SelectedFiler IsNot Nothing Then IrsForm1094CUC1.SetTaxForm(IrsForm1094CUC1.GetFormType, Me.SelectedFiler.Id, GetFillingMethod())
 
         If SelectedFiler IsNot Nothing AndAlso txtCompList.Text <> "Select Payer" AndAlso dgvRecipFormsReadyForFiling.RowCount > 0 Then
             Me.IrsForm1094CUC1.SetViewModel(SelectedFiler.Id)
@@ -255,7 +264,7 @@ Partial Class DataList
     Private Sub Set1094B()
 
         ' The tax form is set up before the payer checks, using the current filing method.
-        IrsForm1094Bvb1.SetTaxForm(IrsForm1094Bvb1.GetFormType, Me.SelectedFiler.Id, GetFillingMethod())
+        If SelectedFiler IsNot Nothing Then IrsForm1094Bvb1.SetTaxForm(IrsForm1094Bvb1.GetFormType, Me.SelectedFiler.Id, GetFillingMethod())
 
         ' Nothing converts to 0 for an Integer, so this tests for a nonzero row count.
         If Me.SelectedFiler IsNot Nothing AndAlso txtCompList.Text <> "Select Payer" AndAlso dgvRecipFormsReadyForFiling.RowCount <> Nothing Then
