@@ -282,7 +282,7 @@ Partial Friend Class DataList
                 Dim errMsgForm = New MessagePresenter(dict)
                 ' The error dialog blocks until closed. The dictionary is emptied afterwards so
                 ' the next save starts with no leftover errors.
-                Me.StartPosition = FormStartPosition.CenterParent
+                errMsgForm.StartPosition = FormStartPosition.CenterParent
                 errMsgForm.Text = "Error Message"
                 errMsgForm.ShowDialog()
                 dict.Remove("[Validation]")
