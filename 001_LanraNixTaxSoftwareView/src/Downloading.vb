@@ -26,7 +26,9 @@ Public Class Downloading
         ProgressBar1.Maximum = 100
 
         ' Percent of bytes received, e.g. 512 of 2048 bytes gives 25.
-        ProgressBar1.Value = CInt((e.BytesReceived / e.TotalBytesToReceive) * 100)
+        If e.TotalBytesToReceive > 0 Then
+            ProgressBar1.Value = CInt((e.BytesReceived / e.TotalBytesToReceive) * 100)
+        End If
     End Sub
     Private Sub DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
         If e.UserState Is Nothing Then
