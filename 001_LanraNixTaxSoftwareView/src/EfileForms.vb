@@ -7,6 +7,7 @@ Public Class EfileForms
     Dim filerList As New BindingList(Of FilerVm)
     Public _VM As New ViewModel.EfileFormsVM
     Dim newEfile As New EfileNote
+    Dim FileOn As EFIleOnScreen
     Dim _host As Form
     Dim strFiler As String
     Dim strPayer As String = "Payer"
@@ -28,7 +29,7 @@ Public Class EfileForms
         ' Opened beside this form in the host and closed again in FormClosed.
         newEfile.MdiParent = _host
         newEfile.Show()
-        Dim FileOn As New EFIleOnScreen
+        FileOn = New EFIleOnScreen
         If _currMdiHostVm.SoftwareVersion = ApplicationPermissionEnum.AcaPreparer Then
             ' The two tab controls trade places, so the one for the running product sits at the
             ' left edge.
@@ -436,8 +437,9 @@ Public Class EfileForms
         ' In multiple-filer mode, any selection among filed filers opens the report as a modal
         ' dialog.
         If (MultiplePayer.Checked = True And RecipientsEfiled.SelectedItems.Count > 0) Then
-            Dim eReport As New EfileReport(cboForm.SelectedItem.ToString)
-            eReport.ShowDialog()
+            Using eReport As New EfileReport(cboForm.SelectedItem.ToString)
+                eReport.ShowDialog()
+            End Using
         End If
     End Sub
 
@@ -542,6 +544,8 @@ Public Class EfileForms
                 _VM.Reset(_VM.TableList, cboForm.SelectedItem.ToString(), String.Empty)
 
                 If Not cboForm.SelectedItem Is Nothing Then
+                    RemoveHandler RecipientsToEfile.SelectedIndexChanged, AddressOf RecipientsToEfile_SelectedIndexChanged
+                    RemoveHandler RecipientsEfiled.SelectedIndexChanged, AddressOf RecipientsEfiled_SelectedIndexChanged
                     RecipientsEfiled.DisplayMember = "EntityName1"
                     RecipientsEfiled.ValueMember = "id"
                     RecipientsToEfile.DisplayMember = "EntityName1"
@@ -549,6 +553,10 @@ Public Class EfileForms
                     RecipientsToEfile.DataSource = _VM.GetFilterByFormType(cboForm.SelectedItem.ToString, 0)
 
                     RecipientsEfiled.DataSource = _VM.GetFilterByFormType(cboForm.SelectedItem.ToString, 1)
+                    RecipientsToEfile.SelectedIndex = -1
+                    RecipientsEfiled.SelectedIndex = -1
+                    AddHandler RecipientsToEfile.SelectedIndexChanged, AddressOf RecipientsToEfile_SelectedIndexChanged
+                    AddHandler RecipientsEfiled.SelectedIndexChanged, AddressOf RecipientsEfiled_SelectedIndexChanged
                 End If
 
             End If
@@ -563,16 +571,24 @@ Public Class EfileForms
         If (SinglePayer.Checked AndAlso Not String.IsNullOrEmpty(cboPayer.Text.ToString)) Then
             RecipientsToEfile.DisplayMember = "TaxIdAndEntityName"
             RecipientsToEfile.ValueMember = "fid"
+            RemoveHandler RecipientsToEfile.SelectedIndexChanged, AddressOf RecipientsToEfile_SelectedIndexChanged
+            RemoveHandler RecipientsEfiled.SelectedIndexChanged, AddressOf RecipientsEfiled_SelectedIndexChanged
             RecipientsToEfile.DataSource = _VM.GetEmployeeByFormType(cboForm.SelectedItem.ToString, 0, cboPayer.SelectedValue.ToString, cboSort.SelectedItem.ToString)
             RecipientsEfiled.DisplayMember = "TaxIdAndEntityName"
             RecipientsEfiled.ValueMember = "fid"
             RecipientsEfiled.DataSource = _VM.GetEmployeeByFormType(cboForm.SelectedItem.ToString, 1, cboPayer.SelectedValue.ToString, cboSort.SelectedItem.ToString)
+            RecipientsToEfile.SelectedIndex = -1
+            RecipientsEfiled.SelectedIndex = -1
+            AddHandler RecipientsToEfile.SelectedIndexChanged, AddressOf RecipientsToEfile_SelectedIndexChanged
+            AddHandler RecipientsEfiled.SelectedIndexChanged, AddressOf RecipientsEfiled_SelectedIndexChanged
+            labChange(2)
         End If
 
     End Sub
 
     Private Sub EfileForms_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         newEfile.Close()
+        FileOn.Close()
     End Sub
 
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click
