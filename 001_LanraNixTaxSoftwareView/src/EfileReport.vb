@@ -31,6 +31,7 @@ Public Class EfileReport
     End Sub
 
     Private Sub cmdPrint_Click(sender As Object, e As EventArgs) Handles cmdPrint.Click
+        If cboPayer.SelectedValue Is Nothing Then Exit Sub
         With _Viewer
             .StrTaxForm = form
             .StrReport = "Efile"
@@ -38,8 +39,9 @@ Public Class EfileReport
             .StrSort = ""
             .LoadReport()
         End With
-        Dim o As New CrystalViewer With {.Form = String.Empty, .Report = "Efile", .Copy = String.Empty}
-        o.ShowDialog()
+        Using o As New CrystalViewer With {.Form = String.Empty, .Report = "Efile", .Copy = String.Empty}
+            o.ShowDialog()
+        End Using
     End Sub
 
     ''' <summary>
