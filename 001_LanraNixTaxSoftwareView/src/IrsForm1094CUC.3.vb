@@ -65,8 +65,8 @@ Partial Public Class IrsForm1094CUC
             doc.dgvRecipFormsReadyForFiling.Refresh()
             doc.dgvRecipFormsReadyForFiling.ClearSelection()
 
-            ' Returns "1" only when the filer has no tax data rows; otherwise, or if any step
-            ' throws, the result is Nothing.
+            ' Returns "1" only when the filer has no tax data rows; otherwise the result is
+            ' Nothing. If any step throws, the tax fields are cleared and the error is passed on.
             If _VM.RetrieveTaxData(FilerId).Rows.Count = 0 Then
                 SetTaxForm = "1"
             End If
@@ -74,6 +74,8 @@ Partial Public Class IrsForm1094CUC
             ResetTaxData()
 
         Catch ex As Exception
+            ResetTaxData()
+            Throw
         End Try
     End Function
 
@@ -95,6 +97,7 @@ Partial Public Class IrsForm1094CUC
             dgv.DataSource = tempDt
             dgv.ClearSelection()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

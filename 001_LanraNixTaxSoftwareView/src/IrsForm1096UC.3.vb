@@ -248,7 +248,8 @@ Partial Public Class IrsForm1096UC
             FillTaxData()
             FormatTaxData()
         Catch e As Exception
-
+            ResetTaxData()
+            Throw
         End Try
 
         Return (retrieveFlag)
