@@ -295,7 +295,7 @@ Partial Friend Class IrsForm1096
                     If txtFax.SelectionLength > 0 Then
                         LanraNix.Utilities.StringUtil.GetLeft(strWork, txtFax.SelectionLength)
                     End If
-                    strWork2 = strWork2 & strLetter & strWork
+                    strWork2 = strWork2 & strLetter & Mid(strWork, iNewSelStart + iNewSelLength + 1)
                     strWork2 = LanraNix.Utilities.StringUtil.FormatPhone(strWork2)
                     iLenText = Len(strWork2)
                     ' The caret is advanced by how much FormatPhone grew the text, plus any
@@ -434,7 +434,7 @@ Partial Friend Class IrsForm1096
                     If txtPhone.SelectionLength > 0 Then
                         LanraNix.Utilities.StringUtil.GetLeft(strWork, txtPhone.SelectionLength)
                     End If
-                    strWork2 = strWork2 & strLetter & strWork
+                    strWork2 = strWork2 & strLetter & Mid(strWork, iNewSelStart + iNewSelLength + 1)
                     strWork2 = LanraNix.Utilities.StringUtil.FormatPhone(strWork2)
                     iLenText = Len(strWork2)
                     ' The caret moves right by the growth in length plus the replaced selection
@@ -538,7 +538,7 @@ Partial Friend Class IrsForm1096
         ' The prompt appears only when something was edited after a payer name existed and a
         ' federal ID or SSN is present.
         If bChange = True Then
-            iAns = MsgBox("Would you like to create a new {0} from for the same recipient?", _
+            iAns = MsgBox(String.Format("Would you like to create a new {0} from for the same recipient?", "1096"), _
                 vbQuestion + vbYesNo, "1096")
             ' 6 and 7 are the MsgBox results for Yes and No. Any other result leaves the function
             ' returning False.
