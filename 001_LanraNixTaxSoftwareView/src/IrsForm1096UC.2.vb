@@ -69,6 +69,7 @@ Partial Public Class IrsForm1096UC
     ''' Gathers the return-type check boxes into _formType in this order.
     ''' </summary>
     Private Sub LoadCheckBoxes()
+        _formType.Clear()
         _formType.Add(IrsFormData1099Div)
         _formType.Add(IrsFormData1099R)
         _formType.Add(IrsFormData1099S)
@@ -88,7 +89,6 @@ Partial Public Class IrsForm1096UC
         _formType.Add(IrsFormData1099G)
         _formType.Add(IrsFormData1099K)
         _formType.Add(IrsFormData1099LTC)
-        _formType.Add(IrsFormData1099Misc)
         _formType.Add(IrsFormData1099OID)
         _formType.Add(IrsFormData1099PATR)
         _formType.Add(IrsFormData1099Q)
@@ -142,11 +142,13 @@ Partial Public Class IrsForm1096UC
 
             ' The flag is compared as text, so only a value whose ToString is exactly "True"
             ' counts as an SSN. Anything else, including DBNull, fills the taxpayer number box.
-            ' Only one of the two boxes is set.
+            ' Only one of the two boxes gets the tax ID. The other is cleared.
             If _BaseIrsFormVM.DtFiler.Rows(0).Item("IsTaxIdSSN").ToString() = "True" Then
                 txtSSN.Text = Vm.CurrRecipientVm.ParentFilerVm.TaxId
+                txtTaxpayerNo.Text = String.Empty
             Else
                 txtTaxpayerNo.Text = Vm.CurrRecipientVm.ParentFilerVm.TaxId
+                txtSSN.Text = String.Empty
             End If
 
 
