@@ -122,7 +122,9 @@ Partial Public Class IrsForm1098TUC
             ' blank box is not counted as zero, so any blank amount sends the record through the
             ' validator.
             If CheckAmtZero(txtQualifiledReceived.Text.Trim) AndAlso CheckAmtZero(txtAmountsBilled.Text.Trim) AndAlso CheckAmtZero(txtAdjustmentsYear.Text.Trim) AndAlso CheckAmtZero(txtScholarships.Text.Trim) AndAlso CheckAmtZero(txtAdjustCsholarships.Text.Trim) AndAlso CheckAmtZero(txtInsrefund.Text.Trim) Then
-                Return _VM.UpdateTaxData()
+                errors = _VM.UpdateTaxData()
+                bChange = False
+                Return errors
             Else
                 errors = objValidator.Valid(_VM)
                 ' Nothing is saved while the validator reports errors. bChange is cleared only

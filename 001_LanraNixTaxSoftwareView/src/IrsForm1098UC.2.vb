@@ -130,7 +130,9 @@ Partial Public Class IrsForm1098UC
         ' 1098 validator. The UpdateTaxData result is returned as is.
         If chkIsCorrected.Checked = True And CheckAmtZero(txtOutStandingMor.Text.Trim) Then
             'IRSFORM ZERO CASE
-            Return _VM.UpdateTaxData()
+            Dim zeroDict As Dictionary(Of String, String) = _VM.UpdateTaxData()
+            bChange = False
+            Return zeroDict
         Else
             Dim errDict As Dictionary(Of String, String) = Validator.Valid(_VM)
             ' A non-empty dictionary holds validation errors. Nothing is written and bChange stays
@@ -139,8 +141,8 @@ Partial Public Class IrsForm1098UC
                 Return errDict
             Else
                 If errDict.Count = 0 Then
-                    ' bChange is cleared only after a validated save, so Changes keeps reporting
-                    ' edits until then.
+                    ' bChange is cleared only after a save, so Changes keeps reporting edits
+                    ' until then.
                     errDict = _VM.UpdateTaxData()
                     bChange = False
                 End If

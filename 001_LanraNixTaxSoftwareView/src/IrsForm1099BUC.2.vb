@@ -125,7 +125,9 @@ Partial Public Class IrsForm1099BUC
         ' A corrected form whose proceeds, cost, wash sales and aggregate profit are all zero is
         ' saved straight away without running the validator.
         If chkIsCorrected.Checked = True AndAlso CheckAmtZero(txtAmtProceeds.Text.Trim) AndAlso CheckAmtZero(txtAmtCost.Text.Trim) AndAlso CheckAmtZero(txtAmtWashSales.Text.Trim) AndAlso CheckAmtZero(txtAmtAggregateProfit.Text.Trim) Then
-            Return Me._VM.UpdateTaxData()
+            Dim zeroDict As Dictionary(Of String, String) = Me._VM.UpdateTaxData()
+            bChange = False
+            Return zeroDict
 
 
         End If
@@ -135,7 +137,7 @@ Partial Public Class IrsForm1099BUC
             Return errorMessages
         End If
         If errorMessages.Count = 0 Then
-            ' The flag is reset only when the update follows a successful validation.
+            ' The flag is reset only when an update runs.
             errorMessages = Me._VM.UpdateTaxData()
             bChange = False
         End If

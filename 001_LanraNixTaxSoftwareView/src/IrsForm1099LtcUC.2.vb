@@ -100,7 +100,9 @@ Partial Public Class IrsForm1099LtcUC
         ' validator, and bChange stays set on this path.
         If chkIsCorrected.Checked = True Then
             If (CheckAmtZero(txtAmtGrossBenefits.Text) = True AndAlso CheckAmtZero(txtAmtDeathBenefits.Text) = True) Then
-                Return _VM.UpdateTaxData()
+                Dim zeroDict As Dictionary(Of String, String) = _VM.UpdateTaxData()
+                bChange = False
+                Return zeroDict
             End If
         End If
         Dim resultsIntList = validator.Valid(_VM)

@@ -98,7 +98,9 @@ Partial Public Class IrsForm1099PATRUC
             ' A corrected return with patronage, non-patronage, per-unit and redemption all zero
             ' is saved without validation. The other amount boxes are not part of this test.
             If CheckAmtZero(txtAmtPatronage.Text) AndAlso CheckAmtZero(txtAmtNonPatronage.Text) AndAlso CheckAmtZero(txtAmtPerUnit.Text) AndAlso CheckAmtZero(txtAmtRedemption.Text) Then
-                Return _VM.UpdateTaxData()
+                Dim zeroDict As Dictionary(Of String, String) = _VM.UpdateTaxData()
+                bChange = False
+                Return zeroDict
             End If
         End If
         Dim returnDictionary As Dictionary(Of String, String) = _1099PATRValidation.Valid(_VM)

@@ -148,8 +148,8 @@ Partial Public Class IrsForm1099RUC
                 Return dic
             End If
 
-            ' The change flag is cleared only after a validated save. An error return leaves edits
-            ' marked unsaved.
+            ' The change flag is cleared only after a save. An error return leaves edits marked
+            ' unsaved.
             If dic.Count = 0 Then
                 dic = _VM.UpdateTaxData()
                 bChange = False

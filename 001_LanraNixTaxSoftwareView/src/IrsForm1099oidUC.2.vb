@@ -93,7 +93,9 @@ Partial Public Class IrsForm1099oidUC
       ' A corrected return whose three main amounts are all zero is saved without running the
       ' validator.
       If (chkIsCorrected.Checked AndAlso CheckAmtZero(txtAmtOriginalIssue.Text) AndAlso CheckAmtZero(txtAmtPeriodicInterest.Text) AndAlso CheckAmtZero(txtAmtUsTreasury.Text)) Then
-        Return _VM.UpdateTaxData()
+        Dim zeroDict As Dictionary(Of String, String) = _VM.UpdateTaxData()
+        bChange = False
+        Return zeroDict
       Else
         Dim errors = validator.Valid(_VM)
         If errors.Count > 0 Then
@@ -101,7 +103,7 @@ Partial Public Class IrsForm1099oidUC
         Else
           If errors.Count = 0 Then
             errors = _VM.UpdateTaxData()
-            ' The change flag is cleared only after a save that passed validation.
+            ' The change flag is cleared only after a save.
             bChange = False
           End If
           Return errors
