@@ -103,12 +103,14 @@ Partial Public Class IrsForm1099BUC
 
             ' State ID lookup is keyed by the recipient's state code and by the filer id from the
             ' first filer row.
-            Dim dtPayeeState = (New StateCodeVM).GetStateByStateCode(_BaseIrsFormVM.DtTax.Rows(0)("AddressStateOrProvince").ToString.Trim, _BaseIrsFormVM.DtFiler.Rows(0)("filerId").ToString)
-            ' Fills state 1 only when the box is empty, a matching state row exists and the
-            ' recipient country is US, so a state the user already typed is not overwritten.
-            If txtState1.Text.Trim = "" AndAlso dtPayeeState.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0)("AddressCountryCode").ToString.ToUpper.Trim = "US" Then
-                txtState1.Text = _BaseIrsFormVM.DtTax.Rows(0)("AddressStateOrProvince").ToString.ToUpper.Trim
-                txtStateIdNo1.Text = dtPayeeState.Rows(0).Item("StateID").ToString.Trim
+            If _BaseIrsFormVM.DtFiler.Rows.Count > 0 Then
+                Dim dtPayeeState = (New StateCodeVM).GetStateByStateCode(_BaseIrsFormVM.DtTax.Rows(0)("AddressStateOrProvince").ToString.Trim, _BaseIrsFormVM.DtFiler.Rows(0)("filerId").ToString)
+                ' Fills state 1 only when the box is empty, a matching state row exists and the
+                ' recipient country is US, so a state the user already typed is not overwritten.
+                If txtState1.Text.Trim = "" AndAlso dtPayeeState.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0)("AddressCountryCode").ToString.ToUpper.Trim = "US" Then
+                    txtState1.Text = _BaseIrsFormVM.DtTax.Rows(0)("AddressStateOrProvince").ToString.ToUpper.Trim
+                    txtStateIdNo1.Text = dtPayeeState.Rows(0).Item("StateID").ToString.Trim
+                End If
             End If
             txtAccountNumber.Text = _BaseIrsFormVM.DtTax.Rows(0)("ControlId").ToString
         End If
