@@ -211,7 +211,9 @@ Partial Public Class IrsForm1099BUC
         End If
         ' This runs before the pressed key is inserted, so the newest letter stays lowercase until
         ' the next key press.
+        Dim caretPos As Integer = txt.SelectionStart
         txt.Text = UCase(txt.Text)
+        txt.SelectionStart = caretPos
 
     End Sub
 
