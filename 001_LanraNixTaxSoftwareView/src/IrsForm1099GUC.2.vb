@@ -116,8 +116,9 @@ Partial Public Class IrsForm1099GUC
             ' found and the country is US.
             txtState1.Text = ""
             txtStateIDNo1.Text = ""
-            ' This lookup reads the filer id from DtFiler row 0, so it expects a filer row to
-            ' exist even though the filer block above is guarded separately.
+            ' This lookup reads the filer id from DtFiler row 0, so it runs only when a filer row
+            ' exists, like the filer block above.
+            If _VM.DtFiler.Rows.Count > 0 Then
             dt = _vmState.GetStateByStateCode(_VM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString().Trim(), _VM.DtFiler.Rows(0).Item("filerId").ToString())
             If dt.Rows.Count > 0 Then
                 ' State and state id are shown only for a "US" country code (compared trimmed and
@@ -127,6 +128,7 @@ Partial Public Class IrsForm1099GUC
                     txtStateIDNo1.Text = dt.Rows(0).Item("StateID").ToString().Trim()
                 End If
 
+            End If
             End If
 
 
