@@ -142,7 +142,10 @@ Partial Public Class IrsForm1099GUC
             AndAlso CheckAmtZero(txtAmtFederalTax.Text.Trim()) AndAlso CheckAmtZero(txtAmtRTAA.Text.Trim()) AndAlso CheckAmtZero(txtAmtGrants.Text.Trim()) AndAlso CheckAmtZero(txtAmtAgriculture.Text.Trim()) _
             AndAlso CheckAmtZero(txtAmtMarketGain.Text.Trim())) Then
             'do nothing just execute update
-            Return _VM.UpdateTaxData()
+            Dim zeroDict As Dictionary(Of String, String) = _VM.UpdateTaxData()
+            '<---Prior Year Change--->
+            bChange = False
+            Return zeroDict
         End If
         Dim errDict As Dictionary(Of String, String) = vl.Valid(_VM)
         ' On errors nothing is saved and bChange keeps its value, so Changes still reports unsaved
