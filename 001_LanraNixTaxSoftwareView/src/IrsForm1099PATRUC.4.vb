@@ -116,6 +116,7 @@ Partial Public Class IrsForm1099PATRUC
                     FillData()
                 End If
             End If
+            filerForm.Dispose()
 
         Else
             Dim rvm As New RecipientVM(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
@@ -123,6 +124,7 @@ Partial Public Class IrsForm1099PATRUC
             ' The dialog result is ignored, so payer and recipient are always reloaded from
             ' storage after it closes.
             filerForm.ShowDialog()
+            filerForm.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
             'Get the updated data and fill it
@@ -155,6 +157,7 @@ Partial Public Class IrsForm1099PATRUC
         filerForm.GetData()
         filerForm.StartPosition = FormStartPosition.CenterParent
         filerForm.ShowDialog(Me)
+        filerForm.Dispose()
 
         ' With no recipient shown, only the payer is reloaded and the recipient and tax fields are
         ' cleared. Otherwise both are reloaded and refilled.
