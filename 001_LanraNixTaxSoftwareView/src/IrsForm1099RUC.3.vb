@@ -249,6 +249,7 @@ Partial Public Class IrsForm1099RUC
             ' SaveData runs whether the dialog was cancelled or not.
             fdo.checkSave = "return"
             Dim lbre As Dictionary(Of String, String) = fdo.SaveData()
+            fdo.Dispose()
             ' An empty list from SaveData selects the first not-ready row and loads that
             ' recipient. Cell 0 holds the recipient id, and CurrentCell uses column 1, so the grid
             ' needs at least two columns.
@@ -270,6 +271,7 @@ Partial Public Class IrsForm1099RUC
 
             ' The dialog result is not checked, so the data are always reloaded after it closes.
             fd.ShowDialog()
+            fd.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
 
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
@@ -302,6 +304,7 @@ txtFilerPhone.Click, txtFederalNum.Click
         fPayer.GetData()
         fPayer.StartPosition = FormStartPosition.CenterParent
         fPayer.ShowDialog(Me)
+        fPayer.Dispose()
 
         ' True when either the first name or the company name has text. Only when both are empty
         ' is the panel reset to the payer with a blank recipient.
