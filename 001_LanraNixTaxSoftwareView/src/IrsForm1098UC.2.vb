@@ -79,7 +79,7 @@ Partial Public Class IrsForm1098UC
         bChange = False
     End Sub
     ''' <summary>
-    ''' Reports unsaved edits. Loading, deleting or a validated save clears the flag.
+    ''' Reports unsaved edits. Loading, deleting or a save clears the flag.
     ''' </summary>
     Public Function Changes() As Boolean
         If bChange Then

@@ -97,7 +97,7 @@ Partial Public Class IrsForm1099LtcUC
             _VM.DateCertified = ""
         End If
         ' A corrected form with zero gross and death benefit amounts is saved without running the
-        ' validator, and bChange stays set on this path.
+        ' validator.
         If chkIsCorrected.Checked = True Then
             If (CheckAmtZero(txtAmtGrossBenefits.Text) = True AndAlso CheckAmtZero(txtAmtDeathBenefits.Text) = True) Then
                 Dim zeroDict As Dictionary(Of String, String) = _VM.UpdateTaxData()

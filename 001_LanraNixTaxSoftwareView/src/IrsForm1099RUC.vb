@@ -58,7 +58,7 @@ Partial Public Class IrsForm1099RUC
 
 #Region "Class Level Declarations"
     ''' <summary>
-    ''' Cleared on construction, load, loading a record, delete and a validated save.
+    ''' Cleared on construction, load, loading a record, delete and a save.
     ''' </summary>
     Public bChange As Boolean = False
     Private payerId As Integer
@@ -104,7 +104,7 @@ Partial Public Class IrsForm1099RUC
     End Sub
 
     ''' <summary>
-    ''' True when there are edits not yet saved since the last load, delete or validated save.
+    ''' True when there are edits not yet saved since the last load, delete or save.
     ''' </summary>
     Public Function Changes() As Boolean
         If bChange Then
@@ -137,6 +137,7 @@ Partial Public Class IrsForm1099RUC
         ' the validator, and shows no zero-amount message.
         If chkIsCorrected.Checked = True AndAlso CheckAmtZero(txtAmtGrossDistribution.Text) Then
             dic = _VM.UpdateTaxData()
+            bChange = False
         Else
             dic = validateobj.Valid(_VM)
             ' This message only appears when Box 1 is exactly zero. It is shown before the

@@ -145,7 +145,9 @@ Partial Public Class IrsForm1099divUC
                     CheckAmtZero(txtAmtNonCashLiquidation.Text.Trim) Then
 
                     ' Let the user void the 1099
-                    Return _VM.UpdateTaxData()
+                    validationerrors = _VM.UpdateTaxData()
+                    bChange = False
+                    Return validationerrors
                 Else
 
                     validationerrors = dValidator.Valid(_VM)
