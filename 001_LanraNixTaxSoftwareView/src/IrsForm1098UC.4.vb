@@ -174,9 +174,11 @@ Partial Public Class IrsForm1098UC
 
                     _VM.RetrieveRecipientData(o, fm.SelectedFiler.Id)
                     FillData()
+                    frm.Dispose()
                     Exit Sub
                 End If
             End If
+            frm.Dispose()
         Else
 
             Dim recipient As New ViewModel.RecipientVM(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
@@ -185,6 +187,7 @@ Partial Public Class IrsForm1098UC
             ' The dialog result is ignored. Payer and recipient are always reloaded, because the
             ' dialog may have changed either one.
             frm.ShowDialog()
+            frm.Dispose()
 
             'Resets the payer/filer information back to it's original state
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
@@ -230,6 +233,7 @@ Partial Public Class IrsForm1098UC
         frm.GetData()
         frm.StartPosition = FormStartPosition.CenterParent
         frm.ShowDialog(Me)
+        frm.Dispose()
 
         ' This check uses the company name, while Recipient_Click uses the city/state/zip line.
         ' When both name fields are empty, the panel is reset to a blank form for this payer.

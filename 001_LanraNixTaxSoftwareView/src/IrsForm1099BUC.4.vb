@@ -229,8 +229,12 @@ Partial Public Class IrsForm1099BUC
             End If
         Else
             ' For a saved form, remember the ready-for-filing row so it can be selected again
-            ' after CollectingRecipients rebuilds the grid. CurrentCell must not be Nothing here.
-            ReadyFillNum = parentDataList.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            ' after CollectingRecipients rebuilds the grid.
+            If parentDataList.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = parentDataList.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
 
 
@@ -263,6 +267,7 @@ Partial Public Class IrsForm1099BUC
                     FillData()
                 End If
             End If
+            f.Dispose()
 
         Else
             ' An existing recipient is edited. The dialog result is not checked, so payer and
@@ -271,6 +276,7 @@ Partial Public Class IrsForm1099BUC
             Dim f As New Filer(Me._CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, rVm, Filer.EntityTypeEnum.FW2Recipient)
 
             f.ShowDialog()
+            f.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
 
@@ -305,6 +311,7 @@ Partial Public Class IrsForm1099BUC
         rf.GetData()
         rf.StartPosition = FormStartPosition.CenterParent
         rf.ShowDialog(Me)
+        rf.Dispose()
 
 
         ' If the payer dialog leaves no recipient name or company on the panel, the form is reset

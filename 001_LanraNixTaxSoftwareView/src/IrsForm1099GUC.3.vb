@@ -156,7 +156,11 @@ Partial Public Class IrsForm1099GUC
                 FillNum = currentRow.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
             End If
         Else
-            ReadyFillNum = currentRow.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If currentRow.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = currentRow.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
 
 
@@ -176,6 +180,7 @@ Partial Public Class IrsForm1099GUC
             End If
             filerSearch.checkSave = "return"
             Dim reList As Dictionary(Of String, String) = filerSearch.SaveData()
+            filerSearch.Dispose()
             ' A non-empty list from SaveData ends the handler without selecting a recipient.
             If reList.Count > 0 Then
                 Return
@@ -202,6 +207,7 @@ Partial Public Class IrsForm1099GUC
 
             Dim rForm = New Filer(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, currentRecipient, Filer.EntityTypeEnum.FW2Recipient)
             rForm.ShowDialog()
+            rForm.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
             FillData()
@@ -245,6 +251,7 @@ Partial Public Class IrsForm1099GUC
         filerSearch.GetData() ' retrieve form level data
         filerSearch.StartPosition = FormStartPosition.CenterParent
         filerSearch.ShowDialog(Me)
+        filerSearch.Dispose()
 
         ' With no recipient shown, only the payer is reloaded and the recipient and tax boxes are
         ' cleared. Otherwise both payer and recipient are reloaded.

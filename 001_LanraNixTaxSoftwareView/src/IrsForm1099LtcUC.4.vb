@@ -69,7 +69,11 @@ Partial Public Class IrsForm1099LtcUC
                 FillNum = pass.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
             End If
         Else
-            ReadyFillNum = pass.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If pass.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = pass.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
         ' A blank first name and city line mean no recipient is loaded, so the dialog opens to add
         ' one.
@@ -107,6 +111,7 @@ Partial Public Class IrsForm1099LtcUC
                     FillData()
                 End If
             End If
+            dialog.Dispose()
         Else
             Dim thisRecipientVm As New RecipientVM(Me._CurrMdiHostVM, Me._VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
 
@@ -114,6 +119,7 @@ Partial Public Class IrsForm1099LtcUC
             ' dialog whatever its result.
             Dim dialog As New Filer(Me._CurrMdiHostVM, Me._VM.CurrRecipientVm.ParentFilerVm, thisRecipientVm, Filer.EntityTypeEnum.FW2Recipient)
             dialog.ShowDialog()
+            dialog.Dispose()
             _VM.RetrievePayerData(Me._VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(Me._VM.CurrRecipientVm.Id, Me._VM.CurrRecipientVm.ParentFilerVm.Id)
             FillData()
@@ -153,6 +159,7 @@ Partial Public Class IrsForm1099LtcUC
         PayerDialog.GetData()
         PayerDialog.StartPosition = FormStartPosition.CenterParent
         PayerDialog.ShowDialog(Me)
+        PayerDialog.Dispose()
 
         If String.IsNullOrEmpty(Me.txtRecipientNameFirst.Text) AndAlso String.IsNullOrEmpty(Me.txtCompanyName.Text) Then
             SetNewViewModelByBtn(Me._VM.CurrRecipientVm.ParentFilerVm.Id)

@@ -83,8 +83,11 @@ Partial Public Class IrsForm1099PATRUC
             End If
 
         Else
-            ' The ready grid must have a current cell here, or reading RowIndex throws.
-            ReadyFillNum = datalist.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If datalist.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = datalist.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
         ' Empty first name and empty city/state/zip line mean no recipient is loaded, so the
         ' dialog opens with no RecipientVM to add one.

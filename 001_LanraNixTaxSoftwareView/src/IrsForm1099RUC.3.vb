@@ -233,8 +233,11 @@ Partial Public Class IrsForm1099RUC
             FillNum = DataListForm.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
         End If
         Else
-            ' A non-empty TransId requires a current cell on the ready grid.
-            ReadyFillNum = DataListForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If DataListForm.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = DataListForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
         ' With no first name and no city/state/zip, the recipient is handled as new through the
         ' Recipient entity dialog.

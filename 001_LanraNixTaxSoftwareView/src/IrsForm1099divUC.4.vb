@@ -140,7 +140,8 @@ Partial Public Class IrsForm1099divUC
 
     ''' <summary>
     ''' The current grid row is recorded before any dialog opens, because CollectingRecipients
-    ''' reloads the grids. When the not-ready grid has no current cell, FillNum falls back to 0.
+    ''' reloads the grids. When the grid has no current cell, FillNum or ReadyFillNum falls back
+    ''' to 0.
     ''' </summary>
     Private Sub Recipient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompanyName.Click, txtFederalNum.Click, txtRecipientNameFirst.Click, txtRecipientNameLast.Click, txtRecipientNameMiddleInitial.Click, txtRecipientNameSuffix.Click, txtRecipientAddressCityStateZip.Click, txtRecipientAddressLine1.Click, txtRecipientAddressLine2.Click
         Dim dataListForm As DataList = TryCast(Me.ParentForm, DataList)
@@ -151,7 +152,11 @@ Partial Public Class IrsForm1099divUC
                 FillNum = dataListForm.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
             End If
         Else
-            ReadyFillNum = dataListForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If (dataListForm.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing) Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = dataListForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
 
         ' An empty first name together with an empty city/state/zip counts as no recipient, so the
@@ -176,6 +181,7 @@ Partial Public Class IrsForm1099divUC
             ' instead.
             filerForm.checkSave = "return"
             Dim existRecipient = filerForm.SaveData()
+            filerForm.Dispose()
             If (existRecipient.Count = 0) Then
                 dataListForm.CollectingRecipients()
                 ' With an empty grid nothing is loaded, and the control stays disabled if it was
@@ -198,6 +204,7 @@ Partial Public Class IrsForm1099divUC
             Dim recipient = New RecipientVM(_CurrMdiHostVM, Me._VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
             Dim recipientForm = New Filer(_CurrMdiHostVM, Me._VM.CurrRecipientVm.ParentFilerVm, recipient, Filer.EntityTypeEnum.FW2Recipient)
             recipientForm.ShowDialog()
+            recipientForm.Dispose()
             Me._VM.RetrievePayerData(Me._VM.CurrRecipientVm.ParentFilerVm.Id)
             Me._VM.RetrieveRecipientData(Me._VM.CurrRecipientVm.Id, Me._VM.CurrRecipientVm.ParentFilerVm.Id)
 
@@ -236,6 +243,7 @@ Partial Public Class IrsForm1099divUC
         payer.GetData()
         payer.StartPosition = FormStartPosition.CenterParent
         payer.ShowDialog(Me)
+        payer.Dispose()
 
 
         ' With neither a recipient name nor a company name, the form is treated as new. Only the

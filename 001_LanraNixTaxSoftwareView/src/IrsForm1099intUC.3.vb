@@ -182,9 +182,11 @@ Partial Public Class IrsForm1099intUC
                 FillNum = ParentForm.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
             End If
         Else
-            ' A saved form expects a current cell in the ready grid, because this branch reads its
-            ' row index directly.
-            ReadyFillNum = ParentForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If ParentForm.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = ParentForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
 
         ' An empty first name and city/state/zip means no recipient is loaded yet, so a new
@@ -207,6 +209,7 @@ Partial Public Class IrsForm1099intUC
             ' selects the first not-ready row and loads that recipient.
             addNewRecipientForm.checkSave = "return"
             Dim failure = addNewRecipientForm.SaveData()
+            addNewRecipientForm.Dispose()
 
 
             If failure.Count = 0 Then
@@ -227,6 +230,7 @@ Partial Public Class IrsForm1099intUC
             Dim currRecip = New RecipientVM(Me._CurrMdiHostVM, Me._VM.CurrRecipientVm.ParentFilerVm, Me._VM.RecipientId)
             Dim addNewRecipientForm As New Filer(Me._CurrMdiHostVM, Me._VM.CurrRecipientVm.ParentFilerVm, currRecip, Filer.EntityTypeEnum.FW2Recipient)
             addNewRecipientForm.ShowDialog()
+            addNewRecipientForm.Dispose()
             Me._VM.RetrievePayerData(Me._VM.CurrRecipientVm.ParentFilerVm.Id)
             Me._VM.RetrieveRecipientData(Me._VM.CurrRecipientVm.Id, Me._VM.CurrRecipientVm.ParentFilerVm.Id)
             FillData()
@@ -268,6 +272,7 @@ Partial Public Class IrsForm1099intUC
         CurrFiler.GetData()
         CurrFiler.StartPosition = FormStartPosition.CenterParent
         CurrFiler.ShowDialog(Me)
+        CurrFiler.Dispose()
 
         ' With no recipient name and no company name, the form is reset around the payer instead
         ' of reloading a recipient.

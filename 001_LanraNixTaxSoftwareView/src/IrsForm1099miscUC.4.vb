@@ -36,7 +36,7 @@ Partial Public Class IrsForm1099miscUC
         If String.IsNullOrEmpty(_VM.TransId) Then
             If _DataList.dgvRecipFormsNotReadyForFiling.CurrentCell Is Nothing Then FillNum = 0 Else FillNum = _DataList.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
         Else
-            ReadyFillNum = _DataList.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If _DataList.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then ReadyFillNum = 0 Else ReadyFillNum = _DataList.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
         End If
 
         If String.IsNullOrEmpty(txtRecipientNameFirst.Text) AndAlso String.IsNullOrEmpty(txtCompanyName.Text) Then
@@ -67,11 +67,13 @@ Partial Public Class IrsForm1099miscUC
                     FillData()
                 End If
             End If
+            _SearchReceipientWindow.Dispose()
 
         Else
             Dim oCurVM As RecipientVM = New RecipientVM(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
             Dim ef As Filer = New Filer(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, oCurVM, Filer.EntityTypeEnum.FW2Recipient)
             ef.ShowDialog()
+            ef.Dispose()
 
             ' Payer and recipient are both reloaded because the edit dialog may have changed
             ' either one.
@@ -213,6 +215,7 @@ Partial Public Class IrsForm1099miscUC
                 txtStateCode1.Text = ""
                 Dim f As New StateId(payerId)
                 f.ShowDialog(Me)
+                f.Dispose()
             End If
             ' The lookup runs again after the StateId dialog closes. An ID the user already
             ' entered is never replaced.
@@ -249,6 +252,7 @@ Partial Public Class IrsForm1099miscUC
                 txtStateCode2.Text = ""
                 Dim f As New StateId(payerId)
                 f.ShowDialog(Me)
+                f.Dispose()
             End If
 
             If oStateCodeVM.GetStateByStateCode(txtStateCode2.Text, payerId).Rows.Count > 0 Then

@@ -230,9 +230,11 @@ Partial Public Class IrsForm1099oidUC
             End If
 
         Else
-            ' There is no null check here. When TransId is set, the ready grid must have a
-            ' current cell.
-            ReadyFillNum = dataListForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If dataListForm.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = dataListForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
 
 
@@ -257,6 +259,7 @@ Partial Public Class IrsForm1099oidUC
             ' the first not-ready row selected and loaded.
             new1099VM.checkSave = "return"
             Dim errList = new1099VM.SaveData()
+            new1099VM.Dispose()
 
             If (errList.Count = 0) Then
                 dataListForm.CollectingRecipients()
@@ -282,6 +285,7 @@ Partial Public Class IrsForm1099oidUC
             Dim newRecipientVm = New RecipientVM(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
             Dim newRecipientView = New Filer(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, newRecipientVm, Filer.EntityTypeEnum.FW2Recipient)
             newRecipientView.ShowDialog()
+            newRecipientView.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
             FillData()
@@ -317,6 +321,7 @@ Partial Public Class IrsForm1099oidUC
         payerView.GetData()
         payerView.StartPosition = FormStartPosition.CenterParent
         payerView.ShowDialog(Me)
+        payerView.Dispose()
         ' If the panel has no recipient, it is reset to a blank form for this filer. Otherwise
         ' the edited payer and the current recipient are reloaded.
         If String.IsNullOrEmpty(txtRecipientNameFirst.Text) = True AndAlso String.IsNullOrEmpty(txtCompanyName.Text) = True Then

@@ -149,7 +149,11 @@ Partial Public Class IrsForm5498UC
                 FillNum = dataForm.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex  'not ready
             End If
         Else
-            ReadyFillNum = dataForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex 'ready
+            If dataForm.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = dataForm.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex 'ready
+            End If
         End If
 
         ' A blank first name and city/state/zip means no recipient is loaded, so a new recipient

@@ -139,7 +139,11 @@ Partial Public Class IrsFormW2gUC
                 FillNum = DList.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
             End If
         Else
-            ReadyFillNum = DList.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If DList.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = DList.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
 
         ' An empty name and an empty city/state/zip mean no recipient is loaded, so the editor
@@ -167,10 +171,12 @@ Partial Public Class IrsFormW2gUC
                     FillData()
                 End If
             End If
+            frm.Dispose()
         Else
             Dim recip As New RecipientVM(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
             Dim recipient As New Filer(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, recip, Filer.EntityTypeEnum.FW2Recipient)
             recipient.ShowDialog()
+            recipient.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
             FillData()
@@ -202,6 +208,7 @@ Partial Public Class IrsFormW2gUC
         Payer.GetData()
         Payer.StartPosition = FormStartPosition.CenterParent
         Payer.ShowDialog(Me)
+        Payer.Dispose()
 
 
         ' With no recipient loaded, the form is reset to a blank return for this payer. Otherwise,

@@ -32,7 +32,11 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
                 _fillNum = objbutton.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex
             End If
         Else
-            _readyFillNum = objbutton.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            If objbutton.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                _readyFillNum = 0
+            Else
+                _readyFillNum = objbutton.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex
+            End If
         End If
         If String.IsNullOrEmpty(Me.txtRecipientNameFirst.Text) AndAlso String.IsNullOrEmpty(Me.txtRecipientAddressCityStateZip.Text) Then
             Dim myfiler As New Filer(Me._currMdiHostVm, _VM.CurrRecipientVm.ParentFilerVm, Nothing, Filer.EntityTypeEnum.Recipient) With {
@@ -52,6 +56,7 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
             ' success.
             myfiler.checkSave = "return"
             Dim messagelist As Dictionary(Of String, String) = myfiler.SaveData()
+            myfiler.Dispose()
             If messagelist.Count = 0 Then
                 objbutton.CollectingRecipients()
 
@@ -75,6 +80,7 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
             Dim myfiler2 As New Filer(_currMdiHostVm, _VM.CurrRecipientVm.ParentFilerVm, recipientvm, Filer.EntityTypeEnum.FW2Recipient)
 
             myfiler2.ShowDialog()
+            myfiler2.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
             Me.FillData()
@@ -114,6 +120,7 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
         myfiler.StartPosition = FormStartPosition.CenterParent
 
         myfiler.ShowDialog(Me)
+        myfiler.Dispose()
         ' A panel with no recipient is still in the new-entry state. Only payer data is
         ' reloaded, and the recipient and tax fields are cleared again.
         If String.IsNullOrEmpty(Me.txtRecipientNameFirst.Text) AndAlso String.IsNullOrEmpty(Me.txtRecipientAddressCityStateZip.Text) Then
@@ -271,6 +278,7 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
                 txtStateCode1.Text = ""
                 Dim objfrm As New StateId(payerId)
                 objfrm.ShowDialog(Me)
+                objfrm.Dispose()
             End If
             ' This fills the ID only when the box is empty, so an ID already typed is not
             ' replaced on leaving. KeyUp, by contrast, always overwrites it.
@@ -295,6 +303,7 @@ txtRecipientNameSuffix.Click, txtRecipientSSN.Click
                 txtStateCode2.Text = ""
                 Dim objfrm As New StateId(payerId)
                 objfrm.ShowDialog(Me)
+                objfrm.Dispose()
             End If
             If objState.GetStateByStateCode(txtStateCode2.Text, payerId).Rows.Count > 0 AndAlso txtStateId2.Text.Trim = "" Then
                 txtStateId2.Text = objState.GetStateByStateCode(txtStateCode2.Text, payerId).Rows(0)("StateID").ToString.Trim

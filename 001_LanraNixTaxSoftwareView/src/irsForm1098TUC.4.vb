@@ -118,7 +118,11 @@ Partial Public Class IrsForm1098TUC
                 FillNum = main.dgvRecipFormsNotReadyForFiling.CurrentCell.RowIndex()
             End If
         Else
-            ReadyFillNum = main.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex()
+            If main.dgvRecipFormsReadyForFiling.CurrentCell Is Nothing Then
+                ReadyFillNum = 0
+            Else
+                ReadyFillNum = main.dgvRecipFormsReadyForFiling.CurrentCell.RowIndex()
+            End If
         End If
         Dim recipientId As Object
         ' An empty first name and city line means no recipient is on screen, so the dialog creates
@@ -137,6 +141,7 @@ Partial Public Class IrsForm1098TUC
             End If
             FilerCapData.checkSave = "return"
             Dim listNoValidate = FilerCapData.SaveData()
+            FilerCapData.Dispose()
 
             ' An empty list means nothing failed validation. The first not-ready row is then
             ' selected and loaded.
@@ -156,6 +161,7 @@ Partial Public Class IrsForm1098TUC
             Dim recipientData As New RecipientVM(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
             Dim FWCapData = New Filer(_CurrMdiHostVM, _VM.CurrRecipientVm.ParentFilerVm, recipientData, Filer.EntityTypeEnum.FW2Recipient)
             FWCapData.ShowDialog()
+            FWCapData.Dispose()
             _VM.RetrievePayerData(_VM.CurrRecipientVm.ParentFilerVm.Id)
             _VM.RetrieveRecipientData(_VM.CurrRecipientVm.Id, _VM.CurrRecipientVm.ParentFilerVm.Id)
             FillData()
@@ -190,6 +196,7 @@ Partial Public Class IrsForm1098TUC
         FilerData.GetData()
         FilerData.StartPosition = FormStartPosition.CenterParent
         FilerData.ShowDialog(Me)
+        FilerData.Dispose()
 
         ' With no recipient on screen, only the payer is reloaded and the recipient and tax fields
         ' are cleared. Otherwise both payer and recipient are reloaded.
