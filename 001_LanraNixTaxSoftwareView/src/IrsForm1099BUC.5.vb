@@ -178,6 +178,7 @@ Partial Public Class IrsForm1099BUC
                 txtState1.Text = ""
                 Dim cls1099RForm = New StateId(payerId)
                 cls1099RForm.ShowDialog(Me)
+                cls1099RForm.Dispose()
             End If
             ' If the state is found then copy its state ID info
             If oStateCodeVM.GetStateByStateCode(txtState1.Text, payerId).Rows.Count > 0 Then
@@ -212,6 +213,7 @@ Partial Public Class IrsForm1099BUC
                 txtState2.Text = ""
                 Dim cls1099RForm = New StateId(payerId)
                 cls1099RForm.ShowDialog(Me)
+                cls1099RForm.Dispose()
             End If
             ' If the state is found then copy its state ID info
             If oStateCodeVM.GetStateByStateCode(txtState2.Text, payerId).Rows.Count > 0 Then

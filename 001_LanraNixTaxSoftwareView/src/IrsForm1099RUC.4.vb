@@ -171,6 +171,7 @@ Partial Public Class IrsForm1099RUC
                 txtState1.Text = ""
                 Dim Win As New StateId(payerId)
                 Win.ShowDialog(Me)
+                Win.Dispose()
             End If
 
             ' The ID is filled only when the box is empty, so an ID the user typed is kept. A
@@ -206,6 +207,7 @@ Partial Public Class IrsForm1099RUC
                 txtState2.Text = ""
                 Dim Win As New StateId(payerId)
                 Win.ShowDialog(Me)
+                Win.Dispose()
             End If
 
             If obj.GetStateByStateCode(txtState2.Text, payerId).Rows.Count > 0 Then

@@ -147,6 +147,7 @@ Partial Public Class IrsForm1099divUC
                 txtState1.Text = ""
                 Dim StateId As New StateId(payerId)
                 StateId.ShowDialog(Me)
+                StateId.Dispose()
             End If
             If StateCodeVM.GetStateByStateCode(txtState1.Text, payerId).Rows.Count > 0 Then
                 ' An ID already entered is kept, even if it differs from the stored one.
@@ -166,6 +167,7 @@ Partial Public Class IrsForm1099divUC
                 txtState2.Text = ""
                 Dim StateId As New StateId(payerId)
                 StateId.ShowDialog(Me)
+                StateId.Dispose()
             End If
             If StateCodeVM.GetStateByStateCode(txtState2.Text, payerId).Rows.Count > 0 Then
                 If (txtStateIDNo2.Text.Trim = "") Then

@@ -165,6 +165,7 @@ Partial Public Class IrsForm1099intUC
                 txtState1.Text = ""
                 Dim stateId As New StateId(payerId)
                 stateId.ShowDialog(Me)
+                stateId.Dispose()
             End If
             If vm.GetStateByStateCode(txtState1.Text, payerId).Rows.Count > 0 Then
                 ' An ID the user already typed is kept; only an empty box is filled from the saved
@@ -196,6 +197,7 @@ Partial Public Class IrsForm1099intUC
                 txtState2.Text = ""
                 Dim stateId As New StateId(payerId)
                 stateId.ShowDialog(Me)
+                stateId.Dispose()
             End If
             If vm.GetStateByStateCode(txtState2.Text, payerId).Rows.Count > 0 Then
                 ' An ID the user already typed is kept; only an empty box is filled from the saved

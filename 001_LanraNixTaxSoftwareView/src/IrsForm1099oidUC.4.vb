@@ -141,6 +141,7 @@ Partial Public Class IrsForm1099oidUC
                 Me.txtState1.Text = ""
                 Dim objStateId As StateId = New StateId(payerId)
                 objStateId.ShowDialog(Me)
+                objStateId.Dispose()
             End If
             ' Unlike KeyUp, this fills the ID only when the box is empty, so an ID the user typed
             ' is kept.
@@ -170,6 +171,7 @@ Partial Public Class IrsForm1099oidUC
                 Me.txtState2.Text = ""
                 Dim objStateId As StateId = New StateId(payerId)
                 objStateId.ShowDialog(Me)
+                objStateId.Dispose()
             End If
             If objState.GetStateByStateCode(Me.txtState2.Text, payerId).Rows.Count > 0 AndAlso Me.txtStateIDNo2.Text.Trim() = "" Then
                 Me.txtStateIDNo2.Text = objState.GetStateByStateCode(Me.txtState2.Text, payerId).Rows(0)("StateID").ToString().Trim()

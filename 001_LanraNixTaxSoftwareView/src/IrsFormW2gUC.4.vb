@@ -145,6 +145,7 @@ Partial Public Class IrsFormW2gUC
                 txtStateName.Text = ""
                 Dim StateId As StateId = New StateId(payerId)
                 StateId.ShowDialog(Me)
+                StateId.Dispose()
             End If
             If (StateCodeList.GetStateByStateCode(txtStateName.Text, payerId).Rows.Count > 0) Then
                 ' Fills the state ID only when it is blank, so an ID the user typed is kept.
