@@ -120,8 +120,9 @@ Partial Public Class IrsForm1099intUC
             ' Join Form 1099 to One Form Script - Begin
             _VM.CurrRecipientVm.Phone.Number = _BaseIrsFormVM.DtTax.Rows(0).Item("Phone").ToString()
 
-            ' This reads DtFiler.Rows(0) as well, so it needs the filer table to hold a row even
-            ' though only DtTax was checked above. CInt throws if filerId is empty or not numeric.
+            ' This reads DtFiler.Rows(0) as well, so it runs only when the filer table holds a row.
+            ' CInt throws if filerId is empty or not numeric.
+            If _BaseIrsFormVM.DtFiler.Rows.Count > 0 Then
             Dim dt As DataTable = New StateCodeVM().GetStateByStateCode(_BaseIrsFormVM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString().Trim(), CInt(_BaseIrsFormVM.DtFiler.Rows(0).Item("filerId").ToString))
             ' The state and state ID are filled only when the State 1 box is still blank, the
             ' lookup found a match and the recipient country is "US". A value already entered
@@ -131,6 +132,7 @@ Partial Public Class IrsForm1099intUC
                 ' upper-cased.
                 txtState1.Text = _BaseIrsFormVM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString.ToUpper().Trim()
                 txtStateIDNo1.Text = dt.Rows(0)("StateID").ToString().Trim()
+            End If
             End If
 
             ' Tax Control Number
