@@ -135,7 +135,7 @@ Partial Public Class IrsForm1099intUC
 
     ''' <summary>
     ''' The amount boxes, the CUSIP box and the control itself take only digits, backspace and a
-    ''' period.
+    ''' period. The CUSIP box also takes letters.
     ''' </summary>
     Private Sub IrsForm1099intUC_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFederalIncome.KeyPress,
         txtInterestIncome.KeyPress,
@@ -151,7 +151,7 @@ Partial Public Class IrsForm1099intUC
         ' Char.IsNumber accepts any Unicode numeric character, not only 0-9, and any number of
         ' periods can be typed. Pasted text does not raise KeyPress, so only typed characters are
         ' filtered.
-        If Char.IsNumber(e.KeyChar) = False AndAlso e.KeyChar <> ControlChars.Back AndAlso e.KeyChar <> "."c Then
+        If Char.IsNumber(e.KeyChar) = False AndAlso Not (sender Is txtTaxExemptAndCUSIPNo AndAlso Char.IsLetter(e.KeyChar)) AndAlso e.KeyChar <> ControlChars.Back AndAlso e.KeyChar <> "."c Then
             e.Handled = True
         End If
 
