@@ -104,7 +104,9 @@ Partial Public Class IrsForm1099intUC
         If (chkIsCorrected.Checked) AndAlso (CheckAmtZero(txtInterestIncome.Text)) AndAlso
             CheckAmtZero(txtUSSavingsAndTreas.Text) AndAlso (CheckAmtZero(txtTaxExempt.Text)) AndAlso
             CheckAmtZero(txtMarketDiscount.Text) AndAlso (CheckAmtZero(txtBondPremiumOnTaxExempt.Text)) Then
-            Return _VM.UpdateTaxData
+            errors = _VM.UpdateTaxData
+            bChange = False
+            Return errors
         Else
             errors = validator.Valid(_VM)
             ' When validation fails, nothing is saved and bChange stays as it was.
@@ -197,7 +199,7 @@ Partial Public Class IrsForm1099intUC
         _VM.BondPremium = LanraNix.TaxSoftware.ViewModel.ValidationList.CheckAmtField(txtBondPremium.Text)
         _VM.BondPremiumOnTreasury = LanraNix.TaxSoftware.ViewModel.ValidationList.CheckAmtField(txtBondPremiumOnTreasury.Text)
         _VM.BondPremiumOnTaxExempt = LanraNix.TaxSoftware.ViewModel.ValidationList.CheckAmtField(txtBondPremiumOnTaxExempt.Text)
-        _VM.TaxExemptAndCUSIPNo = LanraNix.TaxSoftware.ViewModel.ValidationList.CheckAmtField(txtTaxExemptAndCUSIPNo.Text)
+        _VM.TaxExemptAndCUSIPNo = txtTaxExemptAndCUSIPNo.Text
         _VM.State1 = txtState1.Text
         _VM.State2 = txtState2.Text
         _VM.StateIDNo1 = txtStateIDNo1.Text
