@@ -132,6 +132,7 @@ Partial Public Class IrsForm1099miscUC
                        CheckAmtZero(txtSection409ADeferrals.Text.Trim()) AndAlso
                        CheckAmtZero(txtSection409AIncome.Text.Trim()) Then
                 Dim returnMessage As Dictionary(Of String, String) = _VM.UpdateTaxData()
+                bChange = False
                 Return returnMessage
             Else
                 ' Validation happens here
