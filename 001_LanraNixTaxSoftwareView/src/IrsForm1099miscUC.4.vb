@@ -122,6 +122,7 @@ Partial Public Class IrsForm1099miscUC
         _SearchPayerWindow.GetData()
         _SearchPayerWindow.StartPosition = FormStartPosition.CenterParent
         _SearchPayerWindow.ShowDialog(Me)
+        _SearchPayerWindow.Dispose()
         ' With no recipient loaded, the view model is rebuilt for the payer alone. Otherwise payer
         ' and recipient are both reloaded.
         If String.IsNullOrEmpty(txtRecipientNameFirst.Text) AndAlso String.IsNullOrEmpty(txtCompanyName.Text) Then
