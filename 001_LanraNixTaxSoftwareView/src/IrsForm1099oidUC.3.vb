@@ -132,7 +132,7 @@ Partial Public Class IrsForm1099oidUC
             Me.txtAmtFederalTax.Text = GetNumEmpty(_BaseIrsFormVM.DtTax.Rows(0)("AmtFederalTax").ToString)
             Me.txtAmtMaketDiscount.Text = GetNumEmpty(_BaseIrsFormVM.DtTax.Rows(0)("AmtMaketDiscount").ToString)
             Me.txtAmtAcquisition.Text = GetNumEmpty(_BaseIrsFormVM.DtTax.Rows(0)("AmtAcquisition").ToString)
-            Me.txtAmtUsTreasury.Text = _BaseIrsFormVM.DtTax.Rows(0)("AmtUsTreasury").ToString
+            Me.txtAmtUsTreasury.Text = GetNumEmpty(_BaseIrsFormVM.DtTax.Rows(0)("AmtUsTreasury").ToString)
             Me.txtAmtExpenses.Text = GetNumEmpty(_BaseIrsFormVM.DtTax.Rows(0)("AmtExpenses").ToString)
             Me.txtAmtBondPremium.Text = GetNumEmpty(_BaseIrsFormVM.DtTax.Rows(0)("AmtBondPremium").ToString)
             Me.txtAmtExemptOID.Text = GetNumEmpty(_BaseIrsFormVM.DtTax.Rows(0)("AmtExemptOID").ToString)
