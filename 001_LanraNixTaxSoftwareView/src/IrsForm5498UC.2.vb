@@ -106,7 +106,7 @@ Partial Public Class IrsForm5498UC
 
         ' A corrected return with every amount at zero skips the validator and saves directly. Any
         ' blank amount field blocks this path, because CheckAmtZero returns False for empty text.
-        ' This path also leaves bChange as it was.
+        ' This path also clears bChange once the data is saved.
         If (chkIsCorrected.Checked = True _
                     AndAlso CheckAmtZero(txtAmtIraContributions.Text) = True _
                     AndAlso CheckAmtZero(txtAmtRollover.Text) = True _
@@ -121,7 +121,9 @@ Partial Public Class IrsForm5498UC
                     AndAlso CheckAmtZero(txtAmtPostponed.Text) = True _
                     AndAlso CheckAmtZero(txtAmtRepayments.Text) = True _
                     AndAlso CheckAmtZero(txtAmtAssetFairMarket.Text) = True) Then
-            Return _VM.UpdateTaxData()
+            Dim zeroResult As Dictionary(Of String, String) = _VM.UpdateTaxData()
+            bChange = False
+            Return zeroResult
         End If
         Dim valErrors As Dictionary(Of String, String) = form5498Validator.Valid(_VM)
         ' On validation errors nothing is saved and bChange stays set, so the unsaved-changes
