@@ -185,10 +185,12 @@ Partial Public Class IrsForm5498UC
                     FillData()
                 End If
             End If
+            addRecipForm.Dispose()
         Else
             Dim updRecipForm As RecipientVM = New RecipientVM(_CurrMdiHostVM, CType(_VM, _BaseIrsFormVM).CurrRecipientVm.ParentFilerVm, _VM.RecipientId)
             Dim recipientObj As Filer = New Filer(_CurrMdiHostVM, CType(_VM, _BaseIrsFormVM).CurrRecipientVm.ParentFilerVm, updRecipForm, Filer.EntityTypeEnum.FW2Recipient)
             recipientObj.ShowDialog()
+            recipientObj.Dispose()
             ' Both payer and recipient are reloaded after the edit dialog closes, whatever the
             ' dialog result, and FillData shows the new values.
             _VM.RetrievePayerData(CType(_VM, _BaseIrsFormVM).CurrRecipientVm.ParentFilerVm.Id)
@@ -224,6 +226,7 @@ Partial Public Class IrsForm5498UC
         formFw4.GetData()
         formFw4.StartPosition = FormStartPosition.CenterParent
         formFw4.ShowDialog(Me)
+        formFw4.Dispose()
 
 
         ' If no recipient is loaded, the form is reset to a blank entry for this filer. Otherwise
