@@ -282,7 +282,7 @@ Partial Public Class IrsFormW2CUC
         Me.Panel23.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel23.Controls.Add(Me.Label183)
         Me.Panel23.Controls.Add(Me.chkIsThirdPartySickPayCorrect)
-        Me.Panel23.Controls.Add(Me.chkIsThirdPartySickPayReported)
+        Me.Panel23.Controls.Add(Me.chkIsStatutoryEmployeeCorrect)
         Me.Panel23.Controls.Add(Me.chkIsRetirementPlanCorrect)
         Me.Panel23.Controls.Add(Me.Label170)
         Me.Panel23.Controls.Add(Me.Label172)
@@ -318,7 +318,7 @@ Partial Public Class IrsFormW2CUC
         'chkIsThirdPartySickPayReported
         '
         Me.chkIsThirdPartySickPayReported.AutoSize = True
-        Me.chkIsThirdPartySickPayReported.Location = New System.Drawing.Point(73, 20)
+        Me.chkIsThirdPartySickPayReported.Location = New System.Drawing.Point(128, 20)
         Me.chkIsThirdPartySickPayReported.Name = "chkIsThirdPartySickPayReported"
         Me.chkIsThirdPartySickPayReported.Size = New System.Drawing.Size(15, 14)
         Me.chkIsThirdPartySickPayReported.TabIndex = 485
@@ -327,7 +327,7 @@ Partial Public Class IrsFormW2CUC
         'chkIsRetirementPlanCorrect
         '
         Me.chkIsRetirementPlanCorrect.AutoSize = True
-        Me.chkIsRetirementPlanCorrect.Location = New System.Drawing.Point(28, 20)
+        Me.chkIsRetirementPlanCorrect.Location = New System.Drawing.Point(73, 20)
         Me.chkIsRetirementPlanCorrect.Name = "chkIsRetirementPlanCorrect"
         Me.chkIsRetirementPlanCorrect.Size = New System.Drawing.Size(15, 14)
         Me.chkIsRetirementPlanCorrect.TabIndex = 484
@@ -859,7 +859,7 @@ Partial Public Class IrsFormW2CUC
         Me.Panel20.BackColor = System.Drawing.Color.Transparent
         Me.Panel20.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel20.Controls.Add(Me.chkIsRetirementPlanReported)
-        Me.Panel20.Controls.Add(Me.chkIsStatutoryEmployeeCorrect)
+        Me.Panel20.Controls.Add(Me.chkIsThirdPartySickPayReported)
         Me.Panel20.Controls.Add(Me.chkIsStatutoryEmployeeReported)
         Me.Panel20.Controls.Add(Me.Label154)
         Me.Panel20.Controls.Add(Me.Label153)
@@ -874,7 +874,7 @@ Partial Public Class IrsFormW2CUC
         'chkIsRetirementPlanReported
         '
         Me.chkIsRetirementPlanReported.AutoSize = True
-        Me.chkIsRetirementPlanReported.Location = New System.Drawing.Point(128, 20)
+        Me.chkIsRetirementPlanReported.Location = New System.Drawing.Point(80, 20)
         Me.chkIsRetirementPlanReported.Name = "chkIsRetirementPlanReported"
         Me.chkIsRetirementPlanReported.Size = New System.Drawing.Size(15, 14)
         Me.chkIsRetirementPlanReported.TabIndex = 483
@@ -883,7 +883,7 @@ Partial Public Class IrsFormW2CUC
         'chkIsStatutoryEmployeeCorrect
         '
         Me.chkIsStatutoryEmployeeCorrect.AutoSize = True
-        Me.chkIsStatutoryEmployeeCorrect.Location = New System.Drawing.Point(80, 20)
+        Me.chkIsStatutoryEmployeeCorrect.Location = New System.Drawing.Point(28, 20)
         Me.chkIsStatutoryEmployeeCorrect.Name = "chkIsStatutoryEmployeeCorrect"
         Me.chkIsStatutoryEmployeeCorrect.Size = New System.Drawing.Size(15, 14)
         Me.chkIsStatutoryEmployeeCorrect.TabIndex = 482
