@@ -175,7 +175,9 @@ Partial Public Class IrsFormW2gUC
         ' validator, so a zeroed correction can be stored even when other fields would fail
         ' validation.
         If chkIsCorrected.Checked = True AndAlso CheckAmtZero(txtAmtReportWinnings.Text) Then
-            Return _VM.UpdateTaxData()
+            Dim zeroResult As Dictionary(Of String, String) = _VM.UpdateTaxData()
+            bChange = False
+            Return zeroResult
         End If
         Dim errors As Dictionary(Of String, String) = validator.Valid(_VM)
         If errors.Count > 0 Then
