@@ -249,6 +249,10 @@ Public Class LoginIn
                     txtError.ForeColor = Color.Red
                     Exit Sub
                 End If
+            Else
+                txtError.Text = "No account was found for this email address."
+                txtError.ForeColor = Color.Red
+                Exit Sub
             End If
         Catch ex As TimeoutException
             ' GetPreparer is read again only to name the site in the message.
