@@ -115,7 +115,7 @@ Partial Class MdiHost
                         updateFile.Delete()
                     End If
                 Else
-                    Return updateFile
+                    MoveUpdaterToTemp(updateFile)
                 End If
 
             End If
@@ -165,8 +165,12 @@ Partial Class MdiHost
     Public Sub RunUpdater(updateFile As FileInfo)
         Try
             Dim updaterProcess As Process = New Process
-            updaterProcess.StartInfo.FileName = "msiexec"
-            updaterProcess.StartInfo.Arguments = " /i " + Chr(34) + updateFile.FullName + Chr(34)
+            If updateFile.Extension.ToLower() = ".exe" Then
+                updaterProcess.StartInfo.FileName = updateFile.FullName
+            Else
+                updaterProcess.StartInfo.FileName = "msiexec"
+                updaterProcess.StartInfo.Arguments = " /i " + Chr(34) + updateFile.FullName + Chr(34)
+            End If
             updaterProcess.StartInfo.Verb = "runas"
             updaterProcess.Start()
 
