@@ -45,6 +45,9 @@ Partial Class MdiHost
                     Try
                         ' If the user declines the UAC prompt, Process.Start throws, and the
                         ' catch below ends the program without starting the update.
+                        objMutex.ReleaseMutex()
+                        objMutex.Close()
+                        objMutex = Nothing
                         Process.Start(startInfo)
                     Catch ex As Exception
                         MsgBox("An UAC rights is required for a successfuly update. Please try to reinstall the update with UAC!", vbOKOnly, _BaseVM.SoftwareTitle)
@@ -144,6 +147,7 @@ Partial Class MdiHost
             GetData()
             Cursor = Cursors.Default
         Catch ex As Exception
+            Cursor = Cursors.Default
             MsgBox("A database related issue is happening, please contact cusotmer support or try to update the software.", vbOKOnly, _BaseVM.SoftwareTitle)
             mnuFile.Enabled = False
             mnuData.Enabled = False
@@ -198,7 +202,7 @@ Partial Class MdiHost
         If querr.Count <= 0 Then
             Try
 
-                Dim frmPayer = Me.MdiChildren.FirstOrDefault(Function(f) f Is ManagePayersAndRecipients.GetType)
+                Dim frmPayer = Me.MdiChildren.FirstOrDefault(Function(f) TypeOf f Is ManagePayersAndRecipients)
                 If frmPayer IsNot Nothing Then
                     frmPayer.Show()
                 Else
@@ -373,6 +377,7 @@ Partial Class MdiHost
             Else
                 ' Need to open another view, so remove from list of owned forms.
                 RemoveOwnedForm(frmDataInput)
+                frmDataInput = Nothing
             End If
         End If
         If frmDataInput Is Nothing Then
