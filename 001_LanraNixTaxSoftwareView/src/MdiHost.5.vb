@@ -15,8 +15,8 @@ Partial Class MdiHost
         If (From child As Form In Me.MdiChildren
             Where child.Name.ToLower.Contains("datalist")
             Select 1).Count <= 0 Then
-            Dim frm As Form = (From f As Form In Me.MdiChildren
-                    Where f Is My.Forms.TutorialOnScreen.GetType()
+            Dim frm As Form = (From f As Form In Application.OpenForms
+                    Where TypeOf f Is TutorialOnScreen
                     Select f).FirstOrDefault
             If Not frm Is Nothing Then
                 frm.Show()
@@ -100,7 +100,7 @@ Partial Class MdiHost
                     Where child.Name.ToLower.Contains("datalist")
                     Select 1).Count <= 0 Then
                     Dim frm As Form = (From f As Form In Me.MdiChildren
-                        Where f Is My.Forms.TaxPrint.GetType()
+                        Where TypeOf f Is TaxPrint
                         Select f).FirstOrDefault
                     If Not frm Is Nothing Then
                         frm.Show()
