@@ -77,6 +77,7 @@ Partial Class MdiHost
 
                 Dim frm As New Reports(CurrMdiHostVm)
                 frm.ShowDialog()
+                frm.Dispose()
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
@@ -224,6 +225,7 @@ Partial Class MdiHost
                 ' summary report is prepared before the dialog opens.
                 frm.cboReports_SelectedValueChanged(sender, e)
                 frm.ShowDialog()
+                frm.Dispose()
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
@@ -240,6 +242,7 @@ Partial Class MdiHost
                 Dim frm As New Reports(CurrMdiHostVm)
                 frm.cboReports.Text = "Master Database Report"
                 frm.ShowDialog()
+                frm.Dispose()
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try

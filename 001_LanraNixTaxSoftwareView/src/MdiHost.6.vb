@@ -36,6 +36,7 @@ Partial Class MdiHost
             ' the dialog is shown.
             frm.cboReports_SelectedValueChanged(sender, e)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -56,6 +57,7 @@ Partial Class MdiHost
             frm.cboReports.Text = "Totals Report"
             frm.cboReports_SelectedValueChanged(sender, e)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
