@@ -40,6 +40,11 @@ Friend Class RollOverData
 L0:
         Dim lErr As Integer
         lErr = Err.Number
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Import Prior Year Data")
+        lblMessage.Text = ""
+        lblMessage.Refresh()
+        txtPath.Width = 330
+        cmdBrowse.Visible = True
     End Sub
     Private Sub cmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClose.Click
         Dim roll As New ViewModel.RolloverDataVM
