@@ -85,7 +85,7 @@ Public Class StateId
             _VM.Delete()
 
             txtStateId.Clear()
-            BtSave.Text = "Save"
+            cboState_SelectedIndexChanged(cboState, EventArgs.Empty)
 
         End If
 
@@ -116,7 +116,7 @@ Public Class StateId
         Dim commandType As CommandType = CommandType.StoredProcedure
         Dim commandText As String = "GetUsStateCodeList"
         ds = LanraNix.Utilities.DBUtils.ExecuteDataset(ConnectionType, commandType, commandText)
-        If Not ds.Tables(0) Is Nothing AndAlso ds.Tables(0).Rows.Count > 0 Then
+        If cboState.DataSource Is Nothing AndAlso Not ds.Tables(0) Is Nothing AndAlso ds.Tables(0).Rows.Count > 0 Then
             cboState.DisplayMember = "StateOrProvinceCode"
             cboState.ValueMember = "StateOrProvinceCode"
             cboState.DataSource = ds.Tables(0)
