@@ -179,9 +179,9 @@ Partial Friend Class TaxPrint
             cmdPrint.Enabled = True
             txtCompList.Text = cboPayer.Text
             txtCompList.Visible = True
-            ' Assumes the payer text matches a bound item. SelectedValue is Nothing when nothing
-            ' is selected, and ToString would then throw.
-            txtCompID.Text = cboPayer.SelectedValue.ToString
+            ' SelectedValue is Nothing when the payer text matches no bound item, and the payer
+            ' id is then left blank.
+            txtCompID.Text = If(cboPayer.SelectedValue Is Nothing, "", cboPayer.SelectedValue.ToString)
             ' For the ACA forms (1094-B/C, 1095-B/C), the frames are never enabled here, even when
             ' a payer is chosen.
             If cboTaxForm.Text <> EnumUtil.GetEnumDescription(IrsFormType.F1095B) AndAlso cboTaxForm.Text <> EnumUtil.GetEnumDescription(IrsFormType.F1095C) AndAlso cboTaxForm.Text <> EnumUtil.GetEnumDescription(IrsFormType.F1094B) AndAlso cboTaxForm.Text <> EnumUtil.GetEnumDescription(IrsFormType.F1094C) Then
