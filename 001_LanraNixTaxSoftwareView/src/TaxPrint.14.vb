@@ -476,8 +476,10 @@ Partial Friend Class TaxPrint
             Me.opt1096.CheckState = System.Windows.Forms.CheckState.Unchecked
             Me.optW2C.Checked = True
             Me.optPreprinted.Enabled = True
-            ' W-2C prints on preprinted forms only. Laser is disabled after EnabledCopies has
-            ' enabled it, and then it is cleared.
+            Me.optPreprinted.Checked = True
+            ' W-2C prints on preprinted forms only. Preprinted is selected before copy A, so its
+            ' handler cannot clear copy A. Laser is disabled after EnabledCopies has enabled it,
+            ' and then it is cleared.
             Me.optLaser.Enabled = False
             Me.chkA.CheckState = System.Windows.Forms.CheckState.Checked
             Me.optA.Checked = True
