@@ -359,10 +359,10 @@ Partial Friend Class TaxPrint
                 Me.txtTwipUpDown1.Text = 1320 + CInt(countlineupdown)
                 Me.txtTwipUpDown2.Text = 540 - CInt(countlineupdown)
                 If Me.cboLeftRight.Text <> c.DefaultColumn Then
-                    Me.txtTwipLeftRight.Text = 820 + CInt(countleftright)
+                    Me.txtTwipLeftRight.Text = 840 + CInt(countleftright)
                 Else
-                    ' With a non-default column choice the base is 820, while the default text
-                    ' gives 840.
+                    ' Both a non-default column choice and the default text use the base of
+                    ' 840.
                     Me.txtTwipLeftRight.Text = 840
                 End If
             End If
