@@ -99,7 +99,8 @@ Partial Friend Class TaxPrint
         If Application.OpenForms.OfType(Of EfileMsg)().Count() = 0 Then
             Dim Rollover As New EfileMsg With {.StartPosition = FormStartPosition.Manual}
             Rollover.Left = (Me.Width) + 1
-            Rollover.Top = RollOverMsg.Height + 1
+            Dim shownMsg As RollOverMsg = Application.OpenForms.OfType(Of RollOverMsg)().FirstOrDefault()
+            Rollover.Top = If(shownMsg IsNot Nothing, shownMsg.Height, RollOverMsg.Height) + 1
             Rollover.MdiParent = Me.MdiParent
             If DirectCast(_currMdiHostVm, _BaseVM).SoftwareVersion = LanraNix.TaxSoftware.Enums.ApplicationPermissionEnum.SoftwareA Then
                 Rollover.Panel2.Visible = True
