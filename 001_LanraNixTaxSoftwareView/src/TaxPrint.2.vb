@@ -243,6 +243,7 @@ Partial Friend Class TaxPrint
 			'***** 10/19/2011 TFS 29970 - Added to allow Select Company to break if it does not exists.
 		End If
 		'***** 10/19/2011 TFS 29970 Added to allow Select Company to break if it does not exists.
+		If cboPayer.SelectedValue Is Nothing Then Exit Sub
 		txtCompID.Text = cboPayer.SelectedValue.ToString()
 		' Change the tax form to the one directly after this change P.
 		cboTaxForm_SelectedValueChanged(cboTaxForm, Nothing)
