@@ -347,6 +347,7 @@ Partial Friend Class TaxPrint
             Dim vdefile As New EfileEncourage
             vdefile.Left = Me.Width + 1
             _EfileEncourageRes = vdefile.ShowDialog()
+            vdefile.Dispose()
         End If
 
         ' When the e-file prompt is not shown, the result stays DialogResult.None, so printing

@@ -24,6 +24,7 @@ Partial Friend Class TaxPrint
                         ' This places the dialog's left edge one pixel past this form's width.
                         .Left = Me.Width + 1
                         EfileForm = .ShowDialog()
+                        .Dispose()
                     End With
                 End If
             End If
