@@ -23,9 +23,9 @@ Partial Friend Class TaxPrint
         Dim x As Integer
 
         Dim intX As Integer = 0
-        ' Blank or "0" means no limit. Any other text becomes a row count through CInt, which
-        ' raises an exception for text that is not a number.
-        If txtThreshold.Text <> "0" AndAlso Trim(txtThreshold.Text) <> "" Then
+        ' Blank or "0" means no limit. Any other numeric text becomes a row count through CInt;
+        ' text that is not a number leaves the count at 0.
+        If txtThreshold.Text <> "0" AndAlso Trim(txtThreshold.Text) <> "" AndAlso IsNumeric(txtThreshold.Text) Then
             intX = CInt(txtThreshold.Text)
         End If
         ' These helper lists are emptied on every click, including deselect.
