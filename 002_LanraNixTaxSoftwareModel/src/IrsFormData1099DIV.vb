@@ -12,8 +12,8 @@ Public Class IrsFormData1099Div
 
 	Public Property Id As Integer
 	Public Property RecipientId As Integer
-	Public Property IrsForm1096Id As Nullable(Of Boolean)
-	Public Property RecipientIrsFormDataId As Nullable(Of Boolean)
+	Public Property IrsForm1096Id As Nullable(Of Integer)
+	Public Property RecipientIrsFormDataId As Nullable(Of Integer)
 	Public Property AccountNumber As String
 	Public Property IsFATCA As Boolean
 	Public Property IsSecondTaxIdNoted As Boolean
