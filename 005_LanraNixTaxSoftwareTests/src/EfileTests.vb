@@ -167,10 +167,15 @@ Public Class EfileTests
                                            report.cmdPrint.PerformClick()
                                            printedIds = CrystalViewerVM.Dt.Rows(0)("FEDERALID") & " " & CrystalViewerVM.Dt.Rows(0)("R_SSN")
                                        End Using
+                                       Using noPayers As New EfileReport("1099-R")
+                                           noPayers.Show()
+                                           noPayers.cmdPrint.PerformClick()
+                                           counts &= "/" & noPayers.cboPayer.Items.Count
+                                       End Using
                                    End Sub)
         Assert.True(dialogs.Contains("E-file My Forms"), "dialogs: " & String.Join(" | ", dialogs))
         Assert.Contains("Import Efile List", dialogs)
-        Assert.Equal("0/1/1", counts)
+        Assert.Equal("0/1/1/0", counts)
         Assert.True(firstListed > 0)
         Assert.Equal("12-3456789 212-45-6789", printedIds)
     End Sub
