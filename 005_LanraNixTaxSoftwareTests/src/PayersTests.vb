@@ -148,9 +148,19 @@ Public Class PayersTests
                              rows.Add(dialog.GrideList.Rows.Count)
                              dialog.btDelete.PerformClick()
                              rows.Add(dialog.GrideList.Rows.Count)
+                             For Each code In {"NY", "CA"}
+                                 dialog.cboState.SelectedValue = code
+                                 dialog.txtStateId.Text = code & "-1"
+                                 dialog.BtSave.PerformClick()
+                             Next
+                             dialog.GrideList.CurrentCell = dialog.GrideList.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value.ToString = "NY").Cells(1)
+                             dialog.btDelete.PerformClick()
+                             dialog.txtStateId.Text = "CA-2"
+                             dialog.BtSave.PerformClick()
+                             rows.Add(dialog.GrideList.Rows.Count)
                          End Using
                      End Sub)
-        Assert.Equal({1, 0}, rows)
+        Assert.Equal({1, 0, 1}, rows)
     End Sub
     <Fact>
     Public Sub FilerDialogSavesANewRecipientAndItsAlternateNameAndMailAddress()
