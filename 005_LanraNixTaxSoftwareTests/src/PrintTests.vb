@@ -271,6 +271,7 @@ Public Class PrintTests
     Public Sub AlignmentIsSavedPerFormAndShownWhenTheFormIsChosenAgain()
         Dim payer = NewPayerWithForms("1099-MISC", "Moss")
         Dim shown As New List(Of String)
+        Dim w2cLeft = ""
         Dim dialogs = WithWindow(payer, "1099-MISC", Sub(window)
                                                          window.cboLineUpDown.Text = "1.00 Line Up"
                                                          window.cboLeftRight.Text = "0.25 Column Right"
@@ -279,10 +280,16 @@ Public Class PrintTests
                                                          window.cboTaxForm.Text = "1099-INT"
                                                          window.cboTaxForm.Text = "1099-MISC"
                                                          shown.AddRange({window.cboLineUpDown.Text, window.cboLeftRight.Text})
+                                                         window.cboTaxForm.Text = "W-2C"
+                                                         window.cboLeftRight.Text = "0.25 Column Right"
+                                                         window.cmdAlign.PerformClick()
+                                                         w2cLeft = window.txtTwipLeftRight.Text
                                                      End Sub)
         Assert.StartsWith("1099-MISC;1.00 Line Up;0.25 Column Right;", New PrintTaxForms().DisplayAlignment("1099-MISC"))
         Assert.Equal({"1.00 Line Up", "0.25 Column Right"}, shown.Skip(2))
         Assert.NotEqual({"0", "0"}, shown.Take(2))
+        ' W-2C shifts from the same column base as its default position (840 twips).
+        Assert.Equal("870", w2cLeft)
         Assert.Empty(dialogs)
     End Sub
 
