@@ -20,7 +20,7 @@ Public Class FormScreensTests
     <InlineData("IrsForm1099BUC", "IrsFormData1099b", "txtAmtProceeds", "txtPropertyDescription=100 sh. XYZ", "Amounts")>
     <InlineData("IrsForm1099divUC", "IrsFormData1099Div", "txtAmtTotalDividends", "", "Amounts")>
     <InlineData("IrsForm1099GUC", "IrsFormData1099G", "txtAmtUnemployment", "", "Amounts")>
-    <InlineData("IrsForm1099intUC", "IrsFormData1099Int", "txtInterestIncome", "", "Amounts")>
+    <InlineData("IrsForm1099intUC", "IrsFormData1099Int", "txtInterestIncome", "txtTaxExemptAndCUSIPNo=38259P508", "Amounts")>
     <InlineData("IrsForm1099LtcUC", "IrsFormData1099Ltc", "txtAmtGrossBenefits", "", "Amounts")>
     <InlineData("IrsForm1099oidUC", "IrsFormData1099Oid", "txtAmtOriginalIssue", "", "Amounts")>
     <InlineData("IrsForm1099PATRUC", "IrsFormData1099Patr", "txtAmtPatronage", "", "Amounts")>
@@ -48,11 +48,13 @@ Public Class FormScreensTests
                              uc.GetType().GetMethod("ResetWithoutRecipient").Invoke(uc, Nothing)
                              CallByName(uc, "SetViewModel", CallType.Method, recipient.Id, payer.Id, trans)
                              shown.Add(Box(uc, amountBox).Text)
+                             If extra <> "" Then shown.Add(Box(uc, extra.Split("="c)(0)).Text)
                              CallByName(uc, "Delete", CallType.Method)
                          End Using
                      End Sub)
         Assert.Equal({mistake, "0"}, shown.Take(2))
         Assert.Contains(shown(2), {"1,250.00", "1250.00"})
+        If extra <> "" Then Assert.Equal(extra.Split("="c)(1), shown(3))
         Assert.Equal(0, CInt(_BaseVM.GetTable("SELECT COUNT(*) FROM " & table & " WHERE RecipientId = @R", "@R", recipient.Id).Rows(0)(0)))
     End Sub
 
