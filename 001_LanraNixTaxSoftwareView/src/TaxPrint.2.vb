@@ -72,7 +72,7 @@ Partial Friend Class TaxPrint
 		'ACA forms, and this form is opened from the Print button on the Client window, and the top of the form is labeled "Print ".
 		'If we are in ACA flavor of Tax Software, PrintAcaForms is always opened from the Print Forms pulldown menu from the Tax Software menu,
 		'and so the top of the form is always labeled "Tax Forms to Print for ".
-		'ISSUE 54563 - the top of this form is labeled "Print " for 1095-B, 1095-C, 1094-B and 1094-C in the ACA flavor of Tax Software
+		'The top of this form is labeled "Print " for 1095-B, 1095-C, 1094-B and 1094-C in the ACA flavor of Tax Software
 		If _currMdiHostVm.TaxSoftware.Contains("ACA") Then
 			' The ACA edition always uses the ACA labels and selection.
 			LabelPrintAca()
@@ -219,7 +219,7 @@ Partial Friend Class TaxPrint
 			'ACA forms, and this form is opened from the Print button on the Client window, and the top of the form is labeled "Print ".
 			'If we are in ACA flavor of Tax Software, PrintAcaForms is always opened from the Print Forms pulldown menu from the Tax Software menu,
 			'and so the top of the form is always labeled "Tax Forms to Print for ".
-			'ISSUE 54563 - the top of this form is labeled "Print " for 1095-B, 1095-C, 1094-B and 1094-C in the ACA flavor of Tax Software
+			'The top of this form is labeled "Print " for 1095-B, 1095-C, 1094-B and 1094-C in the ACA flavor of Tax Software
 			If _currMdiHostVm.TaxSoftware.Contains("ACA") Then
 				LabelPrintAca()
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The ACA and transmittal forms (issue 8) and the eleven plain form screens (issue 9): each
+''' The ACA and transmittal forms and the eleven plain form screens: each
 ''' refuses a harmless mistake with its message, saves, reopens and deletes.
 ''' </summary>
 Public Class AcaTests

@@ -3,7 +3,7 @@ Imports System.IO
 Imports LanraNix.TaxSoftware.ViewModel.Forms.Popups
 
 ''' <summary>
-''' Backup and restore, the database update at start and the prior-year import (issue 14).
+''' Backup and restore, the database update at start and the prior-year import.
 ''' </summary>
 Public Class BackupRolloverTests
 

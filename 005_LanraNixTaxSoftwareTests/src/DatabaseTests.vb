@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The database (issue 3): the procedures that carry rules, the totals views, the given SQL the
+''' The database: the procedures that carry rules, the totals views, the given SQL the
 ''' screens run through MdiHostVM, and DBUtils with DataEncryption. Each test uses payers of its own.
 ''' </summary>
 Public Class DatabaseTests

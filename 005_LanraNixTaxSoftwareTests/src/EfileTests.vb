@@ -2,7 +2,7 @@ Imports System.Net
 Imports LanraNix.TaxSoftware.EfileService
 
 ''' <summary>
-''' E-filing (issue 12) against the vendor-server stand-in on https://localhost:8443/.
+''' E-filing against the vendor-server stand-in on https://localhost:8443/.
 ''' </summary>
 Public Class EfileTests
     Private Const Site As String = "https://localhost:8443"

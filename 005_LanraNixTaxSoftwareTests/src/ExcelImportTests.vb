@@ -2,7 +2,7 @@ Imports System.IO
 Imports ClosedXML.Excel
 
 ''' <summary>
-''' Excel import of current-year forms (issue 13): templates, the import steps in the order the
+''' Excel import of current-year forms: templates, the import steps in the order the
 ''' Import button runs them, Add and Overwrite, refused rows and the import error list.
 ''' </summary>
 Public Class ExcelImportTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The form entry screen's view models (issue 5): DataListVm's grids and 1099-MISC.
+''' The form entry screen's view models: DataListVm's grids and 1099-MISC.
 ''' </summary>
 Public Class Form1099MiscTests
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The form screens of 1098 to W-3 (issues 6 and 7): each refuses a harmless mistake with its
+''' The form screens of 1098 to W-3: each refuses a harmless mistake with its
 ''' message, saves, reopens and deletes a form for a recipient.
 ''' </summary>
 Public Class FormScreensTests

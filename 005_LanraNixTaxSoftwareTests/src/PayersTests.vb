@@ -1,5 +1,5 @@
 ''' <summary>
-''' Payers, recipients and their state ids (issue 4), through their view models and dialogs.
+''' Payers, recipients and their state ids, through their view models and dialogs.
 ''' </summary>
 Public Class PayersTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Printing and previewing tax forms (issue 10): the Tax Form Printing window, opened from the main
+''' Printing and previewing tax forms: the Tax Form Printing window, opened from the main
 ''' window's menu, prints to the PDF printer, previews in the report viewer, moves records between
 ''' its lists and saves alignments; Printer Setup and the tax copy instructions.
 ''' </summary>

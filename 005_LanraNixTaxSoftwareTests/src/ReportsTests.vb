@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Reports dialog (issue 11): the master database, payer/recipient, summary and totals reports,
+''' The Reports dialog: the master database, payer/recipient, summary and totals reports,
 ''' opened as the main window's Reports menu opens them and shown in the report viewer.
 ''' </summary>
 Public Class ReportsTests

@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Imports LanraNix.TaxSoftware.UpdateCheck
 
 ''' <summary>
-''' Updates, registration, the XL upgrade, editions, help and the FTE calculator (issue 15), through
+''' Updates, registration, the XL upgrade, editions, help and the FTE calculator, through
 ''' the main window and its dialogs against the vendor-server stand-in.
 ''' </summary>
 Public Class ShellTests
