@@ -2067,7 +2067,7 @@ CREATE TABLE StateCode (
     KEY (FilerId)
 );
 
--- Form 1099-QA: its 1096 check box queries this table (IrsForm1096UC.3.vb).
+-- Form 1099-QA: its 1096 check box queries this table (IrsForm1096UC.FormTypeSelection.vb).
 CREATE TABLE IrsFormData1099QA (
     Id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
     RecipientId INT NOT NULL,
