@@ -2,7 +2,7 @@
 # Starts the program's MariaDB on this machine (own data folder, lower_case_table_names=1,
 # 127.0.0.1:3306) unless it is already running, then creates a database and the program's user
 # (taxsoftware / taxsoftware, as in the View's app.config) from the scripts in
-# 001_LanraNixTaxSoftwareView/src/Database/Script_CreateDb, run in name order.
+# LanraNixTaxSoftwareView/Database/Script_CreateDb, run in name order.
 #   tools/db-setup.sh [DATABASE] [--fresh]
 # DATABASE defaults to TaxSoftware. An existing database is left as it is, unless --fresh is
 # given: then it is dropped and made anew.
@@ -16,7 +16,7 @@ for a in "$@"; do
     esac
 done
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
-SCRIPTS="$ROOT/001_LanraNixTaxSoftwareView/src/Database/Script_CreateDb"
+SCRIPTS="$ROOT/LanraNixTaxSoftwareView/Database/Script_CreateDb"
 BASE=/var/lib/lanranix-mysql
 CNF=$BASE/my.cnf
 SOCK=$BASE/mysqld.sock

@@ -7,7 +7,7 @@ cd "$root"
 db="TaxSoftwareTest_$(echo "$root" | md5sum | cut -c1-8)"
 DB_FRESH=1 source "$root/tools/services.sh" "$db" || exit 1
 dotnet build LanraNixTaxSoftware.sln -nologo -v q -clp:ErrorsOnly || exit 1
-out="$root/005_LanraNixTaxSoftwareTests/src/bin/Debug"
+out="$root/LanraNixTaxSoftwareTests/bin/Debug"
 sed -i "s/Database=TaxSoftwareTest;/Database=$db;/" "$out/LanraNix.TaxSoftware.Tests.dll.config"
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 | head -n 1)
 rm -f "$out/tests.xml"

@@ -1,5 +1,5 @@
 -- Tables of the TaxSoftware database (MariaDB, run with lower_case_table_names=1).
--- One table per Model entity (002_LanraNixTaxSoftwareModel), columns as the entity properties.
+-- One table per Model entity (LanraNixTaxSoftwareModel), columns as the entity properties.
 -- Flags are TINYINT(1); IsFinished on the form tables and Preparer.hasTutorials hold 'True'/'False'.
 -- Tax ids (TaxId, ...) hold DataEncryption.Encrypt output.
 

@@ -61,7 +61,7 @@ Public Class ShellTests
         If Directory.Exists(data) Then Directory.Delete(data, True)
         Directory.CreateDirectory(Path.Combine(data, "updates"))
         File.WriteAllBytes(Path.Combine(data, "updates", updateName), content)
-        Dim server = Path.GetFullPath(Path.Combine(ExeDir, "..", "..", "..", "..", "stubs", "VendorServer", "bin", "Debug", "VendorServer.exe"))
+        Dim server = Path.GetFullPath(Path.Combine(ExeDir, "..", "..", "..", "stubs", "VendorServer", "bin", "Debug", "VendorServer.exe"))
         Dim site = PartnerSite()
         Using p = System.Diagnostics.Process.Start(New ProcessStartInfo("mono", """" & server & """ https://localhost:8463/ """ & data & """") With {.UseShellExecute = False})
             Try
