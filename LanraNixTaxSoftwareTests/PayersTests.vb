@@ -210,6 +210,20 @@ Public Class PayersTests
         Assert.Contains(FilerVm.GetFilers(New MdiHostVM()), Function(f) f.EntityName1 = "Dialog Payer Inc" AndAlso f.TaxId = "98-7654321")
     End Sub
     <Fact>
+    Public Sub FilerDialogClosedAfterARefusedSaveGivesBackTheStoredPayer()
+        Dim payer = NewPayer("Stored Payer")
+        Dim edited As New FilerVm(New MdiHostVM(), payer.Id)
+        UiThread.Run(Sub(closed)
+                         Dim dialog As New Filer(New MdiHostVM(), edited, Nothing, Filer.EntityTypeEnum.Filer)
+                         dialog.Show()
+                         dialog.txtFilerName1.Text = ""
+                         dialog.btnSave.PerformClick()
+                         dialog.Close()
+                         dialog.Dispose()
+                     End Sub)
+        Assert.Equal("Stored Payer", edited.EntityName1)
+    End Sub
+    <Fact>
     Public Sub FilerDialogSaveAndAddAnotherStartsAFreshRecipientAndCancelDisposesIt()
         Dim payer = NewPayer("Add Another Payer")
         Dim shown As New List(Of String)

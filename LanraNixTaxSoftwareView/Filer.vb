@@ -682,17 +682,14 @@ Friend Class Filer
                 If _vm.IsDirty Then
 
                     cancel = True
-                    Exit Sub
                 Else
                     cancel = False
-                    Exit Sub
                 End If
 
 
             Case Else
 
                 cancel = False
-                Exit Sub
 
         End Select
 

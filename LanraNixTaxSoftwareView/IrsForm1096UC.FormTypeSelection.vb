@@ -284,7 +284,7 @@ Partial Public Class IrsForm1096UC
             dgv.DataSource = newList
             dgv.ClearSelection()
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
