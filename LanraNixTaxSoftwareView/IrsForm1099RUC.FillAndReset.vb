@@ -93,17 +93,16 @@ Partial Public Class IrsForm1099RUC
             _VM.RecipientId = CInt(_BaseIrsFormVM.DtTax.Rows(0).Item("RecipientId").ToString())
             _VM.CurrRecipientVm.Id = CInt(_BaseIrsFormVM.DtTax.Rows(0).Item("Id").ToString())
             _VM.CurrRecipientVm.Phone.Number = _BaseIrsFormVM.DtTax.Rows(0).Item("Phone").ToString()
-            Dim dt As DataTable = Nothing
             If _BaseIrsFormVM.DtFiler.Rows.Count > 0 Then
-                dt = (New StateCodeVM).GetStateByStateCode(_BaseIrsFormVM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString.Trim, CInt(_BaseIrsFormVM.DtFiler.Rows(0).Item("filerId").ToString()))
-            End If
+            Dim dt As DataTable = (New StateCodeVM).GetStateByStateCode(_BaseIrsFormVM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString.Trim, CInt(_BaseIrsFormVM.DtFiler.Rows(0).Item("filerId").ToString()))
 
             ' Suggests a state ID only while box 1 is still blank, the lookup found a row, and the
             ' recipient's country is US after trimming and upper-casing. A state ID the user
             ' already typed is never overwritten.
-            If txtStateIdNo1.Text = "" AndAlso dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0).Item("AddressCountryCode").ToString().ToUpper.Trim = "US" Then
+            If txtStateIdNo1.Text = "" AndAlso dt.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0).Item("AddressCountryCode").ToString().ToUpper.Trim = "US" Then
                 txtStateIdNo1.Text = dt.Rows(0).Item("StateID").ToString.Trim
                 txtState1.Text = _BaseIrsFormVM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString.ToUpper.Trim
+            End If
             End If
 
             txtAccountNumber.Text = _BaseIrsFormVM.DtTax.Rows(0).Item("ControlId").ToString()

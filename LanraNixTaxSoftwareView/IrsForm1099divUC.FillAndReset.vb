@@ -115,18 +115,17 @@ Partial Public Class IrsForm1099divUC
             _VM.CurrRecipientVm.Phone.Number = _BaseIrsFormVM.DtTax.Rows(0).Item("Phone").ToString
             Dim _vmState As New StateCodeVM
             Dim strParent As String = _BaseIrsFormVM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString().Trim()
-            Dim dt As DataTable = Nothing
             If _BaseIrsFormVM.DtFiler.Rows.Count > 0 Then
-                dt = _vmState.GetStateByStateCode(strParent, CInt(_BaseIrsFormVM.DtFiler.Rows(0).Item("filerId").ToString))
-            End If
+            Dim dt As DataTable = _vmState.GetStateByStateCode(strParent, CInt(_BaseIrsFormVM.DtFiler.Rows(0).Item("filerId").ToString))
             ' Box 1 state fields are prefilled only when txtState1 is still blank, so an entered
             ' value is never overwritten. The lookup must also return a row, and the recipient
             ' country code must be "US" (case and surrounding spaces ignored).
-            If txtState1.Text.Trim = "" AndAlso dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
+            If txtState1.Text.Trim = "" AndAlso dt.Rows.Count > 0 Then
                 If _BaseIrsFormVM.DtTax.Rows(0).Item("AddressCountryCode").ToString().ToUpper().Trim() = "US" Then
                     txtState1.Text = _BaseIrsFormVM.DtTax.Rows(0).Item("AddressStateOrProvince").ToString().ToUpper().Trim()
                     txtStateIDNo1.Text = dt.Rows(0).Item("StateID").ToString().Trim()
                 End If
+            End If
             End If
             ' The control id is shown as the account number.
             txtAccountNumber.Text = _BaseIrsFormVM.DtTax.Rows(0).Item("ControlId").ToString

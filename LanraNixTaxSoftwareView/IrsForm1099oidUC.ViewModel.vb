@@ -276,15 +276,14 @@ Partial Public Class IrsForm1099oidUC
         _VM.RecipientId = CInt(_VM.DtTax.Rows(0)("RecipientId").ToString())
         _VM.CurrRecipientVm.Id = CInt(_VM.DtTax.Rows(0)("Id").ToString())
         _VM.CurrRecipientVm.Phone.Number = _VM.DtTax.Rows(0)("Phone").ToString()
-        Dim dataTable As DataTable = Nothing
         If _VM.DtFiler.Rows.Count > 0 Then
-          dataTable = (New StateCodeVM).GetStateByStateCode(_VM.DtTax.Rows(0)("AddressStateOrProvince").ToString().Trim(), CInt(_VM.DtFiler.Rows(0)("filerId").ToString()))
-        End If
+        Dim dataTable As DataTable = (New StateCodeVM).GetStateByStateCode(_VM.DtTax.Rows(0)("AddressStateOrProvince").ToString().Trim(), CInt(_VM.DtFiler.Rows(0)("filerId").ToString()))
         ' The first state is filled in only when it is still blank, the recipient's state code is
         ' found for this filer, and the country is US.
-        If txtState1.Text = "" AndAlso dataTable IsNot Nothing AndAlso dataTable.Rows.Count > 0 AndAlso _VM.DtTax.Rows(0)("AddressCountryCode").ToString().ToUpper().Trim = "US" Then
+        If txtState1.Text = "" AndAlso dataTable.Rows.Count > 0 AndAlso _VM.DtTax.Rows(0)("AddressCountryCode").ToString().ToUpper().Trim = "US" Then
           txtState1.Text = _VM.DtTax.Rows(0)("AddressStateOrProvince").ToString().ToUpper().Trim
           txtStateIDNo1.Text = dataTable.Rows(0)("StateID").ToString().Trim
+        End If
         End If
 
         ' The record's ControlId is shown as the account number.

@@ -142,15 +142,14 @@ Partial Public Class IrsFormW2gUC
                 txtRecipientAddressCityStateZip.Text = _VM.CurrRecipientVm.EntityAddress.City.ToString() & ", " & _VM.CurrRecipientVm.EntityAddress.StateOrProvince.ToString() + ", " & _VM.GetCountry(_VM.CurrRecipientVm.EntityAddress.CountryCode.ToString()) & ", " & _VM.CurrRecipientVm.EntityAddress.PostalCode.ToString()
             End If
             Dim states = New StateCodeVM()
-            Dim dt As DataTable = Nothing
             If _BaseIrsFormVM.DtFiler.Rows.Count > 0 Then
-                dt = states.GetStateByStateCode(_BaseIrsFormVM.DtTax.Rows(0)("AddressStateOrProvince").ToString().Trim(), CInt(_BaseIrsFormVM.DtFiler.Rows(0)("filerId").ToString()))
-            End If
+            Dim dt As DataTable = states.GetStateByStateCode(_BaseIrsFormVM.DtTax.Rows(0)("AddressStateOrProvince").ToString().Trim(), CInt(_BaseIrsFormVM.DtFiler.Rows(0)("filerId").ToString()))
             ' The state is filled in only when the box is still empty, the lookup found a match
             ' and the recipient's country is "US", so a state the user entered is never replaced.
-            If txtStateName.Text = "" AndAlso dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0)("AddressCountryCode").ToString().ToUpper().Trim() = "US" Then
+            If txtStateName.Text = "" AndAlso dt.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0)("AddressCountryCode").ToString().ToUpper().Trim() = "US" Then
                 txtStateName.Text = _BaseIrsFormVM.DtTax.Rows(0)("AddressStateOrProvince").ToString().ToUpper().Trim()
                 txtStateId.Text = dt.Rows(0)("StateID").ToString().Trim()
+            End If
             End If
         End If
 

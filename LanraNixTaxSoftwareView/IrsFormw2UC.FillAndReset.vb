@@ -143,16 +143,15 @@ Partial Public Class IrsFormw2UC
             _VM.RecipientId = CInt( _BaseIrsFormVM.DtTax.Rows(0).Item( "RecipientId" ).ToString() )
             _VM.CurrRecipientVm.Id = CInt( _BaseIrsFormVM.DtTax.Rows(0).Item( "Id" ).ToString() )
 
-            Dim dt As DataTable = Nothing
             If _BaseIrsFormVM.DtFiler.Rows.Count > 0 Then
-                dt = New StateCodeVM().GetStateByStateCode( _BaseIrsFormVM.DtTax.Rows(0).Item( "AddressStateOrProvince" ).ToString().Trim(), CInt( _BaseIrsFormVM.DtFiler.Rows(0).Item( "filerId" ).ToString() ) )
-            End If
+            Dim dt As DataTable = New StateCodeVM().GetStateByStateCode( _BaseIrsFormVM.DtTax.Rows(0).Item( "AddressStateOrProvince" ).ToString().Trim(), CInt( _BaseIrsFormVM.DtFiler.Rows(0).Item( "filerId" ).ToString() ) )
             ' State code and state ID are prefilled only when the first state code box is empty,
             ' the lookup found a row and the country is US. A code the user already typed is never
             ' overwritten.
-            If txtStateCode1.Text = "" AndAlso dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0).Item( "AddressCountryCode" ).ToString().ToUpper().Trim() = "US" Then
+            If txtStateCode1.Text = "" AndAlso dt.Rows.Count > 0 AndAlso _BaseIrsFormVM.DtTax.Rows(0).Item( "AddressCountryCode" ).ToString().ToUpper().Trim() = "US" Then
                 txtStateCode1.Text = _BaseIrsFormVM.DtTax.Rows(0).Item( "AddressStateOrProvince" ).ToString().ToUpper().Trim()
                 txtStateId1.Text = dt.Rows(0).Item( "StateID" ).ToString().Trim()
+            End If
             End If
             txtControlNumber.Text = _BaseIrsFormVM.DtTax.Rows(0).Item( "ControlId" ).ToString()
         End If
